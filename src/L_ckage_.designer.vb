@@ -1,0 +1,53 @@
+Partial Class Läckage_Form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents St_TextBox_3 As Windows.Forms.TextBox
+    Friend WithEvents St_TextBox_2 As Windows.Forms.TextBox
+    Friend WithEvents St_TextBox_1 As Windows.Forms.TextBox
+    Friend WithEvents St_Label As Windows.Forms.Label
+    Friend WithEvents H_TextBox_5 As Windows.Forms.TextBox
+    Friend WithEvents H_TextBox_4 As Windows.Forms.TextBox
+    Friend WithEvents H_TextBox_3 As Windows.Forms.TextBox
+    Friend WithEvents H_TextBox_2 As Windows.Forms.TextBox
+    Friend WithEvents H_TextBox_1 As Windows.Forms.TextBox
+    Friend WithEvents H_Label As Windows.Forms.Label
+    Friend WithEvents Bm_TextBox_5 As Windows.Forms.TextBox
+    Friend WithEvents Bm_TextBox_4 As Windows.Forms.TextBox
+    Friend WithEvents Bm_TextBox_3 As Windows.Forms.TextBox
+    Friend WithEvents Bm_TextBox_2 As Windows.Forms.TextBox
+    Friend WithEvents Bm_TextBox_1 As Windows.Forms.TextBox
+    Friend WithEvents Bm_Label As Windows.Forms.Label
+    Friend WithEvents ExtraLeakage_Panel As Windows.Forms.Panel
+    Friend WithEvents Plan_Label As Windows.Forms.Label
+    Friend WithEvents SelectFloor_ComboBox As Windows.Forms.ComboBox
+    Friend WithEvents SammaPåAllaPlan_CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Extra_läckage_Label As Windows.Forms.Label
+    Friend WithEvents SammaIAllaFaser_CheckBox As Windows.Forms.CheckBox
+    Friend WithEvents Label7 As Windows.Forms.Label
+    Friend WithEvents Button_Load As Windows.Forms.Button
+    Friend WithEvents Button_Save As Windows.Forms.Button
+    Friend WithEvents ExtraLeakage_Cancel_Button As Windows.Forms.Button
+    Friend WithEvents ExtraLeakage_Ok_Button As Windows.Forms.Button
+    Friend WithEvents Detaljer_Panel As Windows.Forms.Panel
+    Friend WithEvents Detaljer_Cancel_Button As Windows.Forms.Button
+    Friend WithEvents Detaljer_Ok_Button As Windows.Forms.Button
+    Friend WithEvents SpaltLakage_11_RadioButton As Windows.Forms.RadioButton
+    Friend WithEvents SpaltLakage_12_RadioButton As Windows.Forms.RadioButton
+    Friend WithEvents SpaltLakage_13_RadioButton As Windows.Forms.RadioButton
+    Friend WithEvents Label33 As Windows.Forms.Label
+    Friend WithEvents Panel3 As Windows.Forms.Panel
+    Friend WithEvents Detail_1_Button As Windows.Forms.Button
+    Friend WithEvents Extra_1_Button As Windows.Forms.Button
+    Friend WithEvents Panel4 As Windows.Forms.Panel
+    Friend WithEvents Detail_2_Button As Windows.Forms.Button
+    Friend WithEvents Fan_2_Button As Windows.Forms.Button
+    Friend WithEvents Extra_2_Button As Windows.Forms.Button
+    Friend WithEvents Label34 As Windows.Forms.Label
+    Friend WithEvents SpaltLakage_23_RadioButton As Windows.Forms.RadioButton
+    Friend WithEvents SpaltLakage_22_RadioButton As Windows.Forms.RadioButton
+    Friend WithEvents SpaltLakage_21_RadioButton As Windows.Forms.RadioButton
+    Friend WithEvents Panel5 As Windows.Forms.Panel
+    Friend WithEvents Detail_3_Button As Windows.Forms.Button
+    Friend WithEvents Extra_3_Button As Windows.Forms.Button
+    Friend WithEvents Label35 As Windows.Forms.Label
+End Class

@@ -1,0 +1,57 @@
+Partial Class Läckage_Form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Summa_Roof_Label_1 As Label
+    Friend WithEvents Summa_Wall_Label_1 As Label
+    Friend WithEvents Summa_Win_Label_1 As Label
+    Friend WithEvents Al_Roof_TextBox_1 As TextBox
+    Friend WithEvents Al_Wall_TextBox_1 As TextBox
+    Friend WithEvents Al_Win_TextBox_1 As TextBox
+    Friend WithEvents Ab_Roof_TextBox_1 As TextBox
+    Friend WithEvents Ab_Wall_TextBox_1 As TextBox
+    Friend WithEvents Ab_Win_TextBox_1 As TextBox
+    Friend WithEvents Sdjup_Roof_TextBox_1 As TextBox
+    Friend WithEvents Sdjup_Wall_TextBox_1 As TextBox
+    Friend WithEvents Sdjup_Win_TextBox_1 As TextBox
+    Friend WithEvents Sbredd_Roof_TextBox_1 As TextBox
+    Friend WithEvents Sbredd_Wall_TextBox_1 As TextBox
+    Friend WithEvents Sbredd_Win_TextBox_1 As TextBox
+    Friend WithEvents Summa_Label As Label
+    Friend WithEvents Al_Label As Label
+    Friend WithEvents Ab_Label As Label
+    Friend WithEvents Sdjup_Label As Label
+    Friend WithEvents Sbredd_Label As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Detaljer_Label As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Cancel_Button As Button
+    Friend WithEvents OK_Button As Button
+    Friend WithEvents UE_Side_2_Label As Label
+    Friend WithEvents UE_Side_1_Label As Label
+    Friend WithEvents UE_Lä_Label As Label
+    Friend WithEvents UE_Lovart_Label As Label
+    Friend WithEvents UE_Roof_Label As Label
+    Friend WithEvents UE_Side_2_TextBox As TextBox
+    Friend WithEvents UE_Side_1_TextBox As TextBox
+    Friend WithEvents UE_Lä_TextBox As TextBox
+    Friend WithEvents UE_Lovart_TextBox As TextBox
+    Friend WithEvents Label27 As Label
+    Friend WithEvents UE_Roof_TextBox As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Namn_Label_5 As Label
+    Friend WithEvents Namn_Label_4 As Label
+    Friend WithEvents Namn_Label_3 As Label
+    Friend WithEvents Namn_Label_2 As Label
+    Friend WithEvents Namn_Label_1 As Label
+    Friend WithEvents LeakageArea_TextBox_5 As TextBox
+    Friend WithEvents LeakageArea_TextBox_4 As TextBox
+    Friend WithEvents LeakageArea_TextBox_3 As TextBox
+    Friend WithEvents LeakageArea_TextBox_2 As TextBox
+    Friend WithEvents LeakageArea_TextBox_1 As TextBox
+    Friend WithEvents LeakageArea_Label As Label
+    Friend WithEvents St_TextBox_5 As TextBox
+    Friend WithEvents St_TextBox_4 As TextBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class MashinePark_Form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Fas1_TextBox_12 As TextBox
+    Friend WithEvents Fas3_TextBox_11 As TextBox
+    Friend WithEvents Fas2_TextBox_11 As TextBox
+    Friend WithEvents M_Label_11 As Label
+    Friend WithEvents Fas1_TextBox_11 As TextBox
+    Friend WithEvents Fas3_TextBox_10 As TextBox
+    Friend WithEvents Fas2_TextBox_10 As TextBox
+    Friend WithEvents M_Label_10 As Label
+    Friend WithEvents Fas1_TextBox_10 As TextBox
+    Friend WithEvents Fas3_TextBox_9 As TextBox
+    Friend WithEvents Fas2_TextBox_9 As TextBox
+    Friend WithEvents M_Label_9 As Label
+    Friend WithEvents Fas1_TextBox_9 As TextBox
+    Friend WithEvents Fas3_TextBox_8 As TextBox
+    Friend WithEvents Fas2_TextBox_8 As TextBox
+    Friend WithEvents M_Label_8 As Label
+    Friend WithEvents Fas1_TextBox_8 As TextBox
+    Friend WithEvents Fas3_TextBox_7 As TextBox
+    Friend WithEvents Fas2_TextBox_7 As TextBox
+    Friend WithEvents M_Label_7 As Label
+    Friend WithEvents Fas1_TextBox_7 As TextBox
+    Friend WithEvents Fas3_TextBox_6 As TextBox
+    Friend WithEvents Fas2_TextBox_6 As TextBox
+    Friend WithEvents M_Label_6 As Label
+    Friend WithEvents Fas1_TextBox_6 As TextBox
+    Friend WithEvents Fas3_TextBox_5 As TextBox
+    Friend WithEvents Fas2_TextBox_5 As TextBox
+    Friend WithEvents M_Label_5 As Label
+    Friend WithEvents Fas1_TextBox_5 As TextBox
+    Friend WithEvents Fas3_TextBox_4 As TextBox
+    Friend WithEvents Fas2_TextBox_4 As TextBox
+    Friend WithEvents M_Label_4 As Label
+    Friend WithEvents Fas1_TextBox_4 As TextBox
+    Friend WithEvents Fas3_TextBox_3 As TextBox
+    Friend WithEvents Fas2_TextBox_3 As TextBox
+    Friend WithEvents M_Label_3 As Label
+    Friend WithEvents Fas1_TextBox_3 As TextBox
+    Friend WithEvents Fas3_TextBox_2 As TextBox
+    Friend WithEvents Fas2_TextBox_2 As TextBox
+    Friend WithEvents M_Label_2 As Label
+    Friend WithEvents Fas1_TextBox_2 As TextBox
+    Friend WithEvents Fas3_TextBox_1 As TextBox
+    Friend WithEvents Fas2_TextBox_1 As TextBox
+    Friend WithEvents M_Label_1 As Label
+    Friend WithEvents Fas1_TextBox_1 As TextBox
+    Friend WithEvents MontInput_Panel As Panel
+    Friend WithEvents MonthPanelCancel_Button As Button
+End Class

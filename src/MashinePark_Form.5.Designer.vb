@@ -1,0 +1,52 @@
+Partial Class MashinePark_Form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MonthPanelOK_Button As Button
+    Friend WithEvents Base_Panel As Panel
+    Friend WithEvents Set_PictureBox As PictureBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents Label3 As Label
+    Friend WithEvents CheckBox_M8 As CheckBox
+    Friend WithEvents CheckBox_M7 As CheckBox
+    Friend WithEvents CheckBox_M6 As CheckBox
+    Friend WithEvents CheckBox_M5 As CheckBox
+    Friend WithEvents CheckBox_M4 As CheckBox
+    Friend WithEvents CheckBox_M3 As CheckBox
+    Friend WithEvents CheckBox_M2 As CheckBox
+    Friend WithEvents CheckBox_M1 As CheckBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents NrOf_Mashine_ComboBox As ComboBox
+    Friend WithEvents Data_PictureBox_8 As PictureBox
+    Friend WithEvents Data_PictureBox_7 As PictureBox
+    Friend WithEvents Data_PictureBox_6 As PictureBox
+    Friend WithEvents Data_PictureBox_5 As PictureBox
+    Friend WithEvents Data_PictureBox_4 As PictureBox
+    Friend WithEvents Data_PictureBox_3 As PictureBox
+    Friend WithEvents Data_PictureBox_2 As PictureBox
+    Friend WithEvents Data_Button_8 As Button
+    Friend WithEvents Data_Button_7 As Button
+    Friend WithEvents Data_Button_6 As Button
+    Friend WithEvents Data_Button_5 As Button
+    Friend WithEvents Data_Button_4 As Button
+    Friend WithEvents Data_Button_3 As Button
+    Friend WithEvents Data_Button_2 As Button
+    Friend WithEvents Data_PictureBox_1 As PictureBox
+    Friend WithEvents Data_Button_1 As Button
+    Friend WithEvents Data_8_TextBox_4 As TextBox
+    Friend WithEvents Data_8_TextBox_3 As TextBox
+    Friend WithEvents Data_8_TextBox_2 As TextBox
+    Friend WithEvents Data_7_TextBox_4 As TextBox
+    Friend WithEvents Data_7_TextBox_3 As TextBox
+    Friend WithEvents Data_7_TextBox_2 As TextBox
+    Friend WithEvents Data_6_TextBox_4 As TextBox
+    Friend WithEvents Data_6_TextBox_3 As TextBox
+    Friend WithEvents Data_6_TextBox_2 As TextBox
+    Friend WithEvents Data_5_TextBox_4 As TextBox
+    Friend WithEvents Data_5_TextBox_3 As TextBox
+    Friend WithEvents Data_5_TextBox_2 As TextBox
+    Friend WithEvents Data_4_TextBox_4 As TextBox
+    Friend WithEvents Data_4_TextBox_3 As TextBox
+    Friend WithEvents Data_4_TextBox_2 As TextBox
+    Friend WithEvents Data_3_TextBox_4 As TextBox
+    Friend WithEvents Data_3_TextBox_3 As TextBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class UVal_2_Form2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents Tak_TabPage As TabPage
+    Friend WithEvents Ytterväggar_TabPage As TabPage
+    Friend WithEvents Golv_TabPage As TabPage
+    Friend WithEvents Fönster_TabPage As TabPage
+    Friend WithEvents Label36 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Vägg_3_ComboBox As ComboBox
+    Friend WithEvents Vägg_2_ComboBox As ComboBox
+    Friend WithEvents Vägg_1_ComboBox As ComboBox
+    Friend WithEvents Calc_Vagg_23_Button As Button
+    Friend WithEvents Calc_Vagg_22_Button As Button
+    Friend WithEvents Calc_Vagg_21_Button As Button
+    Friend WithEvents Vägg_3_TextBox As TextBox
+    Friend WithEvents Vägg_3_Label As Label
+    Friend WithEvents Vägg_2_TextBox As TextBox
+    Friend WithEvents Vägg_2_Label As Label
+    Friend WithEvents Vägg_1_TextBox As TextBox
+    Friend WithEvents Vägg_1_Label As Label
+    Friend WithEvents CalcPanel As Panel
+    Friend WithEvents Head_Roof_2_Label As Label
+    Friend WithEvents Roof_NrLayer_ComboBox As ComboBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Roof_IsR_CheckBox_10 As CheckBox
+    Friend WithEvents Roof_Rvalue_TextBox_10 As TextBox
+    Friend WithEvents Roof_Lambda_TextBox_10 As TextBox
+    Friend WithEvents Roof_Thickness_TextBox_10 As TextBox
+    Friend WithEvents Roof_Name_TextBox_10 As TextBox
+    Friend WithEvents Roof_IsR_CheckBox_9 As CheckBox
+    Friend WithEvents Roof_Rvalue_TextBox_9 As TextBox
+    Friend WithEvents Roof_Lambda_TextBox_9 As TextBox
+    Friend WithEvents Roof_Thickness_TextBox_9 As TextBox
+    Friend WithEvents Roof_Name_TextBox_9 As TextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents Roof_Uvalue_Label As Label
+    Friend WithEvents Roof_SummaR_Label As Label
+    Friend WithEvents Roof_Uvalue_TextBox As TextBox
+    Friend WithEvents Roof_SummaR_TextBox As TextBox
+    Friend WithEvents Roof_IsR_CheckBox_8 As CheckBox
+    Friend WithEvents Roof_Rvalue_TextBox_8 As TextBox
+    Friend WithEvents Roof_Lambda_TextBox_8 As TextBox
+    Friend WithEvents Roof_Thickness_TextBox_8 As TextBox
+    Friend WithEvents Roof_Name_TextBox_8 As TextBox
+    Friend WithEvents Roof_IsR_CheckBox_7 As CheckBox
+    Friend WithEvents Roof_Rvalue_TextBox_7 As TextBox
+    Friend WithEvents Roof_Lambda_TextBox_7 As TextBox
+    Friend WithEvents Roof_Thickness_TextBox_7 As TextBox
+End Class
