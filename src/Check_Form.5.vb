@@ -87,7 +87,7 @@ Partial Public Class Check_Form
                 ' day count change per month. The ZS computed above is discarded. Months without a
                 ' phase index of 1 to 3 add nothing.
                 Dim Tot As Double = 0.0
-                For MONTH = 1 To 12
+                For MONTH As Integer = 1 To 12
                     NrOfDayThisMonth = NrOFDayPerMonth(MONTH)
                     FI = ALT(1).SCHEDULE.MV(MONTH).FasIndex
                     If FI > 0 And FI < 4 Then

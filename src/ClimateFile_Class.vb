@@ -1,4 +1,6 @@
 Public Class ClimateFile_Class
+    Private Const DataSeperator As String = "¤"
+    Private Const HeadSeperator As String = "|"
     ''' <summary>
     ''' CopyOf uses Use_Hour and Use_Day to decide whether hour and day objects are copied. Use_Day
     ''' also makes the loaders clear DayData.

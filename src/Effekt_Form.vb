@@ -8,7 +8,7 @@ Public Class Effekt_Form
 
     Private Sub Effekt_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The designer's six series are filled by Drawx when the form loads.
-        Call TELRONIA_Start_Form.Drawx(Chart1)
+        Call EKUB_Start_Form.Drawx(Chart1)
     End Sub
 
     Private Sub DraLoad()

@@ -243,7 +243,7 @@ Public Class FuktNivåer_Form
             ' Fuktkvot(i). The Uttorkning column is Integer, so the chart shows whole percent
             ' only.
             dt.Rows.Add(Test, RH)
-            Debug.Print(Test & " " & RH)
+            Diagnostics.Debug.Print(Test & " " & RH)
         Next
         Chart1.DataSource = dt
         Chart1.Series(0).XValueMember = "Name"

@@ -92,7 +92,7 @@ Public Class FuktBeräkningar_Form
 
 
         Density = CLIMATE.Get_AirDensity(Temp)
-        X = CLIMATE.Get_X_TalravioFukt(Temp, RH)
+        X = CLIMATE.Get_X_LarsFukt(Temp, RH)
         Ånghalt = X * Density
 
 

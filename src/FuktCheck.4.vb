@@ -926,6 +926,9 @@ Partial Public Class FuktCheck
         xlWorkBook = xlApp.Workbooks.Add
         xlWorkSheet1 = xlWorkBook.Sheets("sheet1")
 
+        ' Only the table chosen in the combo box is written, starting at row 1.
+        Rapport_2.ExcelFeed(CStr(Parameter_ComboBox.SelectedItem), 1, xlWorkSheet1)
+
         folderPath = MyDocumentArea & "\EKUB_Resultat_Tabell"
         Dim i As Integer
         Dim docName As String = folderPath & ".xls"

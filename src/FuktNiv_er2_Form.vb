@@ -164,7 +164,7 @@ Public Class FuktNivåer2_Form
 
         ' The block is built from the current text boxes and the accepted drying values,
         ' independent of ALT(1).
-        Dim temp As New FuktNiva_Class(Nothing, "SingleDoc")
+        Dim temp As New FuktNiva_Class(ALT(1), "SingleDoc")
 
         temp.FuktGenerering_Yttervägg(1) = DVal(TextBox_YV_Fas_1.Text)
         temp.FuktGenerering_Yttervägg(2) = DVal(TextBox_YV_Fas_2.Text)
@@ -205,6 +205,50 @@ Public Class FuktNivåer2_Form
     End Sub
 
     Private Sub Button_Load_Click(sender As Object, e As EventArgs) Handles Button_Load.Click
+        Dim TempFuktNiva = New FuktNiva_Class(ALT(1), "SingleDoc")
+
+        LoadMyBlock(TempFuktNiva)
+
+        ' Loaded values only fill the dialog; they reach the project only when Ok is pressed.
+        TextBox_YV_Fas_1.Text = TempFuktNiva.FuktGenerering_Yttervägg(1)
+        TextBox_YV_Fas_2.Text = TempFuktNiva.FuktGenerering_Yttervägg(2)
+        TextBox_YV_Fas_3.Text = TempFuktNiva.FuktGenerering_Yttervägg(3)
+
+        TextBox_Tak_Fas_1.Text = TempFuktNiva.FuktGenerering_Tak(1)
+        TextBox_Tak_Fas_2.Text = TempFuktNiva.FuktGenerering_Tak(2)
+        TextBox_Tak_Fas_3.Text = TempFuktNiva.FuktGenerering_Tak(3)
+
+        TextBox_Bjkl_under_Fas_1.Text = TempFuktNiva.FuktGenerering_Bjkl_undersida(1)
+        TextBox_Bjkl_under_Fas_2.Text = TempFuktNiva.FuktGenerering_Bjkl_undersida(2)
+        TextBox_Bjkl_under_Fas_3.Text = TempFuktNiva.FuktGenerering_Bjkl_undersida(3)
+
+        TextBox_Bjkl_ovan_Fas_1.Text = TempFuktNiva.FuktGenerering_Bjkl_ovansida(1)
+        TextBox_Bjkl_ovan_Fas_2.Text = TempFuktNiva.FuktGenerering_Bjkl_ovansida(2)
+        TextBox_Bjkl_ovan_Fas_3.Text = TempFuktNiva.FuktGenerering_Bjkl_ovansida(3)
+
+        TextBox_Grund_Fas_1.Text = TempFuktNiva.FuktGenerering_Grund(1)
+        TextBox_Grund_Fas_2.Text = TempFuktNiva.FuktGenerering_Grund(2)
+        TextBox_Grund_Fas_3.Text = TempFuktNiva.FuktGenerering_Grund(3)
+
+        TextBox_IV_Fas_1.Text = TempFuktNiva.FuktGenerering_Innervägg(1)
+        TextBox_IV_Fas_2.Text = TempFuktNiva.FuktGenerering_Innervägg(2)
+        TextBox_IV_Fas_3.Text = TempFuktNiva.FuktGenerering_Innervägg(3)
+
+        Chock_F1_TextBox.Text = TempFuktNiva.Chock(1)
+        Chock_F2_TextBox.Text = TempFuktNiva.Chock(2)
+        Chock_F3_TextBox.Text = TempFuktNiva.Chock(3)
+
+        Avfuktare_F1_TextBox.Text = TempFuktNiva.Avfuktare(1)
+        Avfuktare_F2_TextBox.Text = TempFuktNiva.Avfuktare(2)
+        Avfuktare_F3_TextBox.Text = TempFuktNiva.Avfuktare(3)
+
+        FuktTal = TempFuktNiva.TorkFörlopp
+        FuktSlutvärde = TempFuktNiva.TorkSlutvärde
+        ' TextBox_FuktTal is not set here; Button_Torkförlopp_Click refreshes it from FuktTal when
+        ' the panel is opened.
+        TextBox_Slutvärde.Text = FuktSlutvärde
+
+        My.Application.DoEvents()
     End Sub
 
 

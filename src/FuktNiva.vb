@@ -363,7 +363,7 @@ Public Class RF_Fas_Year_Class
         For By = 1 To 3
             ' Every year reuses the same twelve indoor temperatures and climate months. Only the
             ' index k changes.
-            For Year = 1 To Mother.Mother.Building.SCHEDULE.NrOfYear
+            For Year As Integer = 1 To Mother.Mother.Building.SCHEDULE.NrOfYear
                 For iMonth = 1 To 12
 
                     ' Months are numbered continuously across years. For example, March of year 2
@@ -401,8 +401,8 @@ Public Class RF_Fas_Year_Class
 
     Public Sub Zero()
         Dim k As Integer
-        For Year = 1 To Mother.Mother.Building.SCHEDULE.NrOfYear
-            For Month = 1 To 12
+        For Year As Integer = 1 To Mother.Mother.Building.SCHEDULE.NrOfYear
+            For Month As Integer = 1 To 12
                 k = Month + (Year - 1) * 12
                 RF_krit(k) = 0.0
                 ' Row 0 is cleared as well. Only slots within NrOfYear * 12 are cleared, and later

@@ -354,3 +354,9 @@ Public Class Geometri_Våningsplan_Class
 
 
 End Class
+
+''' <summary>Phase indexes that carry no airflow (see Geometri_Class.CalcFlow): 0 before and 4 after the build.</summary>
+Public Enum FanFasade
+    None = 0
+    Frånluft = 4
+End Enum

@@ -326,9 +326,9 @@ Public Class Geometri_Class
                     End If
                     AntalVåningar = Newantal
                 Case "Sammahöjd"
-                    Sammahöjd = Val(A1)
+                    Sammahöjd = CBool(A1)
                 Case "SammaLeakagePerFace"
-                    SammaLeakagePerFace = Val(A1)
+                    SammaLeakagePerFace = CBool(A1)
                 Case "Våningshöjd"
                     LoadArray(Text)
                 Case "Bm"

@@ -75,6 +75,7 @@ Partial Class Info_Form2
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Bild1_Länkadress_TextBox = New System.Windows.Forms.TextBox()
         Me.Bild2_Länkadress_TextBox = New System.Windows.Forms.TextBox()
+        Me.Button1 = New System.Windows.Forms.Button()
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SiteFiles_Panel.SuspendLayout()
@@ -504,6 +505,7 @@ Partial Class Info_Form2
         '
         'Base_Panel
         '
+        Me.Base_Panel.Controls.Add(Me.Button1)
         Me.Base_Panel.Controls.Add(Me.Label4)
         Me.Base_Panel.Controls.Add(Me.Bild1_Länkadress_TextBox)
         Me.Base_Panel.Controls.Add(Me.Bild2_Länkadress_TextBox)
@@ -566,6 +568,15 @@ Partial Class Info_Form2
         Me.Bild2_Länkadress_TextBox.Name = "Bild2_Länkadress_TextBox"
         Me.Bild2_Länkadress_TextBox.Size = New System.Drawing.Size(296, 36)
         Me.Bild2_Länkadress_TextBox.TabIndex = 39
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(303, 148)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(94, 22)
+        Me.Button1.TabIndex = 42
+        Me.Button1.Text = "Välj ort"
+        Me.Button1.UseVisualStyleBackColor = True
         '
         'Info_Form2
         '
@@ -651,4 +662,5 @@ Partial Class Info_Form2
     Friend WithEvents Bild1_Länkadress_TextBox As TextBox
     Friend WithEvents Bild2_Länkadress_TextBox As TextBox
     Friend WithEvents Label4 As Label
+    Friend WithEvents Button1 As Button
 End Class

@@ -436,7 +436,7 @@ Public Class Info_Form2
         Site_ListBox.Visible = False
         Try
 
-            FileEntries = Directory.GetFiles(MyFilePath, "*.CSV")
+            FileEntries = Directory.GetFiles(MyFilePath, "*.csv")
             i = 0 ' nollställ listan
 
             Site_ListBox.Items.Clear()
@@ -447,7 +447,7 @@ Public Class Info_Form2
                 ' 10000 entries. An exception here lands in the Catch below.
                 HoleName(i) = FileEntry
                 myfilePath2 = FileEntry
-                temp = myfilePath2.Split("\"c)
+                temp = myfilePath2.Split("\"c, "/"c)
                 MyFileName = temp(temp.Length - 1)
                 ' The site name is the file name up to the first underscore. Example:
                 ' "Stad_typ.CSV" gives "Stad". A name without an underscore is shown whole,
@@ -467,7 +467,7 @@ Public Class Info_Form2
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Starts with no site selected and OK disabled until one is picked. Disabling Base_Panel
         ' keeps the user inside the site panel.
         SelectedSite = -1

@@ -203,7 +203,7 @@ Partial Public Class MashinePark_Form
     Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Button_Save.Click
         ' The park is built from the boxes, not from MyMPA, so monthly values are not part of what
         ' this collects.
-        Dim Z As New Mashine_Park_Class
+        Dim Z As New Mashine_Park_Class(Nothing)
         ' The combo index is zero-based, so index 0 means one machine. With no selection (-1) the
         ' count is 0 and nothing is copied. The count must not exceed 8, the machine columns
         ' GetTextBox knows, or .Text is read on Nothing.
@@ -233,7 +233,7 @@ Partial Public Class MashinePark_Form
 
 
     Private Sub Button_Load_Click(sender As Object, e As EventArgs) Handles Button_Load.Click
-        Dim Z As New Mashine_Park_Class
+        Dim Z As New Mashine_Park_Class(Nothing)
         LoadMyBlock(Z)
         DrawAll(Z)
         ' DoEvents lets pending paint messages run so the loaded values show before the handler

@@ -97,9 +97,9 @@ Partial Module ModuleMain
     Dim mySolidBrush1 As Brush = New SolidBrush(Color.FromArgb(240, 240, 255))
     Dim mySolidBrush2 As Brush = New SolidBrush(Color.FromArgb(240, 255, 240))
     Dim mySolidBrush3 As Brush = New SolidBrush(Color.FromArgb(255, 240, 240))
-    ColorUpperRect.X = graph.get_Xvalue(0)
-    ColorUpperRect.Y = graph.get_Yvalue_Upper(0)
-    ColorUpperRect.Height = graph.get_YHeight(1000)
+    ColorUpperRect.X = graph.Xvalue(0)
+    ColorUpperRect.Y = graph.Yvalue_Upper(0)
+    ColorUpperRect.Height = graph.YHeight(1000)
     ColorUpperRect.Width = graph(1200)
     Dim Xpos As Integer
     ' NrOfMonth must not be zero. CInt rounds, so 24 months give 50 units per month and 7 months
@@ -111,8 +111,8 @@ Partial Module ModuleMain
     ' The Y axis runs from 0 to 1000 in tenths of a percent. A limit of 75 % becomes 750.
     Dim CriticalMoistureLimit As Single = ALT(1).FUKT.KritiskRH * 10
     G.FillRectangle(mySolidBrush3, ColorUpperRect)
-    ColorUpperRect.Y = graph.get_Yvalue_Upper(1000 - CriticalMoistureLimit)
-    ColorUpperRect.Height = graph.get_YHeight(CriticalMoistureLimit)
+    ColorUpperRect.Y = graph.Yvalue_Upper(1000 - CriticalMoistureLimit)
+    ColorUpperRect.Height = graph.YHeight(CriticalMoistureLimit)
     G.FillRectangle(mySolidBrush2, ColorUpperRect)
     Dim FirstValue As Single
     Dim FuktValue As Double
@@ -134,26 +134,26 @@ Partial Module ModuleMain
               FuktValue = ALT(1).FUKT.FuktTillskott(1, A)
               ' A value of 2.0 becomes 100 chart units, one gridline step.
               FirstValue = FuktValue * 50 'dizinin A sütunundaki değer 50 ile çarpılıyor
-              RColor.Y = graph.get_Yvalue(0) - graph.get_YHeight(FirstValue)
-              RColor.Height = graph.get_YHeight(FirstValue)
-              RColor.X = graph.get_Xvalue(xStart)
+              RColor.Y = graph.Yvalue(0) - graph.YHeight(FirstValue)
+              RColor.Height = graph.YHeight(FirstValue)
+              RColor.X = graph.Xvalue(xStart)
               ' The 2 is added after graph() converts the width, so neighbouring months overlap by
               ' 2 units.
               RColor.Width = graph(yTemp - xStart) + 2
             Case 2
               FuktValue = ALT(1).FUKT.FuktTillskott(2, A)
               FirstValue = FuktValue * 50
-              RColor.Y = graph.get_Yvalue(0) - graph.get_YHeight(FirstValue)
-              RColor.Height = graph.get_YHeight(FirstValue)
-              RColor.X = graph.get_Xvalue(xStart)
+              RColor.Y = graph.Yvalue(0) - graph.YHeight(FirstValue)
+              RColor.Height = graph.YHeight(FirstValue)
+              RColor.X = graph.Xvalue(xStart)
               RColor.Width = graph(yTemp - xStart) + 2
 
             Case 3
               FuktValue = ALT(1).FUKT.FuktTillskott(3, A)
               FirstValue = FuktValue * 50
-              RColor.Y = graph.get_Yvalue(0) - graph.get_YHeight(FirstValue)
-              RColor.Height = graph.get_YHeight(FirstValue)
-              RColor.X = graph.get_Xvalue(xStart)
+              RColor.Y = graph.Yvalue(0) - graph.YHeight(FirstValue)
+              RColor.Height = graph.YHeight(FirstValue)
+              RColor.X = graph.Xvalue(xStart)
               RColor.Width = graph(yTemp - xStart) + 2
             Case 4
 
@@ -358,31 +358,31 @@ Partial Module ModuleMain
     G.DrawString(str_Humans, SysFont, Brushes.Black, Utanfukt_TempPos_2)
     G.DrawString(str_Led, SysFont, Brushes.Gray, Climat_TempPos_2)
 
-    RColor.Y = graph.get_Yvalue(850) - graph.get_YHeight(0)
-    RColor.Height = graph.get_YHeight(120)
-    RColor.X = graph.get_Xvalue(40)
+    RColor.Y = graph.Yvalue(850) - graph.YHeight(0)
+    RColor.Height = graph.YHeight(120)
+    RColor.X = graph.Xvalue(40)
     RColor.Width = graph(250)
     ' With ShowAll the legend gets three phase swatches, and the line entries start lower at 670
     ' to leave room for them.
     If EKUB_Start_Form.ShowAll Then
 
-      RColor.Y = graph.get_Yvalue(800) - graph.get_YHeight(40)
-      RColor.Height = graph.get_YHeight(40)
-      RColor.X = graph.get_Xvalue(50)
+      RColor.Y = graph.Yvalue(800) - graph.YHeight(40)
+      RColor.Height = graph.YHeight(40)
+      RColor.X = graph.Xvalue(50)
       RColor.Width = graph(30)
       G.FillRectangle(Brushes.LightPink, RColor)
       myPos1 = graph.SetPoint(100, 830)
       G.DrawString("Fukt generering fas 1", SysFont, Brushes.Black, myPos1)
-      RColor.Y = graph.get_Yvalue(750) - graph.get_YHeight(40)
-      RColor.Height = graph.get_YHeight(40)
-      RColor.X = graph.get_Xvalue(50)
+      RColor.Y = graph.Yvalue(750) - graph.YHeight(40)
+      RColor.Height = graph.YHeight(40)
+      RColor.X = graph.Xvalue(50)
       RColor.Width = graph(30)
       G.FillRectangle(Brushes.LightGreen, RColor)
       myPos1 = graph.SetPoint(100, 780)
       G.DrawString("Fukt generering fas 2", SysFont, Brushes.Black, myPos1)
-      RColor.Y = graph.get_Yvalue(700) - graph.get_YHeight(40)
-      RColor.Height = graph.get_YHeight(40)
-      RColor.X = graph.get_Xvalue(50)
+      RColor.Y = graph.Yvalue(700) - graph.YHeight(40)
+      RColor.Height = graph.YHeight(40)
+      RColor.X = graph.Xvalue(50)
       RColor.Width = graph(30)
       G.FillRectangle(Brushes.LightBlue, RColor)
       myPos1 = graph.SetPoint(100, 730)

@@ -140,7 +140,7 @@ Partial Module ModuleMain
     ''' Draws one piece from p1 to p2, with X positions picked from X1 to X3 by First and Last. A
     ''' code outside 1 to 3 gets a light gray line and a gray label.
     ''' </summary>
-    Public Sub x(ByVal G As Graphics, ByVal InFas As Integer, ByVal UtFas As Integer, ByVal First As Boolean, ByVal Last As Boolean, ByVal X1 As Single, ByVal X2 As Single, ByVal X3 As Single, ByVal Y1 As Single, ByVal Y2 As Single, ByVal Y3 As Single)
+    Public Sub DrawSegmentPiece(ByVal G As Graphics, ByVal InFas As Integer, ByVal UtFas As Integer, ByVal First As Boolean, ByVal Last As Boolean, ByVal X1 As Single, ByVal X2 As Single, ByVal X3 As Single, ByVal Y1 As Single, ByVal Y2 As Single, ByVal Y3 As Single)
 
         'Ritar Linjen mellan tre punkter
 

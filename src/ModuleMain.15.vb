@@ -319,7 +319,7 @@ Partial Module ModuleMain
 
 
     Public Function Read_txt_txt() As String
-        Dim strurl As String = "https://www.norvevio.example/ao/txt.txt"
+        Dim strurl As String = My.Settings.VersionTextUrl
 
         Dim strfile As String = ""
         Dim line1 As String = ""

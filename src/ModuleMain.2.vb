@@ -14,7 +14,7 @@ Partial Module ModuleMain
             Dim OpenFileDialog1 As New OpenFileDialog
             ' Matching is on the namespace-qualified type name as text, so renaming a class or its
             ' namespace sends it to Case Else.
-            Select Case Block.GetType.ToString
+            Select Case "E-KUB." & Block.GetType.Name
                 Case "E-KUB.FuktNiva_Class"
                     OpenFileDialog1.Filter = "SPF filer (*.spf)|*.spf|All files (*.*)|*.*"
                 Case "E-KUB.Mashine_Park_Class"
@@ -105,7 +105,7 @@ Partial Module ModuleMain
         Dim FilInnehall As String = ""
 
         Dim SFDKUB As New SaveFileDialog
-        Select Case Block.GetType.ToString
+        Select Case "E-KUB." & Block.GetType.Name
             Case "E-KUB.FuktNiva_Class"
                 FilInnehall = "<FileContent>E-KUB.FuktNiva_Class</>" & Block.GetSavestring("")
                 SFDKUB.Filter = "SPF files (*.spf)|*.spf|All files (*.*)|*.*"

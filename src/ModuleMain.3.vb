@@ -170,7 +170,7 @@ Partial Module ModuleMain
                 ' Runs after the read loop, so every CLIMATE record has already gone through
                 ' SetData.
                 If CLIMATE.UseOwnValues = False Then CLIMATE.LoadClimateFiles(CLIMATE.Klimatfil, "")
-                Dim wstr As String() = CLIMATE.Site
+                Dim wstr As String = CLIMATE.Site
                 ALT(1).CalcAll()
                 EKUB_Start_Form.ShowFileMemory("File")
             Catch ex As Exception
@@ -180,7 +180,7 @@ Partial Module ModuleMain
             If ALT(1).FileName = "" Then MsgBox("File are not selected!") Else MsgBox("File " & ALT(1).FileName & " do not exist!")
         End If
         ' Runs whether or not the file existed, so status and chart are always redrawn.
-        Dim wstr0 As String() = CLIMATE.Site
+        Dim wstr0 As String = CLIMATE.Site
         DrawActStatus()
         Draw_Energyuse(EKUB_Start_Form.Chart1, 1)
     End Sub

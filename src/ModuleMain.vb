@@ -125,7 +125,7 @@ Partial Module ModuleMain
             Application.DoEvents()
         End If
         If Förluster_Form.IsHandleCreated Then
-            DrawFörlusterUppdelat(Förluster_Form.Chart2, Förluster_Form.Chart2, Förluster_Form.RadioButton1.Checked)
+            DrawFörlusterUppdelat(Förluster_Form.Chart1, Förluster_Form.Chart2, Förluster_Form.RadioButton1.Checked)
             Application.DoEvents()
         End If
         If RF_NIVÅ_Form.IsHandleCreated Then

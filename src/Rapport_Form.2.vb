@@ -176,7 +176,7 @@ Partial Public Class Rapport_Form
         RectangleShape9.FillColor = Color.Red()
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Innervägg"
-        sheet.Cells(RowNo, 2) = ALT(1).GEOMETRI.Bredd
+        sheet.Cells(RowNo, 2) = ALT(1).GEOMETRI.Innervägg
         sheet.Cells(RowNo, 3) = "m"
         ' One row is written per floor. If AntalVåningar is below 1, no floor rows are written.
         For n As Integer = 1 To ALT(1).GEOMETRI.AntalVåningar
@@ -495,6 +495,220 @@ Partial Public Class Rapport_Form
         MsgBox("Filen " + stegsavanlig_filnamn_fullfj + " är sparad!")
 
         Me.Close()
+    End Sub
+
+
+    ''' <summary>
+    ''' PDF and Word both come here. SkapaWordRapport builds and saves the report; then, as
+    ''' Excel_Click ends, the user is told where the file went and the form closes.
+    ''' </summary>
+    Private Sub Word_Click()
+
+        Dim Filnamn As String = SkapaWordRapport()
+        ' MsgBox is modal, so the form only closes after the user has dismissed this message.
+        MsgBox("Filen " + Filnamn + " är sparad!")
+
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the report through Word: the same sections and values as Excel_Click, one paragraph
+    ''' per Excel row with the cells separated by tabs, the pictures of the project where Excel_Click
+    ''' names them, and last the result charts. Saved as PDF when PDF_RadioButton is checked,
+    ''' otherwise as a Word document, under a free name in MyDocumentArea. Returns the file's path.
+    ''' </summary>
+    Friend Function SkapaWordRapport() As String
+
+        ' Hiding the buttons and radio buttons means the user cannot start a second export while
+        ' this one is running.
+        RectangleShape000.FillColor = Color.Red()
+        ActivityPanel.Visible = True
+        Button1.Visible = False
+        PDF_RadioButton.Visible = False
+        DOC_RadioButton.Visible = False
+        Excel_RadioButton.Visible = False
+
+        Dim F1 As String = My_E_KUB_TempArea + "\F1.PNG"
+        Dim F0 As String = My_E_KUB_TempArea + "\F0.PNG"
+        Dim F3 As String = My_E_KUB_TempArea + "\F3.PNG"
+
+        RectangleShape00.FillColor = Color.Red()
+        ' Late binding as in PrintWordDocument: no Word interop reference is needed.
+        Dim objWordApp As Object = CreateObject("Word.Application")
+
+        RectangleShape0.FillColor = Color.Red()
+        Dim objWordDocument As Object = objWordApp.Documents.Add()
+
+        RectangleShape1.FillColor = Color.Red()
+        ' Everything is typed at the insertion point, so the report reads in the order written.
+        Dim Sel As Object = objWordApp.Selection
+
+        RectangleShape2.FillColor = Color.Red()
+        Dim RowText As String
+        Dim newColor As Color
+
+        RectangleShape3.FillColor = Color.Red()
+        RectangleShape4.FillColor = Color.Red()
+        WordRad(Sel, "Optimering av byggtorkning")
+        WordRad(Sel, "Indata till programmet")
+        WordRad(Sel, "E-KUB framtaget av SOLNETEC.")
+
+        'Huvuddata
+        RectangleShape5.FillColor = Color.Red()
+        WordRad(Sel, "Fastighet", ALT(1).Fastighetsbeteckning)
+        WordRad(Sel, "Fastighetsägare", ALT(1).Fastighetsägare)
+        WordRad(Sel, "Konsulter", ALT(1).Konsulter)
+
+        'Projektbeskrivning
+        WordRad(Sel, "1: Projektbeskrivning")
+        WordRad(Sel, "Ort:", ALT(1).Ort, "Klimatfil", ALT(1).Klimatfil)
+        WordRad(Sel, "Planerade verksamhet", ALT(1).PlaneradeVerksamhet)
+
+        'Bilder
+        RectangleShape6.FillColor = Color.Red()
+        ' The picture itself takes the place of the path Excel_Click writes: Bild 1 when there is
+        ' at least one picture, Bild 2 when there are at least two, otherwise "Ingen bild".
+        Sel.TypeText("Bild 1" + vbTab)
+        If ALT(1).AntalBilder > 0 Then Sel.InlineShapes.AddPicture(ALT(1).Bild_1) Else Sel.TypeText("Ingen bild")
+        Sel.TypeParagraph()
+        Sel.TypeText("Bild 2" + vbTab)
+        If ALT(1).AntalBilder > 1 Then Sel.InlineShapes.AddPicture(ALT(1).Bild_2) Else Sel.TypeText("Ingen bild")
+        Sel.TypeParagraph()
+
+        'Allmän beskrivning
+        RectangleShape7.FillColor = Color.Red()
+        WordRad(Sel, "Längd", ALT(1).GEOMETRI.Längd, "m")
+        WordRad(Sel, "Bredd", ALT(1).GEOMETRI.Bredd, "m")
+        WordRad(Sel, "Höjd", ALT(1).GEOMETRI.Våning(ALT(1).GEOMETRI.AntalVåningar).TotalHöjdTillTak, "m")
+
+        RectangleShape8.FillColor = Color.Red()
+        WordRad(Sel, "Antal våningar", ALT(1).GEOMETRI.AntalVåningar, "st")
+        WordRad(Sel, "Taklutning", ALT(1).GEOMETRI.Taklutning, "grader")
+        WordRad(Sel, "Fönsterarea", ALT(1).GEOMETRI.FönsterArea, "%")
+        RectangleShape9.FillColor = Color.Red()
+        WordRad(Sel, "Innervägg", ALT(1).GEOMETRI.Innervägg, "m")
+        For n As Integer = 1 To ALT(1).GEOMETRI.AntalVåningar
+            WordRad(Sel, "Våning " + n.ToString + " höjd", ALT(1).GEOMETRI.Våning(n).HöjdTillTak, "m")
+        Next
+
+        RectangleShape10.FillColor = Color.Red()
+        For n As Integer = 1 To 3
+            WordRad(Sel, "Fas " + n.ToString + " är tiden : Från och med ", ALT(1).SCHEDULE.Face(n).GetText_Start, " - till och med ", ALT(1).SCHEDULE.Face(n).GetText_Stopp)
+        Next
+
+        'Uvärde beskrivning
+        RectangleShape11.FillColor = Color.Red()
+        WordRad(Sel, "Uvärden för tak", "Vid fas 1", ALT(1).UVAL.Face(1).Roof.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Roof.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Roof.GetValueString, "kWh/m²")
+        WordRad(Sel, "Uvärden för fasader", "Vid fas 1", ALT(1).UVAL.Face(1).Wall.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Wall.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Wall.GetValueString, "kWh/m²")
+        WordRad(Sel, "Uvärden för golv", "Vid fas 1", ALT(1).UVAL.Face(1).Floor.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Floor.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Floor.GetValueString, "kWh/m²")
+        WordRad(Sel, "Uvärden för fönster", "Vid fas 1", ALT(1).UVAL.Face(1).Window.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Window.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Window.GetValueString, "kWh/m²")
+
+        'Byggnadens läckage
+        RectangleShape12.FillColor = Color.Red()
+        newColor = Color.Black()
+        WordRad(Sel, "Byggnadens läckage")
+        WordRad(Sel, "Fasader")
+        WordRad(Sel, "Sektionsstorlek", "Bredd", ALT(1).GEOMETRI.Leakage_Wall(1).AB, "Höjd", ALT(1).GEOMETRI.Leakage_Wall(1).AL, "m")
+        WordRad(Sel, "", "Fas 1", "Fas 2", "Fas 3")
+        WordRad(Sel, "Spaltbredd", ALT(1).GEOMETRI.Leakage_Wall(1).SBredd, ALT(1).GEOMETRI.Leakage_Wall(2).SBredd, ALT(1).GEOMETRI.Leakage_Wall(3).SBredd, "m")
+        WordRad(Sel, "Spaltdjup", ALT(1).GEOMETRI.Leakage_Wall(1).SDjup, ALT(1).GEOMETRI.Leakage_Wall(2).SDjup, ALT(1).GEOMETRI.Leakage_Wall(3).SDjup, "m")
+        RectangleShape13.FillColor = Color.Red()
+        ' One paragraph per line of the returned text, as Excel_Click gives each line a row.
+        RowText = ALT(1).VENTILATION.HandleWallData(ALT(1).GEOMETRI.Leakage_Wall(1).AB, ALT(1).GEOMETRI.Leakage_Wall(1).AL, ALT(1).GEOMETRI.Leakage_Wall(1).SBredd, newColor, PictureBox_Leak_1, PictureBox_Leak_2, False)
+        For Each Rad As String In Split(RowText, vbCrLf)
+            WordRad(Sel, Rad)
+        Next
+
+        WordRad(Sel, "Fönster")
+        WordRad(Sel, "Sektionsstorlek", "Bredd", ALT(1).GEOMETRI.Leakage_Window(1).AB, "Höjd", ALT(1).GEOMETRI.Leakage_Window(1).AL, "m")
+        WordRad(Sel, "", "Fas 1", "Fas 2", "Fas 3")
+        WordRad(Sel, "Spaltbredd", ALT(1).GEOMETRI.Leakage_Window(1).SBredd, ALT(1).GEOMETRI.Leakage_Window(2).SBredd, ALT(1).GEOMETRI.Leakage_Window(3).SBredd, "m")
+        WordRad(Sel, "Spaltdjup", ALT(1).GEOMETRI.Leakage_Window(1).SDjup, ALT(1).GEOMETRI.Leakage_Window(2).SDjup, ALT(1).GEOMETRI.Leakage_Window(3).SDjup, "m")
+        RectangleShape14.FillColor = Color.Red()
+        RowText = ALT(1).VENTILATION.HandleWindowData(ALT(1).GEOMETRI.Leakage_Window(1).AB, ALT(1).GEOMETRI.Leakage_Window(1).AL, ALT(1).GEOMETRI.Leakage_Window(1).SBredd, newColor, False)
+        For Each Rad As String In Split(RowText, vbCrLf)
+            WordRad(Sel, Rad)
+        Next
+
+        WordRad(Sel, "Tak")
+        WordRad(Sel, "Sektionsstorlek", "Bredd", ALT(1).GEOMETRI.Leakage_Roof(1).AB, "Höjd", ALT(1).GEOMETRI.Leakage_Roof(1).AL, "m")
+        WordRad(Sel, "", "Fas 1", "Fas 2", "Fas 3")
+        WordRad(Sel, "Spaltbredd", ALT(1).GEOMETRI.Leakage_Roof(1).SBredd, ALT(1).GEOMETRI.Leakage_Roof(2).SBredd, ALT(1).GEOMETRI.Leakage_Roof(3).SBredd, "m")
+        WordRad(Sel, "Spaltdjup", ALT(1).GEOMETRI.Leakage_Roof(1).SDjup, ALT(1).GEOMETRI.Leakage_Roof(2).SDjup, ALT(1).GEOMETRI.Leakage_Roof(3).SDjup, "m")
+        RectangleShape15.FillColor = Color.Red()
+        RowText = ALT(1).VENTILATION.HandleRoofData(ALT(1).GEOMETRI.Leakage_Roof(1).AB, ALT(1).GEOMETRI.Leakage_Roof(1).AL, ALT(1).GEOMETRI.Leakage_Roof(1).SBredd, newColor, PictureBox_Leak_1, False)
+        For Each Rad As String In Split(RowText, vbCrLf)
+            WordRad(Sel, Rad)
+        Next
+
+        'Fuktgenerering
+        RectangleShape16.FillColor = Color.Red()
+        WordRad(Sel, "Fuktgenerering")
+        WordRad(Sel, "", "Fas 1", "Fas 2", "Fas 3")
+        WordRad(Sel, "Fasader", ALT(1).FUKT.FuktGenerering_Yttervägg(1), ALT(1).FUKT.FuktGenerering_Yttervägg(2), ALT(1).FUKT.FuktGenerering_Yttervägg(3), "g/m²,h")
+        WordRad(Sel, "Tak", ALT(1).FUKT.FuktGenerering_Tak(1), ALT(1).FUKT.FuktGenerering_Tak(2), ALT(1).FUKT.FuktGenerering_Tak(3), "g/m²,h")
+        WordRad(Sel, "Bjkl undersida", ALT(1).FUKT.FuktGenerering_Bjkl_undersida(1), ALT(1).FUKT.FuktGenerering_Bjkl_undersida(2), ALT(1).FUKT.FuktGenerering_Bjkl_undersida(3), "g/m²,h")
+        WordRad(Sel, "Bjkl ovansida", ALT(1).FUKT.FuktGenerering_Bjkl_ovansida(1), ALT(1).FUKT.FuktGenerering_Bjkl_ovansida(2), ALT(1).FUKT.FuktGenerering_Bjkl_ovansida(3), "g/m²,h")
+        WordRad(Sel, "Grund", ALT(1).FUKT.FuktGenerering_Grund(1), ALT(1).FUKT.FuktGenerering_Grund(2), ALT(1).FUKT.FuktGenerering_Grund(3), "g/m²,h")
+        WordRad(Sel, "Innervägg", ALT(1).FUKT.FuktGenerering_Innervägg(1), ALT(1).FUKT.FuktGenerering_Innervägg(2), ALT(1).FUKT.FuktGenerering_Innervägg(3), "g/m²,h")
+        WordRad(Sel, "Chockbelastning", ALT(1).FUKT.Chock(1), ALT(1).FUKT.Chock(2), ALT(1).FUKT.Chock(3), "g/m²,h")
+        WordRad(Sel, "Avfuktare", ALT(1).FUKT.Avfuktare(1), ALT(1).FUKT.Avfuktare(2), ALT(1).FUKT.Avfuktare(3), "g/dygn")
+        If ALT(1).FUKT.MoisterReducing_on = True Then
+            WordRad(Sel, "Det antas att fuktnivån minskar med", ALT(1).FUKT.MoisterReducing_value, "% per månad.")
+        Else
+            WordRad(Sel, "Det antas att fuktnivån är konstant under fasen.")
+        End If
+
+        'Resultat: the two charts of the main window and the RH chart, drawn in RF_PictureBox, are
+        'saved as pictures in the temp area and put in the report.
+        RectangleShape17.FillColor = Color.Red()
+        EKUB_Start_Form.Chart1.SaveImage(F1, DataVisualization.Charting.ChartImageFormat.Png)
+        EKUB_Start_Form.Chart2.SaveImage(F0, DataVisualization.Charting.ChartImageFormat.Png)
+        DrawHum(RF_PictureBox, Nothing)
+        RF_PictureBox.Image.Save(F3, Imaging.ImageFormat.Png)
+        RectangleShape18.FillColor = Color.Red()
+        WordRad(Sel, "Resultat")
+        For Each Bild As String In {F1, F0, F3}
+            Sel.InlineShapes.AddPicture(Bild)
+            Sel.TypeParagraph()
+        Next
+
+        'Spara filen i EKUB mapen men ge namn som matchar projektbeskrivning
+        RectangleShape19.FillColor = Color.Red()
+        Dim SomPDF As Boolean = PDF_RadioButton.Checked
+        Dim Ändelse As String = If(SomPDF, ".pdf", ".docx")
+        Dim stegsavanlig_filnamn = MyDocumentArea + "\" + ALT(1).Projektbeskrivning + "_EKUB_Rapport"
+        Dim stegsavanlig_filnamn_fullfj = stegsavanlig_filnamn + Ändelse
+
+        Dim O As Integer = 0
+        ' As in Excel_Click, _1, _2 and so on are added until the name is free.
+        Do Until System.IO.File.Exists(stegsavanlig_filnamn_fullfj) = False
+            O = O + 1
+            stegsavanlig_filnamn_fullfj = stegsavanlig_filnamn + "_" + O.ToString() + Ändelse
+        Loop
+
+        ' Word's file formats: 17 is wdFormatPDF, 16 wdFormatDocumentDefault (.docx).
+        objWordDocument.SaveAs(stegsavanlig_filnamn_fullfj, If(SomPDF, 17, 16))
+        ' Not saving on close: the file is already written, and Word would otherwise ask.
+        objWordDocument.Close(False)
+        objWordApp.Quit()
+
+        objWordDocument = Nothing
+        objWordApp = Nothing
+
+        RectangleShape20.FillColor = Color.Red()
+        RectangleShape21.FillColor = Color.Red()
+        RectangleShape22.FillColor = Color.Red()
+        RectangleShape23.FillColor = Color.Red()
+        Return stegsavanlig_filnamn_fullfj
+    End Function
+
+    ''' <summary>
+    ''' Types one paragraph: the cells of an Excel_Click row, separated by tabs.
+    ''' </summary>
+    Private Sub WordRad(ByVal Sel As Object, ByVal ParamArray Celler() As Object)
+        Sel.TypeText(String.Join(vbTab, Celler))
+        Sel.TypeParagraph()
     End Sub
 
 

@@ -1239,8 +1239,7 @@ Fst_Month:
         ' Add a new workbook
         Dim ExcelWorkbook As Microsoft.Office.Interop.Excel.Workbook
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
-        Dim ExcelGuid As Guid = New Guid("00024500-0000-0000-C000-000000000046") 'Excel App
-        objExcel = System.Activator.CreateInstance(System.Runtime.InteropServices.Marshal.GetTypeFromCLSID(ExcelGuid)) ' Create the Excel Application Interop.
+        objExcel = New Microsoft.Office.Interop.Excel.Application ' Create the Excel Application Interop.
         ExcelWorkbook = objExcel.Workbooks.Add
         ' Select the first worksheet in the workbook
         xlWorksheet = CType(ExcelWorkbook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
@@ -1350,8 +1349,7 @@ Fst_Month:
             ' Add a new workbook
             Dim ExcelWorkbook As Microsoft.Office.Interop.Excel.Workbook
             Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
-            Dim ExcelGuid As Guid = New Guid("00024500-0000-0000-C000-000000000046") 'Excel App
-            objExcel = System.Activator.CreateInstance(System.Runtime.InteropServices.Marshal.GetTypeFromCLSID(ExcelGuid)) ' Create the Excel Application Interop.
+            objExcel = New Microsoft.Office.Interop.Excel.Application ' Create the Excel Application Interop.
             Iindex = -94
             ExcelWorkbook = objExcel.Workbooks.Add
             Dim Antal As Integer

@@ -803,15 +803,15 @@ Public Class Schedule_Basic
     End Sub
 
     Private Sub Diagram_Från_Year_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Diagram_Från_Year_ComboBox.SelectedIndexChanged
-        If Ready And Not Diagram_Auto_CheckBox.Checked Then MySchedule.Diagram_From_Year = Diagram_Från_Month_ComboBox.SelectedIndex
+        If Ready And Not Diagram_Auto_CheckBox.Checked Then MySchedule.Diagram_From_Year = Diagram_Från_Year_ComboBox.SelectedIndex
     End Sub
 
     Private Sub Diagram_Till_Month_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Diagram_Till_Month_ComboBox.SelectedIndexChanged
-        If Ready And Not Diagram_Auto_CheckBox.Checked Then MySchedule.Diagram_To_Month = Diagram_Från_Month_ComboBox.SelectedIndex
+        If Ready And Not Diagram_Auto_CheckBox.Checked Then MySchedule.Diagram_To_Month = Diagram_Till_Month_ComboBox.SelectedIndex
     End Sub
 
     Private Sub Diagram_Till_Year_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Diagram_Till_Year_ComboBox.SelectedIndexChanged
-        If Ready And Not Diagram_Auto_CheckBox.Checked Then MySchedule.Diagram_To_Year = Diagram_Från_Month_ComboBox.SelectedIndex
+        If Ready And Not Diagram_Auto_CheckBox.Checked Then MySchedule.Diagram_To_Year = Diagram_Till_Year_ComboBox.SelectedIndex
     End Sub
 
     ''' <summary>

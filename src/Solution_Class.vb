@@ -1,5 +1,4 @@
 Public Class Solution_Class
-    Public T As New TestClass1()
     Public AltIndex As Integer
     Public GEOMETRI As New Geometri_Class(Me)
     Public HVAC As New HVAC_Class(Me)

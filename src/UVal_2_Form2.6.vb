@@ -38,7 +38,7 @@ Partial Public Class UVal_2_Form2
         Me.Close()
     End Sub
     ''' <summary>
-    ''' Commas are removed and Val reads the rest; the result is the length of the rounded whole
+    ''' Points and commas are removed and Val reads the rest; the result is the length of the whole
     ''' number. "0,35" gives "035", then 35, so 2. The leading zero is not counted, and a minus sign
     ''' is.
     ''' </summary>
@@ -49,7 +49,7 @@ Partial Public Class UVal_2_Form2
         Dim NrOfDig As Long
         que = Text.Replace(".", "") 'Tar bort decimalerna
         OKADU_Text = que
-        que = Text.Replace(",", "")
+        que = OKADU_Text.Replace(",", "")
         LKADU_Text = que
         NrOfDig = CLng(Val(LKADU_Text))
         que = CStr(NrOfDig)

@@ -43,6 +43,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.norvevio.example/ao/txt.txt")>  _
+        Public ReadOnly Property VersionTextUrl() As String
+            Get
+                Return CType(Me("VersionTextUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,20 @@
+Public Class FuktTests
+    ''' <summary>Indata › Fuktgenerering: a higher moisture generation on the outer walls, after OK, is in
+    ''' ALT(1).FUKT and raises the moisture added to the indoor air.</summary>
+    <Fact>
+    Sub HigherWallMoisture_RaisesTheMoistureAdded()
+        TestSupport.Start()
+        Dim Before As Double = ALT(1).FUKT.TotalFuktTillskott(1)
+        Try
+            Dim Form As New FuktNivåer2_Form
+            Form.Show()
+            Form.TextBox_YV_Fas_1.Text = "7.5"
+            Form.Ok_Button.PerformClick()
+            Assert.Equal(7.5, ALT(1).FUKT.FuktGenerering_Yttervägg(1))
+            Assert.True(ALT(1).FUKT.TotalFuktTillskott(1) > Before)
+        Finally
+            ALT(1).FUKT.ClearData()
+            ALT(1).CalcAll()
+        End Try
+    End Sub
+End Class

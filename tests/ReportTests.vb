@@ -1,0 +1,53 @@
+Public Class ReportTests
+    ''' <summary>Resultat › Skapa rapport as a .doc file: the report Word_Click saves holds the
+    ''' project's values in the rows Excel_Click writes, and the RH chart as a picture.</summary>
+    <Fact>
+    Sub WordReport_HoldsTheProjectsValues()
+        TestSupport.Start()
+        MyDocumentArea = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim Form As New Rapport_Form
+        Form.Show()
+        Form.DOC_RadioButton.Checked = True
+
+        ' Word_Click is this and then its message.
+        Dim Fil As String = Form.SkapaWordRapport()
+        Form.Close()
+
+        Assert.EndsWith("_EKUB_Rapport.docx", Fil)
+        Dim Rader As String() = File.ReadAllLines(Fil)
+        With ALT(1)
+            Assert.Contains("Längd" & vbTab & .GEOMETRI.Längd & vbTab & "m", Rader)
+            Assert.Contains("Innervägg" & vbTab & .GEOMETRI.Innervägg & vbTab & "m", Rader)
+            Assert.Contains("Antal våningar" & vbTab & .GEOMETRI.AntalVåningar & vbTab & "st", Rader)
+            Assert.Contains(String.Join(vbTab, "Uvärden för tak", "Vid fas 1", .UVAL.Face(1).Roof.GetValueString, "Vid fas 2", .UVAL.Face(2).Roof.GetValueString, "Vid fas 3", .UVAL.Face(3).Roof.GetValueString, "kWh/m²"), Rader)
+            Assert.Contains(String.Join(vbTab, "Fasader", .FUKT.FuktGenerering_Yttervägg(1), .FUKT.FuktGenerering_Yttervägg(2), .FUKT.FuktGenerering_Yttervägg(3), "g/m²,h"), Rader)
+        End With
+        Assert.Contains(My_E_KUB_TempArea & "\F3.PNG", Rader)
+        Assert.True(File.Exists(My_E_KUB_TempArea & "\F3.PNG"))
+    End Sub
+
+    ''' <summary>Resultat › Delresultat, "Skapa excel ark av detta val": the sheet holds the table the
+    ''' form shows for the chosen parameter.</summary>
+    <Fact>
+    Sub Delresultat_ExcelOfThisChoice_HoldsTheShownTable()
+        TestSupport.Start()
+        Dim Form As New FuktCheck
+        Form.Show()
+        Dim Fil As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".xlsx")
+
+        ' What the button does with the chosen table before it saves.
+        Dim Blad = New Microsoft.Office.Interop.Excel.Application().Workbooks.Add().Sheets("sheet1")
+        Rapport_2.ExcelFeed(CStr(Form.Parameter_ComboBox.SelectedItem), 1, Blad)
+        Blad.SaveAs(Fil)
+
+        Dim Rader As String() = File.ReadAllLines(Fil)
+        Assert.Equal(Form.Parameter_Label.Text, Rader(0))
+        Assert.True(Rapport_2.AntalIndex > 0)
+        For Rad As Integer = 1 To Rapport_2.AntalIndex
+            Dim Celler As String() = Rader(Rad + 1).Split(vbTab)
+            Assert.Equal(Form.GetLabel(Rad).Text, Celler(1))
+            Assert.Equal(CDbl(Form.GetTextBox(Rad, 1).Text), CDbl(Celler(2)), 0.5)
+        Next
+        Form.Close()
+    End Sub
+End Class
