@@ -41,6 +41,13 @@ Partial Public Class Rapport_Form
     Friend WithEvents FelText_Label As Label
     Friend WithEvents Excel_RadioButton As RadioButton
 
+    ''' <summary>
+    ''' The controls above stay Nothing until InitializeComponent has made them, as in FuktCheck.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Private Sub Rapport_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ActivityPanel.Top = 0

@@ -181,14 +181,14 @@ Public Class Ropport_2_Class
         ' recount finds at most one entry left and that entry has been added.
         Do Until (Akual < 1)
             Dim Pos As Integer = 0
-            For iii As Integer = 0 To Akual
+            For iii As Integer = 0 To Parameteritems_NrOf
                 If NotUsed(iii) = True Then
                     Largest = Parameteritems(iii)
                     Largest_Index = iii
                 End If
             Next
             If Akual > 1 Then
-                For iii As Integer = 0 To Akual
+                For iii As Integer = 0 To Parameteritems_NrOf
                     If TextCompair(Largest, Parameteritems(iii)) And (NotUsed(iii) = True) Then
                         Largest = Parameteritems(iii)
                         Largest_Index = iii
