@@ -58,6 +58,9 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
         End Sub
 
         Friend MustOverride Sub Paint(g As Graphics)
+
+        ' Follows the container when the form scales its controls to the font.
+        Friend MustOverride Sub Scale(factor As SizeF)
     End Class
 
     Public Class LineShape
@@ -108,6 +111,13 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             Using pen As New Pen(BorderColor, BorderWidth)
                 g.DrawLine(pen, X1, Y1, X2, Y2)
             End Using
+        End Sub
+
+        Friend Overrides Sub Scale(factor As SizeF)
+            _x1 = CInt(_x1 * factor.Width)
+            _x2 = CInt(_x2 * factor.Width)
+            _y1 = CInt(_y1 * factor.Height)
+            _y2 = CInt(_y2 * factor.Height)
         End Sub
     End Class
 
@@ -234,6 +244,10 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
                 g.DrawRectangle(pen, _bounds)
             End Using
         End Sub
+
+        Friend Overrides Sub Scale(factor As SizeF)
+            _bounds = New Rectangle(CInt(_bounds.X * factor.Width), CInt(_bounds.Y * factor.Height), CInt(_bounds.Width * factor.Width), CInt(_bounds.Height * factor.Height))
+        End Sub
     End Class
 
     Public Class ShapeCollection
@@ -265,6 +279,13 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
         Public Sub New()
             Shapes = New ShapeCollection(Me)
             DoubleBuffered = True
+        End Sub
+
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each s As Shape In Shapes
+                s.Scale(factor)
+            Next
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
