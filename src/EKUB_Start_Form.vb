@@ -506,8 +506,9 @@ Public Class EKUB_Start_Form
 
         Call DealFileMemmory(ALT(1).FileName, "Select StandardDataFilNamn")
         PictureBox_Auction.Visible = False
-        ' Re-running Load refreshes the title, menu and chart and resets the resize reference.
-        Call E_KUB_Start_Form_Load(sender, e)
+        ' As Hämta projekt: the title and recent list show the file, then CalcAll.
+        Call ShowFileMemory("File")
+        Call ALT(1).CalcAll()
         Call DrawActStatus()
         My.Application.DoEvents()
 

@@ -129,10 +129,10 @@ Partial Public Class Läckage_Form
                         S1 = "mycket lite påverkan "
                 End Select
 
-                ' 24 * 30 is 720 hours, one 30-day month of nonstop running. The cases below treat
-                ' W as kWh. Example: SFP 1.5 and Flow 100 give 108000, shown as 108 MWh, while a W
-                ' of 0.5 is shown as 500.0 Wh.
-                Dim W As Double = SFP * Flow * 24 * 30
+                ' SFP times Flow is the fan's power in W; 24 * 30 is 720 hours, one 30-day month of
+                ' nonstop running, and / 1000 gives W in kWh, as the cases below treat it. Example:
+                ' SFP 1.5 and Flow 100 give 108 kWh, while a W of 0.5 is shown as 500.0 Wh.
+                Dim W As Double = SFP * Flow * 24 * 30 / 1000
                 ' Zero or negative W falls to the last case and is printed in Wh.
                 Select Case W
                     Case Is > 10000000

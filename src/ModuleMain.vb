@@ -238,9 +238,9 @@ Partial Module ModuleMain
                                             ' ini file holds this key.
                                             If DataFileEasilyReadable Then EndOfLineSign = (Chr(13) + Chr(10)) Else EndOfLineSign = ""
                                         Case "StandardDataFilNamn_WriteOverIfPossible"
-                                            StandardDataFilNamn_WriteOverIfPossible = Val(part(1))
+                                            StandardDataFilNamn_WriteOverIfPossible = CBool(part(1))
                                         Case "MultiBackup"
-                                            MultiBackup = Val(part(1))
+                                            MultiBackup = CBool(part(1))
                                         Case "FileMemmory_Antal"
                                             FileMemmory_Antal = Val(part(1))
                                         Case "FileMemmory(1)"

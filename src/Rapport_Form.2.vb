@@ -89,7 +89,7 @@ Partial Public Class Rapport_Form
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Fastighet"
         ' Only the first alternative, ALT(1), is exported here.
-        sheet.Cells(RowNo, 2) = ALT(1).Fastighetsbeteckning
+        sheet.Cells(RowNo, 2) = ALT(1).Fastighet
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Fastighetsägare"
         sheet.Cells(RowNo, 2) = ALT(1).Fastighetsägare
@@ -102,9 +102,9 @@ Partial Public Class Rapport_Form
         sheet.Cells(RowNo, 1) = "1: Projektbeskrivning"
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Ort:"
-        sheet.Cells(RowNo, 2) = ALT(1).Ort
+        sheet.Cells(RowNo, 2) = CLIMATE.Site
         sheet.Cells(RowNo, 3) = "Klimatfil"
-        sheet.Cells(RowNo, 4) = ALT(1).Klimatfil
+        sheet.Cells(RowNo, 4) = CLIMATE.Klimatfil
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Planerade verksamhet"
         sheet.Cells(RowNo, 2) = ALT(1).PlaneradeVerksamhet
@@ -555,13 +555,13 @@ Partial Public Class Rapport_Form
 
         'Huvuddata
         RectangleShape5.FillColor = Color.Red()
-        WordRad(Sel, "Fastighet", ALT(1).Fastighetsbeteckning)
+        WordRad(Sel, "Fastighet", ALT(1).Fastighet)
         WordRad(Sel, "Fastighetsägare", ALT(1).Fastighetsägare)
         WordRad(Sel, "Konsulter", ALT(1).Konsulter)
 
         'Projektbeskrivning
         WordRad(Sel, "1: Projektbeskrivning")
-        WordRad(Sel, "Ort:", ALT(1).Ort, "Klimatfil", ALT(1).Klimatfil)
+        WordRad(Sel, "Ort:", CLIMATE.Site, "Klimatfil", CLIMATE.Klimatfil)
         WordRad(Sel, "Planerade verksamhet", ALT(1).PlaneradeVerksamhet)
 
         'Bilder

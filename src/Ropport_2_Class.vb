@@ -490,6 +490,7 @@ Public Class Ropport_2_Class
                     If Col = 2 Then Result(Col) = ALT(1).GEOMETRI.Glob_PartFlow(Local_Prop, Local_MonthTotal, Local_Fasad, Row, 2)
                     If Col = 3 Then Result(Col) = ALT(1).GEOMETRI.Glob_PartFlow(Local_Prop, Local_MonthTotal, Local_Fasad, Row, 3)
                 Case "Totaltryck"
+                    Parameter_Label.Text = "Totaltryck"
                     Tabell_Rowname(Row).Text = "Våning " & Row
                     If Col = 1 Then Result(Col) = ALT(1).GEOMETRI.Glob_TotalPressure(Local_Prop, Local_MonthTotal, 2, Row)
                     If Col = 2 Then Result(Col) = ALT(1).GEOMETRI.Glob_TotalPressure(Local_Prop, Local_MonthTotal, 3, Row)

@@ -358,7 +358,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 pts.Clear()
                 For Each row As DataRow In table.Rows
                     Dim y As Double
-                    Double.TryParse(Convert.ToString(row(s.YValueMembers)), y)
+                    Double.TryParse(Convert.ToString(row(s.YValueMembers), Globalization.CultureInfo.InvariantCulture), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, y)
                     pts.Add(New DataPoint With {.XValue = pts.Count + 1, .YValues = {y},
                             .AxisLabel = If(s.XValueMember <> "", Convert.ToString(row(s.XValueMember)), "")})
                 Next
