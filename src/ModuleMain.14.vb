@@ -196,7 +196,7 @@ Partial Module ModuleMain
 
         Else
 
-            EffektDevision = 1000
+            EffektDevision = 1
             EffektEnhet_str = "Wh"
 
         End If

@@ -97,7 +97,7 @@ Partial Module ModuleMain
         ' Letters sort in the order of this string, not in alphabetical order, so U and V come
         ' before R. A character that is not in the string gives a message and 0, so it sorts
         ' before every listed character.
-        Standard_Char_Set = " _-,.:;!#¤%&/()=?@£$€{[]}\0123456789ABCDEFGHIJKLMNOPQUVRSTXYZÅÄÖ"
+        Standard_Char_Set = " _-,.:;!#¤%&/()=?@£$€{[]}\0123456789²³ABCDEFGHIJKLMNOPQUVRSTXYZÅÄÖ"
 
         ' UCase makes lower and upper case compare equal. An empty T gives 1, the same position as
         ' a space.

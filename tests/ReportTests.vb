@@ -5,16 +5,21 @@ Public Class ReportTests
     Sub WordReport_HoldsTheProjectsValues()
         TestSupport.Start()
         MyDocumentArea = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        ' What Info_Form2's Fastighet box writes.
+        ALT(1).Fastighet = "Kv. Testet 1"
         Dim Form As New Rapport_Form
         Form.Show()
         Form.DOC_RadioButton.Checked = True
 
         ' Word_Click is this and then its message.
         Dim Fil As String = Form.SkapaWordRapport()
+        ALT(1).Fastighet = ""
         Form.Close()
 
         Assert.EndsWith("_EKUB_Rapport.docx", Fil)
         Dim Rader As String() = File.ReadAllLines(Fil)
+        Assert.Contains("Fastighet" & vbTab & "Kv. Testet 1", Rader)
+        Assert.Contains(String.Join(vbTab, "Ort:", CLIMATE.Site, "Klimatfil", CLIMATE.Klimatfil), Rader)
         With ALT(1)
             Assert.Contains("Längd" & vbTab & .GEOMETRI.Längd & vbTab & "m", Rader)
             Assert.Contains("Innervägg" & vbTab & .GEOMETRI.Innervägg & vbTab & "m", Rader)

@@ -1,25 +1,34 @@
 Public Class ScheduleTests
-    ''' <summary>Tidplanering: with Auto off, each diagram limit is stored from its own box. The designer leaves
-    ''' the four boxes empty, so the test fills them with months and years first.</summary>
+    ''' <summary>Indata › Tidplanering: a higher indoor temperature for one month, changed in the list and
+    ''' confirmed with OK, raises that month's heat energy and leaves every other month's heat energy as it was.</summary>
     <Fact>
-    Sub DiagramLimits_AreTheFourChosen()
+    Sub WarmerMonth_RaisesItsHeatEnergyOnly()
         TestSupport.Start()
-        Dim Form As New Schedule_Basic
-        Form.Show()
+        Dim Sparad As New Schedule_Class
+        Sparad.CopyOf(ALT(1).SCHEDULE)
+        Dim Antal As Integer = ALT(1).SCHEDULE.NrOfYear * 12
+        Dim Före As Double() = Enumerable.Range(1, Antal).Select(Function(Nr) ALT(1).Star_Effekt(2, Nr)).ToArray()
+        ' The first month of phase 1, whose heat energy CalcAll counts.
+        Dim Månad As Integer = Enumerable.Range(1, Antal).First(Function(Nr) ALT(1).SCHEDULE.MV(Nr).FasIndex = 1)
         Try
-            Form.Diagram_Auto_CheckBox.Checked = False
-            For Each Box In {Form.Diagram_Från_Month_ComboBox, Form.Diagram_Från_Year_ComboBox, Form.Diagram_Till_Month_ComboBox, Form.Diagram_Till_Year_ComboBox}
-                For i As Integer = 1 To 12
-                    Box.Items.Add(CStr(i))
-                Next
+            Dim Form As New Schedule_Basic
+            Form.Show()
+            Form.ListBox.SelectedIndex = Månad - 1
+            Form.OneChangeTemp_TextBox.Text = CStr(ALT(1).SCHEDULE.MV(Månad).IndoorTemp + 5)
+            Form.ChangeAMonth_Ok_Button.PerformClick()
+            Form.OK_Button.PerformClick()
+            Assert.Equal(Sparad.MV(Månad).IndoorTemp + 5, ALT(1).SCHEDULE.MV(Månad).IndoorTemp)
+            For Nr As Integer = 1 To Antal
+                If Nr = Månad Then
+                    Assert.True(ALT(1).Star_Effekt(2, Nr) > Före(Nr - 1))
+                Else
+                    Assert.Equal(Före(Nr - 1), ALT(1).Star_Effekt(2, Nr), 6)
+                End If
             Next
-            Form.Diagram_Från_Month_ComboBox.SelectedIndex = 2
-            Form.Diagram_Från_Year_ComboBox.SelectedIndex = 0
-            Form.Diagram_Till_Month_ComboBox.SelectedIndex = 10
-            Form.Diagram_Till_Year_ComboBox.SelectedIndex = 1
-            Assert.Equal({2, 0, 10, 1}, {Form.MySchedule.Diagram_From_Month, Form.MySchedule.Diagram_From_Year, Form.MySchedule.Diagram_To_Month, Form.MySchedule.Diagram_To_Year})
         Finally
-            Form.Close()
+            ' Schedule_Class.ClearData keeps the months' temperatures, so the copy taken first is put back.
+            ALT(1).SCHEDULE.CopyOf(Sparad)
+            ALT(1).CalcAll()
         End Try
     End Sub
 End Class

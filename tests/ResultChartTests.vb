@@ -1,0 +1,72 @@
+Public Class ResultChartTests
+    ''' <summary>Resultat › Värmeenergi: the chart stacks the warm year's computed energy with the
+    ''' differences up to the normal and the cold year, so each month's stack reaches each year's
+    ''' energy (Star_Effekt of probability 3, 2 and 1 times the month's hours).</summary>
+    <Fact>
+    Sub Värmeenergi_StacksTheWarmNormalAndColdYearsEnergy()
+        TestSupport.Start()
+        ' Mode as EnergibehovToolStripMenuItem_Click sets it before Show.
+        Dim Form As New Energibehov_Form With {.Mode = 1}
+        Form.Show()
+        Try
+            Dim Unit As String = Form.Chart2.ChartAreas(0).AxisY.Title.Split("["c, "]"c)(1)
+            Dim Division As Double = If(Unit = "GWh", 1000000000.0, If(Unit = "MWh", 1000000.0, If(Unit = "kWh", 1000.0, 1.0)))
+            Dim Start As Integer = ALT(1).SCHEDULE.Diagram.Start
+            Dim År = {(Form.Chart2.Series("Varmt år").Points, 3), (Form.Chart2.Series("Normalt år").Points, 2), (Form.Chart2.Series("Kallt år").Points, 1)}
+            Assert.Equal(ALT(1).SCHEDULE.Diagram.Stopp - Start + 1, År(0).Item1.Count)
+            Assert.True(År(0).Item1.Any(Function(P) P.YValues(0) > 0))
+            For i As Integer = 0 To År(0).Item1.Count - 1
+                Dim Hours As Integer = NrOFDayPerMonth(((Start + i - 1) Mod 12) + 1) * 24
+                Dim Stack As Double = 0
+                For Each Y In År
+                    Stack += Y.Item1(i).YValues(0)
+                    Dim Expected As Double = ALT(1).Star_Effekt(Y.Item2, Start + i) * Hours / Division
+                    Assert.Equal(Expected, Stack, Math.Max(0.05, Expected * 0.001))
+                Next
+            Next
+        Finally
+            Form.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Resultat › Luftflöden: the leakage series holds each month's computed leakage flow
+    ''' (GEOMETRI.LeakFlow_lps of the normal year) in the axis unit.</summary>
+    <Fact>
+    Sub Luftflöden_HoldsTheComputedLeakageFlow()
+        TestSupport.Start()
+        Dim Form As New Diagram_AirFlowSum_Form
+        Form.Show()
+        Try
+            Dim Division As Double = If(Form.Chart2.ChartAreas(0).AxisY.Title.Contains("m³/s"), 1000.0, 1.0)
+            Dim Points = Form.Chart2.Series("Flöde genom otätheter").Points
+            Dim Start As Integer = ALT(1).SCHEDULE.Diagram.Start
+            Assert.Equal(ALT(1).SCHEDULE.Diagram.Stopp - Start + 1, Points.Count)
+            Assert.True(Points.Any(Function(P) P.YValues(0) > 0))
+            For i As Integer = 0 To Points.Count - 1
+                Dim Expected As Double = ALT(1).GEOMETRI.LeakFlow_lps(2, Start + i) / Division
+                Assert.Equal(Expected, Points(i).YValues(0), Math.Max(0.05, Expected * 0.001))
+            Next
+        Finally
+            Form.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Resultat › Samspel: Label_Res_Flow gives the largest computed total flow of the
+    ''' schedule (GEOMETRI.Sum_Flow_lps of the normal year, leakage plus fans) as the 100 % of the
+    ''' flow curve, formatted by Tydligt.</summary>
+    <Fact>
+    Sub Samspel_LabelGivesTheLargestComputedFlow()
+        TestSupport.Start()
+        Dim Form As New CalcVentilation_Form
+        Form.Show()
+        Try
+            Dim Max As Double = Enumerable.Range(1, ALT(1).SCHEDULE.NrOfYear * 12).Max(Function(M) ALT(1).GEOMETRI.Sum_Flow_lps(2, M))
+            Assert.True(Max > 0)
+            Dim Flöde As String = If(Max > 10000, Tydligt(Max / 1000) & " m³/s", Tydligt(Max) & " l/s")
+            Assert.Equal("Flöde 100% är " & Flöde, Form.Label_Res_Flow.Text)
+            Assert.NotNull(Form.RF_PictureBox.Image)
+        Finally
+            Form.Close()
+        End Try
+    End Sub
+End Class
