@@ -8,7 +8,7 @@ Public Class ForlusterTests
         Form.Show()
         Try
             Assert.True(Form.Chart2.Visible)
-            AssertMonthlyEnergy(Form.Chart2, "Transmission", Function(Nr) ALT(1).Power_Transmission(2, Nr))
+            AssertMonthlyEnergy(Form.Chart2, Function(Nr) ALT(1).Power_Transmission(2, Nr), "Transmission")
 
             Form.RadioButton1.Checked = True
             Assert.True(Form.Chart1.Visible)

@@ -9,21 +9,10 @@ Public Class ResultChartTests
         Dim Form As New Energibehov_Form With {.Mode = 1}
         Form.Show()
         Try
-            Dim Unit As String = Form.Chart2.ChartAreas(0).AxisY.Title.Split("["c, "]"c)(1)
-            Dim Division As Double = If(Unit = "GWh", 1000000000.0, If(Unit = "MWh", 1000000.0, If(Unit = "kWh", 1000.0, 1.0)))
-            Dim Start As Integer = ALT(1).SCHEDULE.Diagram.Start
-            Dim År = {(Form.Chart2.Series("Varmt år").Points, 3), (Form.Chart2.Series("Normalt år").Points, 2), (Form.Chart2.Series("Kallt år").Points, 1)}
-            Assert.Equal(ALT(1).SCHEDULE.Diagram.Stopp - Start + 1, År(0).Item1.Count)
-            Assert.True(År(0).Item1.Any(Function(P) P.YValues(0) > 0))
-            For i As Integer = 0 To År(0).Item1.Count - 1
-                Dim Hours As Integer = NrOFDayPerMonth(((Start + i - 1) Mod 12) + 1) * 24
-                Dim Stack As Double = 0
-                For Each Y In År
-                    Stack += Y.Item1(i).YValues(0)
-                    Dim Expected As Double = ALT(1).Star_Effekt(Y.Item2, Start + i) * Hours / Division
-                    Assert.Equal(Expected, Stack, Math.Max(0.05, Expected * 0.001))
-                Next
-            Next
+            Assert.True(Form.Chart2.Series("Varmt år").Points.Any(Function(P) P.YValues(0) > 0))
+            AssertMonthlyEnergy(Form.Chart2, Function(Nr) ALT(1).Star_Effekt(3, Nr), "Varmt år")
+            AssertMonthlyEnergy(Form.Chart2, Function(Nr) ALT(1).Star_Effekt(2, Nr), "Varmt år", "Normalt år")
+            AssertMonthlyEnergy(Form.Chart2, Function(Nr) ALT(1).Star_Effekt(1, Nr), "Varmt år", "Normalt år", "Kallt år")
         Finally
             Form.Close()
         End Try

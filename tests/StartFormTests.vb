@@ -44,7 +44,7 @@ Public Class StartFormTests
             Next
             Form.ToolStripMenuItem13.PerformClick()
             Assert.True(HeatEnergy() > Before)
-            AssertMonthlyEnergy(Form.Chart1, "Varmt år", Function(Nr) ALT(1).Star_Effekt(3, Nr))
+            AssertMonthlyEnergy(Form.Chart1, Function(Nr) ALT(1).Star_Effekt(3, Nr), "Varmt år")
         Finally
             ALT(1).UVAL.ClearData()
             ALT(1).CalcAll()

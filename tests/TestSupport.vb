@@ -23,17 +23,20 @@ Public Module TestSupport
         Return Sum
     End Function
 
-    ''' <summary>Asserts that a chart series holds one point a month of the diagram span: the month's mean
-    ''' power Power(Nr) times its hours, in the unit of the chart's Y-axis title.</summary>
-    Public Sub AssertMonthlyEnergy(Chart As System.Windows.Forms.DataVisualization.Charting.Chart, Series As String, Power As Func(Of Integer, Double))
+    ''' <summary>Asserts that the named chart series (stacked, when more than one) hold one point a month of the
+    ''' diagram span, adding up to the month's mean power Power(Nr) times its hours, in the unit of the
+    ''' chart's Y-axis title.</summary>
+    Public Sub AssertMonthlyEnergy(Chart As System.Windows.Forms.DataVisualization.Charting.Chart, Power As Func(Of Integer, Double), ParamArray Series As String())
         Dim Unit As String = Chart.ChartAreas(0).AxisY.Title.Split("["c, "]"c)(1)
         Dim Division As Double = If(Unit = "GWh", 1000000000.0, If(Unit = "MWh", 1000000.0, If(Unit = "kWh", 1000.0, 1.0)))
-        Dim Points = Chart.Series(Series).Points
         Dim Start As Integer = ALT(1).SCHEDULE.Diagram.Start
-        Assert.Equal(ALT(1).SCHEDULE.Diagram.Stopp - Start + 1, Points.Count)
-        For i As Integer = 0 To Points.Count - 1
+        For Each Name As String In Series
+            Assert.Equal(ALT(1).SCHEDULE.Diagram.Stopp - Start + 1, Chart.Series(Name).Points.Count)
+        Next
+        For i As Integer = 0 To ALT(1).SCHEDULE.Diagram.Stopp - Start
             Dim Expected As Double = Power(Start + i) * NrOFDayPerMonth(((Start + i - 1) Mod 12) + 1) * 24 / Division
-            Assert.Equal(Expected, Points(i).YValues(0), Math.Max(0.05, Expected * 0.001))
+            Dim Stack As Double = Series.Sum(Function(Name) Chart.Series(Name).Points(i).YValues(0))
+            Assert.Equal(Expected, Stack, Math.Max(0.05, Expected * 0.001))
         Next
     End Sub
 End Module
