@@ -29,10 +29,13 @@ Public Class AddClimateFiles_Form
 
     Sub GetFile()
         Dim strURL As String = "https://downloads.example/ao/EKUB_setup.exe"
-        Dim myWebClient As New WebClient()
         Dim myAppStartInfo As ProcessStartInfo
-        Dim readStream As New StreamReader(myWebClient.OpenRead(strURL))
-        Dim strFromHTML As String = readStream.ReadToEnd
+        Dim strFromHTML As String
+        Using myWebClient As New WebClient()
+            Using readStream As New StreamReader(myWebClient.OpenRead(strURL))
+                strFromHTML = readStream.ReadToEnd
+            End Using
+        End Using
 
         Process.Start("C:\path_to\myapp.exe")
 
@@ -45,11 +48,9 @@ Public Class AddClimateFiles_Form
     End Sub
 
     Sub DownloadFile(ByVal Url As String, ByVal File As String)
-        Url = "http://www.FileServerFullOfFiles.net/download/test.exe"
-        File = "test.exe"
-
-        Dim Client As New WebClient()
-        Client.DownloadFile(New Uri(Url), "test.exe")
+        Using Client As New WebClient()
+            Client.DownloadFile(New Uri(Url), File)
+        End Using
 
     End Sub
 
