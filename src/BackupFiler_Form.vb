@@ -44,6 +44,7 @@ Public Class BackupFiler_Form
         Else
             Label_Nofiles.Text = "Ingen existerande area"
             Label_Nofiles.Visible = True
+            AntalFiler = 0
         End If
         My.Application.DoEvents()
         If AntalFiler > 0 Then Button_DeleteAllFile.Visible = True
@@ -106,6 +107,9 @@ Public Class BackupFiler_Form
         Select Case Svar
             Case vbYes
                 My.Computer.FileSystem.DeleteFile(Filspec)
+                Button_SelectFromListAndLoad.Visible = False
+                Button_DeleteFile.Visible = False
+                TextBox_Backuparea_TextChanged(sender, e)
         End Select
     End Sub
     Private Sub Button_DeleteAllFile_Click(sender As Object, e As EventArgs) Handles Button_DeleteAllFile.Click
