@@ -63,7 +63,7 @@ Partial Public Class Check_Form
         Parameteritems(0) = "Luftflöde in i byggnad på grund av otätheter"
         NotUsed(0) = True
         Parameteritems(1) = "Luftflöde in i byggnad totalt"
-        NotUsed(0) = True
+        NotUsed(1) = True
         Parameteritems(27) = "Luftflöde av fläkt"
         NotUsed(27) = True
         Parameteritems(2) = "Skorstenstryck"
