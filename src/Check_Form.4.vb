@@ -72,7 +72,7 @@ Partial Public Class Check_Form
                                         Val = Val + GetFlow_InDetail(Vå, Fa, Pres, MonthTotal, TFlow, FlowDet) / 1000
                                     Next Fa
                                 Next Vå
-                                If Våning = ALT(1).GEOMETRI.AntalVåningar Then Val = Val + GetFlow_InDetail(ALT(1).GEOMETRI.AntalVåningar, 1, Pres, MonthTotal, TFlow, FlowDet) / 1000
+                                Val = Val + GetFlow_InDetail(ALT(1).GEOMETRI.AntalVåningar, 1, Pres, MonthTotal, TFlow, FlowDet) / 1000
                             End If
                         Case Else
                             FasadVal_Label.Text = GetFasadText(Fasad)
@@ -218,9 +218,9 @@ Partial Public Class Check_Form
                     For M = 1 To ALT(1).SCHEDULE.NrOfYear * 12
                         ' These are Double divisions, so a zero area gives Infinity or NaN rather
                         ' than an exception.
-                        If Specific_RadioButton.Checked Then Result(Pr, M) = GetLossis(ValRad, Pres, MonthTotal) / ALT(1).GEOMETRI.Total_ATemp_area
-                        If Totalt_RadioButton.Checked Then Result(Pr, M) = GetLossis(ValRad, Pres, MonthTotal)
-                        If WallSpecific_RadioButton.Checked Then Result(Pr, M) = GetLossis(ValRad, Pres, MonthTotal) / ALT(1).GEOMETRI.TotalareaToAir
+                        If Specific_RadioButton.Checked Then Result(Pr, M) = GetLossis(ValRad, Pr, M) / ALT(1).GEOMETRI.Total_ATemp_area
+                        If Totalt_RadioButton.Checked Then Result(Pr, M) = GetLossis(ValRad, Pr, M)
+                        If WallSpecific_RadioButton.Checked Then Result(Pr, M) = GetLossis(ValRad, Pr, M) / ALT(1).GEOMETRI.TotalareaToAir
                         If MaxVal < Result(Pr, M) Then MaxVal = Result(Pr, M)
                         If MinVal > Result(Pr, M) Then MinVal = Result(Pr, M)
                     Next M
@@ -592,7 +592,7 @@ Partial Public Class Check_Form
                     Return À1 / 1000000000000000
                 ElseIf D > 1000000000000.0# Then
                     SortSize = 4
-                    Return À1 / 1000000000
+                    Return À1 / 1000000000000.0#
                 ElseIf D > 1000000000 Then
                     SortSize = 3
                     Return À1 / 1000000000
@@ -638,7 +638,7 @@ Partial Public Class Check_Form
                     Return À1 / 1000000000000000
                 ElseIf D > 1000000000000.0# Then
                     SortSize = 4
-                    Return À1 / 1000000000
+                    Return À1 / 1000000000000.0#
                 ElseIf D > 1000000000 Then
                     SortSize = 3
                     Return À1 / 1000000000
