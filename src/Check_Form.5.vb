@@ -249,7 +249,7 @@ Partial Public Class Check_Form
                         Case 9   'Uppvärmningseffekt
                             WS += ALT(1).Effekt(Pres, MonthTotal) * 24 * NrOFDayPerMonth(MonthTotal)
                         Case Else
-                            WS += -99999
+                            Return -99999
                     End Select
                 Next
                 Return WS
