@@ -87,7 +87,7 @@ Partial Public Class Check_Form
                 SensitivityShow = True
 
             Case 1
-                nSelectType = "Unika och Alla"  'Choose among Unique, Sum and Sum+Unique
+                nSelectType = "Unika+Summa"  'Choose among Unique, Sum and Sum+Unique
                 aSelectType = "Unika+Summa"
                 TabellTyp = "Månader"
                 ParameterText = "ej implementerat"
@@ -100,14 +100,13 @@ Partial Public Class Check_Form
                 ParameterText = "ej implementerat"
                 ÅrsDataTyp = "Summa"
                 SensitivityShow = True
-            ' SensitivityShow is not set in this case, so it keeps the value from the previous
-            ' Draw.
             Case 3
                 nSelectType = "Summa"  'Choose among Unique, Sum and Sum+Unique
                 aSelectType = "Summa"
                 TabellTyp = "Månader"
                 ParameterText = "ej implementerat"
                 ÅrsDataTyp = "Medel"
+                SensitivityShow = True
 
             Case 4
                 '--- Våningshöjd ---
@@ -334,7 +333,7 @@ Partial Public Class Check_Form
                 If nFloor0 = ALT(1).GEOMETRI.AntalVåningar + 1 Then nFloor0 = ALT(1).GEOMETRI.AntalVåningar
 
                 Ready = False 'To avoid start to Draw
-                Våning_ComboBox.SelectedIndex = ALT(1).GEOMETRI.AntalVåningar - 1
+                Våning_ComboBox.SelectedIndex = nFloor0 - 1
                 Ready = True
                 nÅrstid = Våning_ComboBox.SelectedIndex
 
@@ -406,7 +405,7 @@ Partial Public Class Check_Form
                 FasadVal_Label.Visible = True
             End If
         Else
-            Select Case nFas
+            Select Case Fasad_ComboBox.SelectedIndex
                 Case 0
                     FasadVal_Label.Text = Fasad_ComboBox.Items(0)
                 Case 1
@@ -871,7 +870,7 @@ Partial Public Class Check_Form
             For AR2 = 1 To 3
                 If NumberOfDigits = -1 Then
 
-                    Num1 = Math.Abs(SelectedValue)
+                    Num1 = Math.Abs(SumParameter(AR2))
                     If Num1 > 1000 Then
 
                         GetTextBox_YearValue(AR2).Text = Format(SumParameter(AR2), "0")
