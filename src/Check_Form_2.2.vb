@@ -263,6 +263,9 @@ Partial Public Class Check_Form_2
             ' and 6 visible rows for months 3 to 8. Month 9 is still written into row 7, which
             ' ViewNrMonth keeps hidden.
             NrOfMonthIter = FasAll - FasBegin
+            If ALT(1).SCHEDULE.MV(FasAll).FasIndex > 0 And ALT(1).SCHEDULE.MV(FasAll).FasIndex < 4 Then
+                NrOfMonthIter = NrOfMonthIter + 1
+            End If
 
         Else
             FasAll = FasBegin
@@ -348,8 +351,8 @@ Partial Public Class Check_Form_2
                     End Select
 
                     SortU_A(M) = SortU_A(M) + 1
+                    Maxvärde = -9999999999999.0
                     For Typ = 1 To 3
-                        Maxvärde = -9999999999999.0
 
                         Select Case Parameter_ComboBox.SelectedItem
                             Case Parameteritems(0)
