@@ -93,6 +93,7 @@ Public Class CALC_UVAL_Class
         If Mid(SRet, SRet.Length, 1) = "." Then
             SRet = Mid(SRet, 1, SRet.Length - 1)
         End If
+        If SRet.Length = 0 Then SRet = "0"
         If Mid(SRet, SRet.Length, 1) = "," Then
             SRet = Mid(SRet, 1, SRet.Length - 1)
         End If
@@ -128,7 +129,7 @@ Public Class CALC_UVAL_Class
                 NrOfRow = Val(TextValue) : AnyOK = True
                 ' Preserve keeps rows that are already loaded. NrOfRow must be read before any
                 ' "Row(i)" key, because the row search below only covers 1 to NrOfRow.
-                If Row.Count <> (NrOfRow + 1) Then ReDim Preserve Row(NrOfRow + 1)
+                If Row.Count <> (NrOfRow + 1) Then ReDim Preserve Row(NrOfRow)
             Case "U_Value" : U_Value = DVal(TextValue) : AnyOK = True
             Case "U_Value_NrOfDig" : U_Value_NrOfDig = Val(TextValue) : AnyOK = True
             Case "Sum_R" : Sum_R = DVal(TextValue) : AnyOK = True
