@@ -189,7 +189,7 @@ Public Class MashineAnvändande_Fas_Class
     End Sub
     Public Sub Zero()
         Me.AntalPerFas = 0
-        For n = 0 To 12
+        For n = 0 To UBound(Me.AntalPerMånadsvärden)
             Me.AntalPerMånadsvärden(n) = 0.0
         Next
         Me.LikaVärdenAllaMånader = True
@@ -259,7 +259,9 @@ Public Class MashineAnvändande_Fas_Class
         Me.OkDate = Source.OkDate
         Me.AntalPerFas = Source.AntalPerFas
         Me.LikaVärdenAllaMånader = Source.LikaVärdenAllaMånader
-        For n = 0 To 12
+        Me.AntalÅr = Source.AntalÅr
+        Me.AntalMånader = Source.AntalMånader
+        For n = 0 To UBound(Me.AntalPerMånadsvärden)
             Me.AntalPerMånadsvärden(n) = Source.AntalPerMånadsvärden(n)
         Next
     End Sub
