@@ -78,12 +78,13 @@ Public Class ClimateFile_Class
 
 
     ''' <summary>
-    ''' A new MonthData array holds Nothing in every slot, so these defaults reach only month
-    ''' objects that already exist.
+    ''' A new MonthData array holds Nothing in every slot, so each month object is created here
+    ''' before these defaults are set.
     ''' </summary>
     Sub New()
         Dim Rad As Integer = 0
         For Rad = 0 To 12
+            If MonthData(Rad) Is Nothing Then MonthData(Rad) = New MomentData_Class
             If Not MonthData(Rad) Is Nothing Then MonthData(Rad).DrybulbTemp(1) = STD_MonthData_DBT_1(Rad)
             If Not MonthData(Rad) Is Nothing Then MonthData(Rad).DrybulbTemp(2) = STD_MonthData_DBT_2(Rad)
             If Not MonthData(Rad) Is Nothing Then MonthData(Rad).DrybulbTemp(3) = STD_MonthData_DBT_3(Rad)
@@ -228,6 +229,9 @@ Public Class ClimateFile_Class
                     For Row = 0 To 10
                         ' Only column 1 of Data rows 0 to 10 receives the loaded values.
                         Data(Row, 1) = A(Row)
+                    Next
+                    For Row = 0 To 13
+                        AverageTemp(Row) = A(Row)
                     Next
                 Case "TimestepDate"
                     TimestepDate = DVal(SubText)
@@ -490,7 +494,7 @@ Public Class ClimateFile_Class
             HeadOfClimateFile = {"Unset"}
             GS.Zero_Array_2D(Data)
             TimestepDate = 0
-            AverageTemp(13) = 0
+            Array.Clear(AverageTemp, 0, AverageTemp.Length)
             GS.Zero_Array_2S(Lista)
             SelSiteNr = 0
             SelSiteId = ""
@@ -1197,6 +1201,8 @@ Public Class ClimateFile_Class
                             Data(3, c) = HourData(Row).Windspeed
                             Data(4, c) = HourData(Row).RelativeHumidity(0)
                             Data(5, c) = HourData(Row).Ånghalt(0)
+                            List.Add(Math.Round(HourData(Row).DrybulbTemp(0), 1) + If(HourData(Row).DrybulbTemp(0) < 0, -Row, Row) / 1000000)
+                            MonthData(Col).Counter_1 += 1
                             ' After the loop c is one past the month's last column, so a 31-day
                             ' month ends at 745.
                             c += 1
@@ -1217,12 +1223,12 @@ Public Class ClimateFile_Class
                         IP_Count = 1
                         For KC = 1 To c
                             aft(0) += 1
-                            aft(1) += Data(2, c)
+                            aft(1) += Data(2, KC)
                             If IA_Count >= 5 Then
                                 CopyList(Data, KC, KC - IP_Count)
                                 IA_Count = 0
                             End If
-                            aft(2) += Data(2, c)
+                            aft(2) += Data(2, KC)
                             IA_Count += 1
                         Next
                         aft(3) = aft(1) / aft(0)
@@ -1490,7 +1496,7 @@ Public Class ClimateFile_Class
                     HourData(Row).DirectNormalIrradiance = DVal(SelSiteHeaderParts(10)) ' sunhöjdsberoende normalriktad strålning
                     HourData(Row).DiffuseHorizontalIrradiance = DVal(SelSiteHeaderParts(11))   '=0 decimal 
 
-                    HourData(Row).Calc_Ånghalt(Row)
+                    HourData(Row).Calc_Ånghalt(0)
                     iMonth = HourData(Row).Month
 
                     StartDate = CDate(HourData(Row).Year & "-" & HourData(Row).Month & "-" & HourData(Row).Day)
@@ -1502,7 +1508,7 @@ Public Class ClimateFile_Class
                     MonthData(iMonth).Winddirection += HourData(Row).Winddirection
                     MonthData(iMonth).Windspeed += HourData(Row).Windspeed
                     MonthData(iMonth).Windspeeddirection += HourData(Row).Windspeeddirection
-                    MonthData(iMonth).DrybulbTemp(1) += HourData(Row).DrybulbTemp(1)
+                    MonthData(iMonth).DrybulbTemp(1) += HourData(Row).DrybulbTemp(0)
                     MonthData(iMonth).RelativeHumidity(1) += HourData(Row).RelativeHumidity(DummyFuktFas)
                     MonthData(iMonth).Ånghalt(0) += HourData(Row).Ånghalt(0)
                     MonthData(iMonth).TotalCloudCover += HourData(Row).TotalCloudCover
@@ -1583,9 +1589,10 @@ Public Class ClimateFile_Class
             YearData.TotalCloudCover /= YearData.Counter
             YearData.GlobalHorizontalIrradiance /= YearData.Counter
             YearData.DirectNormalIrradiance /= YearData.Counter
+            YearData.DiffuseHorizontalIrradiance /= YearData.Counter
             For Fas = 1 To 3
                 For Col = 1 To 12
-                    MonthData(Col).OutdoorAirDensity(Fas) = (273.15 + MonthData(Col).DrybulbTemp(Fas)) * 1.25 / 273.15
+                    MonthData(Col).OutdoorAirDensity(Fas) = 273.15 * 1.25 / (273.15 + MonthData(Col).DrybulbTemp(Fas))
                     ' This is the same linear viscosity fit as Get_DynamicViscosity.
                     MonthData(Col).DynamicViscosity(Fas) = (17.1 + 0.049 * MonthData(Col).DrybulbTemp(Fas)) / 1000000
                 Next
