@@ -68,6 +68,7 @@ Public Class DataAir_Class
                     Case "End Block DataAir" : Return Index
                     Case Else
                         MsgBox("Cant find Name = " & GS.Part(Index).Name)
+                        Index += 1
 
                 End Select
             End While
@@ -216,7 +217,7 @@ Public Class DataAir_Class
         SetData_1(200, 25.73, 0.02573, 0.5374, 0.06225, 34.47, 3.71)
         SetData_1(225, 26.66, 0.02666, 0.5567, 0.06448, 37.6, 4.047)
         SetData_1(300, 29.28, 0.02928, 0.6115, 0.07083, 47.54, 5.117)
-        SetData_1(412, 32.87, 0.03287, 0.6865, 0.07952, 63.82, 6.869)
+        SetData_1(400, 32.87, 0.03287, 0.6865, 0.07952, 63.82, 6.869)
         SetData_1(500, 35.47, 0.03547, 0.7409, 0.08581, 77.72, 8.366)
         SetData_1(600, 38.25, 0.03825, 0.7988, 0.09252, 94.62, 10.19)
         SetData_1(700, 40.85, 0.04085, 0.8532, 0.09883, 112.6, 12.12)
@@ -237,6 +238,7 @@ Public Class DataAir_Class
             ' Strictly greater: an exact table temperature such as 20 selects the next row
             ' with t = 0, which returns that table row's own value.
             If Data_AirTemp(i) > Temperature Then
+                If i = 1 Then Return -9999
 
                 ' Data_AirTemp(i - 1)  ;0
                 ' Temperature ;X
@@ -249,8 +251,8 @@ Public Class DataAir_Class
 
             End If
         Next
-        ' Returned when Temperature is at or above the last row (1100 °C), so callers must
-        ' check for it.
+        ' Returned when Temperature is below the first row (-75 °C) or at or above the last
+        ' row (1100 °C), so callers must check for it.
         Return -9999
     End Function
 
@@ -307,7 +309,8 @@ Public Class DataAir_Class
         ' Where, g, kg/kg, Pv is pressure of vapor in the air, Pa is the barometer. 
         Dim Pv As Double = SaturationVaporPressure(Temp, RH)
 
-        Return SaturationPressure(Temp) * RH
+        Pa = P0() / 100.0
+        Return Pa - Pv
     End Function
     Public Function Density_Exc(Temp As Double, RH As Double) As Double
 
