@@ -197,6 +197,7 @@ Public Class EKUB_Form
             readdata()
 
         End If
+        openFileDialog1.Dispose()
 
         PictureBox_Auction.Visible = False
         My.Application.DoEvents()
@@ -220,6 +221,7 @@ Public Class EKUB_Form
             SaveProject(True, False, "")
 
         End If
+        saveFileDialog1.Dispose()
         PictureBox_Auction.Visible = False
         My.Application.DoEvents()
 
