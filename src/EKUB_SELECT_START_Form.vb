@@ -91,7 +91,7 @@ Public Class EKUB_SELECT_START_Form
         If IO.File.Exists(EKUB_INI_E_KUB_TempArea) Then
 
             Dim Dator_Name = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-            ' If the move fails, the exception is dropped and the form stays open.
+            ' If the move fails, the error is shown to the user and the form stays open.
             Try
                 Dim newFile = Dator_Name & "\EKUB.INI"
                 Dim iFile As Integer = 0
@@ -105,6 +105,7 @@ Public Class EKUB_SELECT_START_Form
                 IO.File.Move(EKUB_INI_E_KUB_TempArea, newFile)
                 End
             Catch Exc As Exception
+                MsgBox("Inställningsfilen kunde inte flyttas:" & vbCr & Exc.Message)
             End Try
         End If
     End Sub
