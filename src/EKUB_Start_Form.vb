@@ -9,6 +9,7 @@ Public Class EKUB_Start_Form
     Public LabelPlace_y(20) As Integer
     Public BigPic_X, BigPic_W, BigPic_Y, BigPic_H, SAPic_X, SAPic_W, SAPic_Y, SAPic_H, DAPic_X, DAPic_W, DAPic_Y, DAPic_H, XAPic_X, XAPic_W, XAPic_Y, XAPic_H As Integer
     Public MyFont As Font
+    Private ScaledFonts(11) As Font
 
     ''' <summary>
     ''' Redraws both charts on every activation, so results edited in another form appear on return.
@@ -60,6 +61,11 @@ Public Class EKUB_Start_Form
         ' project.
         Call ShowFileMemory(FileComunication)
         If File.Exists(ALT(1).Bild_1) Then
+            If PictureBox_PF1.Image IsNot Nothing Then
+                Dim OldImage As Image = PictureBox_PF1.Image
+                PictureBox_PF1.Image = Nothing
+                OldImage.Dispose()
+            End If
             PictureBox_PF1.Image = Bitmap.FromFile(ALT(1).Bild_1)
             PictureBox_PF1.Visible = True
         Else
@@ -379,6 +385,12 @@ Public Class EKUB_Start_Form
                         Label11.Top = Top
                         Label11.Font = Fnt
                 End Select
+                If LabelInFront(Index) Is Nothing Then
+                    Fnt.Dispose()
+                Else
+                    If ScaledFonts(Index) IsNot Nothing Then ScaledFonts(Index).Dispose()
+                    ScaledFonts(Index) = Fnt
+                End If
             End If
 
         Catch Ex
@@ -563,9 +575,12 @@ Public Class EKUB_Start_Form
     Private Sub AvslutaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AvslutaToolStripMenuItem.Click
         Dim ok As Integer
         ok = MsgBox("Vill du avsluta?", MsgBoxStyle.YesNo, "AVSLUTA")
-        ' End stops the process immediately. FormClosed is not raised, so SaveIni does not run on
-        ' this path.
-        If ok = vbYes Then End
+        ' End stops the process immediately. FormClosed is not raised, so SaveIni is called here
+        ' first.
+        If ok = vbYes Then
+            Call SaveIni()
+            End
+        End If
     End Sub
 
 
@@ -839,7 +854,7 @@ Public Class EKUB_Start_Form
 
     Private Sub OmEKUBToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Om_EKUB_ToolStripMenuItem.Click
         AboutForm.Show()
-        AboutForm.Label2.Text = "E-KUB " & ToolStripTextBox2.Text
+        AboutForm.Label2.Text = If(ToolStripTextBox2.Text.StartsWith("E-KUB"), "", "E-KUB ") & ToolStripTextBox2.Text
     End Sub
 
     Private Sub Test_X_Button_Click(sender As Object, e As EventArgs)
