@@ -53,6 +53,10 @@ Public Class Energy_Class
         Energi(1) = New Energi_Class
         Energi(2) = New Energi_Class
         Energi(3) = New Energi_Class
+
+        Mashines_Energi(1) = New Energi_Class
+        Mashines_Energi(2) = New Energi_Class
+        Mashines_Energi(3) = New Energi_Class
         Call SetStandard()
 
     End Sub
@@ -108,10 +112,6 @@ Public Class Energy_Class
                 Dim BlockId As String
                 BlockId = "Energy:" & GS.BlockId
 
-
-                With GS
-                    .All += "<Block:" & BlockId & ">" & "START" & "</>" & vbCrLf
-                End With
                 ' Looks up names built from the same base names and phase index that Savedata
                 ' uses, e.g. "Temperatur(1)".
                 For I As Integer = 1 To 3
@@ -138,15 +138,12 @@ Public Class Energy_Class
 
                 Next
 
-                With GS
-                    .All += "<Block:" & BlockId & ">" & "END" & "</>" & vbCrLf
-                End With
                 Exit Do
 Next_Part:
 
             Loop
         End If
-        Return 0
+        Return Index
     End Function
 
     Sub Savedata(Name As String)
@@ -176,6 +173,7 @@ Next_Part:
             All += Energi(3).Savedata("Energi(3)")
 
             All = All + "<Block:" & BlockId & ">" & "END" & "</>" & vbCrLf
+            GS.All += All
         Catch ex As Exception
 
             MsgBox(ex.ToString)
@@ -339,7 +337,7 @@ Public Class Klimatskal_Class
             Loop
         End If
 
-        Return 0
+        Return Index
     End Function
 
     Sub Savedata(Name As String)

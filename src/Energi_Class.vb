@@ -4,7 +4,7 @@ Public Class Energi_Class
     ''' 13 elements, indices 0 to 12, each saved as its own nested block named "Data(i)".
     ''' </summary>
     Public Data(12) As Energi_Value_Class
-    Public Data_Sum As Energi_Value_Class
+    Public Data_Sum As New Energi_Value_Class
     Sub Zero()
 
         For i As Integer = 0 To 12
