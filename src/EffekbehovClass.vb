@@ -67,8 +67,7 @@ Public Class Effekbehov_Class
             A &= "<Block:" & Block & ">END</>" & vbCrLf
             Return A
         Catch ex As Exception
-            MsgBox(ex.ToString)
-            Return Nothing
+            Throw
         End Try
     End Function
 
