@@ -58,6 +58,7 @@ Public Class EffektBehovClass
             Dim Bitar() As String
             Dim BlockName As String
             Dim BlockNr As Integer
+            Dim StepStart As Integer
 
             Zero()
             i = StartIndex
@@ -68,6 +69,7 @@ Public Class EffektBehovClass
                 i += 1
             End While
             While i <= GS.Nr And i <= PartCount
+                StepStart = i
                 LookFor = GS.Part(i).Name
                 If LookFor = "Version" Then i = Load_Var_S(i, Version)
 
@@ -100,7 +102,7 @@ Public Class EffektBehovClass
                         End If
                     End If
                 End If
-                i += 1
+                If i = StepStart Then i += 1
             End While
         End If
         Return 0
