@@ -49,7 +49,7 @@ Public Class EffektVärde_Class
                 ' One element variabel
                 If Name = "Version" Then
                     ' Each Load_Var call returns the index to continue from. Index moves only
-                    ' through these calls and the START/END checks below.
+                    ' through these calls, the START/END checks and the skip of unknown names below.
                     Index = Load_Var_S(Index, Version)
                 ElseIf Name = "Totalt" Then
                     Index = Load_Var_D(Index, Totalt)
@@ -69,6 +69,7 @@ Public Class EffektVärde_Class
                     '   Not found
                     '-------
                     Call MsgBox("In EffektVärde_Class Load from file. Cant find Name = " & GS.Part(Index).Name)
+                    Index = Index + 1
                 End If
             Loop
         End If
