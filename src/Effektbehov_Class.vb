@@ -71,11 +71,14 @@ END_LIVE_ENERGYBEHOV_CLASS:
                     If GS.Part(Index).Data = "END" Then
                         Return Index + 1
                     End If
+                ElseIf GS.Part(Index).Name = "Version" Then
+                    Index = Load_Var_S(Index, Version)
                 Else
                     '----------------------------------------------------------
                     '   Not found
                     '-------
                     Call MsgBox("In EffektVärde_Class Load from file. Cant find Name = " & GS.Part(Index).Name)
+                    Index = Index + 1
                 End If
             Loop
         End If
