@@ -20,6 +20,8 @@ Public Class Energi_Class
             Zero()
             While Index < GS.Nr And Index <= GS.Maxindex
 
+                If GS.Part(Index).Name = "Version" Then Index += 1
+
                 For i As Integer = 0 To 12
                     Variable = "Data(" & i & ")"
                     If GS.Part(Index).Name = Variable Then Index = Data(i).LoadFormFileString(Block, Index)
@@ -93,6 +95,7 @@ Public Class Energi_Value_Class
             While Index < GS.Nr And Index <= GS.Maxindex
                 ' Separate Ifs, not ElseIf: a matched read moves Index, and the checks below it
                 ' then test the next part.
+                If GS.Part(Index).Name = "Version" Then Index += 1
                 If GS.Part(Index).Name = "Dag" Then Index = Load_Var_D(Index, Dag)
                 If GS.Part(Index).Name = "Vecka" Then Index = Load_Var_D(Index, Vecka)
                 If GS.Part(Index).Name = "Månad" Then Index = Load_Var_D(Index, Månad)
