@@ -47,16 +47,16 @@ Public Class MothezenreTixClass
                     index = Load_Var_S(index, Version)
                 End If
 
-                If line_Id = "Alt_1" Then
-                    ' The child scans again from StartIndex with the same Block, and its return
-                    ' value replaces index.
-                    index = Alt_1.LoadFormFileString(Block, StartIndex)
+                If InStr(line_Id, "Alt_1:") > 0 Then
+                    ' The child scans from its own START marker, and index is set back to the
+                    ' child's END marker so the step at the end of this loop moves past it.
+                    index = Alt_1.LoadFormFileString(line_Id, index) - 1
                 End If
-                If line_Id = "Alt_2" Then
-                    index = Alt_2.LoadFormFileString(Block, StartIndex)
+                If InStr(line_Id, "Alt_2:") > 0 Then
+                    index = Alt_2.LoadFormFileString(line_Id, index) - 1
                 End If
-                If line_Id = "Alt_3" Then
-                    index = Alt_3.LoadFormFileString(Block, StartIndex)
+                If InStr(line_Id, "Alt_3:") > 0 Then
+                    index = Alt_3.LoadFormFileString(line_Id, index) - 1
                 End If
 
                 tmp = GS.Part(index).Name.Split(":")
@@ -150,14 +150,14 @@ Public Class AltEnergyClass
                 If Line_Id = "Version" Then
                     index = Load_Var_S(index, Version)
                 End If
-                If Line_Id = "Tur" Then
-                    index = Tur.LoadFormFileString(Block, StartIndex)
+                If InStr(Line_Id, "Tur:") > 0 Then
+                    index = Tur.LoadFormFileString(Line_Id, index) - 1
                 End If
-                If Line_Id = "Normal" Then
-                    index = Normal.LoadFormFileString(Block, StartIndex)
+                If InStr(Line_Id, "Normal:") > 0 Then
+                    index = Normal.LoadFormFileString(Line_Id, index) - 1
                 End If
-                If Line_Id = "Otur" Then
-                    index = Otur.LoadFormFileString(Block, StartIndex)
+                If InStr(Line_Id, "Otur:") > 0 Then
+                    index = Otur.LoadFormFileString(Line_Id, index) - 1
                 End If
                 ' Only names holding ":" are split, so plain names such as "Version" skip the
                 ' block test.
@@ -244,14 +244,14 @@ Public Class AltEnergyPartClass
                     index = Load_Var_S(index, Version)
                 End If
 
-                If Line_Id = "Fas1" Then
-                    index = Fas1.LoadFormFileString(Block, StartIndex)
+                If InStr(Line_Id, "Fas1:") > 0 Then
+                    index = Fas1.LoadFormFileString(Line_Id, index) - 1
                 End If
-                If Line_Id = "Fas2" Then
-                    index = Fas2.LoadFormFileString(Block, StartIndex)
+                If InStr(Line_Id, "Fas2:") > 0 Then
+                    index = Fas2.LoadFormFileString(Line_Id, index) - 1
                 End If
-                If Line_Id = "Fas3" Then
-                    index = Fas3.LoadFormFileString(Block, StartIndex)
+                If InStr(Line_Id, "Fas3:") > 0 Then
+                    index = Fas3.LoadFormFileString(Line_Id, index) - 1
                 End If
                 If InStr(Line_Id, ":") > 0 Then
                     tmp = GS.Part(index).Name.Split(":")
