@@ -66,9 +66,9 @@ Public Class EnergyClass
                     MyText = st(0)
                     MyNumber = CInt(Val(st(1)))
 
-                    If MyText = "FasNr(1)" Then Count = FasNr(1).LoadFormFileString(MyName, Count)
-                    If MyText = "FasNr(2)" Then Count = FasNr(2).LoadFormFileString(MyName, Count)
-                    If MyText = "FasNr(3)" Then Count = FasNr(3).LoadFormFileString(MyName, Count)
+                    If MyText = "FasNr(1)" Then Count = FasNr(1).LoadFormFileString(MyName, Count) - 1
+                    If MyText = "FasNr(2)" Then Count = FasNr(2).LoadFormFileString(MyName, Count) - 1
+                    If MyText = "FasNr(3)" Then Count = FasNr(3).LoadFormFileString(MyName, Count) - 1
 
                     ' Only this block's own name counts as header or trailer, because the phase
                     ' loaders consume their own START and END records.
