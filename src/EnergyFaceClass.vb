@@ -117,7 +117,7 @@ Public Class EnergyFaceClass
                 GS.All &= Save_Var_T("StopDate", StopDate)
                 For j As Integer = 1 To 3
                     For k As Integer = 0 To 12
-                        MyName = " MonthPower(" & i & ", " & j & "," & k & ")"
+                        MyName = "MonthPower(" & i & "," & j & "," & k & ")"
                         MonthPower(i, j, k).Savedata(MyName)
                     Next
                 Next
