@@ -115,10 +115,12 @@ Partial Public Class FlowBalance_Form
                 PN = ALT(1).GEOMETRI.Våning(e).ChimneyPressure(PresType, MonthToView)
                 GetTextBox(m, 13).Text = Format(PN, "0.00")
                 GetTextBox(m, 14).Text = Format(PN + PressFas, "0.00")
+                If e = ALT(1).GEOMETRI.AntalVåningar Then PressBottom(1) += ALT(1).GEOMETRI.Våning(e).Fasade(1).WindPressure(PresType, MonthToView)
                 GetSortLabel(e).Text = "l/s"
                 For n = 8 To 11
                     ' Columns 8 to 11 hold facades 2 to 5, so n - 6 maps 8 to 2.
                     PW = ALT(1).GEOMETRI.Våning(e).Fasade(n - 6).WindPressure(PresType, MonthToView)
+                    PressBottom(n - 6) += PW
                     GetTextBox(m, n).Text = Format(PW, "0.00")
                 Next
                 GetTextBox(11, 8).Text = Format(PressBottom(2), "0.00")
@@ -127,7 +129,7 @@ Partial Public Class FlowBalance_Form
                 GetTextBox(11, 11).Text = Format(PressBottom(5), "0.00")
                 GetTextBox(11, 12).Text = Format(PressBottom(1), "0.00")
             Next
-            For n = 1 To 8
+            For n = 1 To 7
                 GetTextBox(11, n).Text = Format(PressColOneRow(n), "0.00")
             Next
             GetSortLabel(11).Text = "l/s"
@@ -145,27 +147,33 @@ Partial Public Class FlowBalance_Form
                 GetTextBox(n, 14).Visible = False
             Next
 
-            ' PressFas is reused here as a facade number from 1 to 6, taken from the position in
+            ' PressFas is reused here as a facade number from 0 to 5, taken from the position in
             ' Select_fasad, not as a pressure.
-            PressFas = Select_fasad.SelectedIndex + 1
+            PressFas = Select_fasad.SelectedIndex
             If PressFas < 6 And PressFas > 0 Then
                 For e = ALT(1).GEOMETRI.AntalVåningar To 1 Step -1
                     m = ALT(1).GEOMETRI.AntalVåningar - e + 1
-                    ' These rows are indexed by floor number e, so floor 1 is in row 1, unlike the
+                    ' These rows are indexed by m, so the top floor is in row 1, as in the
                     ' pressure view.
-                    GetTextBox(e, 8).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Facade.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
-                    GetTextBox(e, 9).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Fönster.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
-                    GetTextBox(e, 10).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Aux.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
-                    GetTextBox(e, 11).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Total.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
+                    GetTextBox(m, 8).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Facade.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
+                    GetTextBox(m, 9).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Fönster.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
+                    GetTextBox(m, 10).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Aux.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
+                    GetTextBox(m, 11).Text = SigFormat(ALT(1).GEOMETRI.Våning(e).Fasade(PressFas).Parts.Total.Airflow_m3ph(PresType, MonthToView) / 1.0E6)
                 Next
             Else
                 For e = ALT(1).GEOMETRI.AntalVåningar To 1 Step -1
                     m = ALT(1).GEOMETRI.AntalVåningar - e + 1
-                    GetTextBox(e, 8).Text = PressFas
-                    GetTextBox(e, 9).Text = PressFas
-                    GetTextBox(e, 10).Text = PressFas
-                    GetTextBox(e, 11).Text = False
+                    GetTextBox(e, 8).Text = ""
+                    GetTextBox(e, 9).Text = ""
+                    GetTextBox(e, 10).Text = ""
+                    GetTextBox(e, 11).Text = ""
                 Next
+                ' "Tryck i planet" names no facade and Fasade(0) is never created, so the cells
+                ' stay empty.
+                For n = 8 To 11
+                    GetTextBox(11, n).Text = ""
+                Next
+                Exit Sub
             End If
             ColMax = 11
             ' Row 11 takes its figures from Våning(0), not from a sum of the floor rows above.
@@ -311,10 +319,10 @@ Partial Public Class FlowBalance_Form
 
             Dim PressIndex, CalMonth As Integer
             PressIndex = Pres_ComboBox.SelectedIndex + 1
-            CalMonth = GetCalenderMonth(k)
-            ' This uses schedule month k = 1 and the chosen climate year. With 20 indoor, -5
+            CalMonth = GetCalenderMonth(MonthToView)
+            ' This uses the viewed schedule month and the chosen climate year. With 20 indoor, -5
             ' outdoor, density 1.3 and 4 read from TextBox7_11, the result is 25 × 1.3 × 4 = 130.
-            TempPress = (ALT(1).SCHEDULE.MV(k).IndoorTemp - CLIMATE.MonthData(CalMonth).DrybulbTemp(PressIndex))
+            TempPress = (ALT(1).SCHEDULE.MV(MonthToView).IndoorTemp - CLIMATE.MonthData(CalMonth).DrybulbTemp(PressIndex))
             WindSpeed = DVal(TextBox7_11.Text)
             CalenderYear = ((TempPress * CLIMATE.OutdoorAirDensity(PressIndex, CalMonth)) * WindSpeed)
 
