@@ -179,15 +179,15 @@ Partial Public Class FuktCheck
 
                     ' Three values per column. Depending on the case, i is the phase, the climate
                     ' variant, the facade or the flow part named by Label1 to Label3.
+                    ' Reset per column, so the scale step below is chosen column by column.
+                    max = -9999999999999
                     For i = 1 To 3
-                        ' Reset per column, so the scale step below is chosen column by column.
-                        max = -9999999999999
                         Select Case Parameter_ComboBox.SelectedItem
                             Case "Areor"
                                 Parameter_Label.Text = "Areor"
-                                ' The building part is chosen by the absolute month number: Monthi
-                                ' 1 gives Tak, Monthi 2 gives Yttervägg, and so on.
-                                Select Case Monthi - 1
+                                ' The building part is chosen by the column number: _M
+                                ' 1 gives Tak, _M 2 gives Yttervägg, and so on.
+                                Select Case _M - 1
                                     Case 0
                                         GetLabel(_M).Text = "Tak"
                                         Signal = ALT(1).GEOMETRI.Yta_Tak
@@ -216,7 +216,7 @@ Partial Public Class FuktCheck
                                 DOT = 0
                             Case "FuktGenerering per kvadratmeter"
                                 Parameter_Label.Text = "FuktGenerering per kvadratmeter gram/timma.m²"
-                                Select Case Monthi - 1
+                                Select Case _M - 1
                                     Case 0
                                         GetLabel(_M).Text = "Tak"
                                         Signal = ALT(1).FUKT.FuktGenerering_Tak(i)
@@ -245,7 +245,7 @@ Partial Public Class FuktCheck
                                 DOT = 0
                             Case "FuktGenerering tot i gram per timma"
                                 Parameter_Label.Text = "FuktGenerering tot gram/timma"
-                                Select Case Monthi - 1
+                                Select Case _M - 1
                                     Case 0
                                         GetLabel(_M).Text = "Tak"
                                         Signal = ALT(1).FUKT.Tot_FuktGenerering_Tak_gph(i)
@@ -277,7 +277,7 @@ Partial Public Class FuktCheck
                                 DOT = 0
                             Case "FuktGenerering tot i gram per sek"
                                 Parameter_Label.Text = "FuktGenerering tot gram/sek"
-                                Select Case Monthi - 1
+                                Select Case _M - 1
                                     Case 0
                                         GetLabel(_M).Text = "Tak"
                                         ' Converts grams per hour to grams per second. Example:
@@ -314,9 +314,9 @@ Partial Public Class FuktCheck
                                 DOT = 0
                             Case "Fukthöjning vid aktuellt luftflöde"
                                 Parameter_Label.Text = "Fukthöjning vid aktuellt luftflöde"
-                                ' This case lays out the table through Monthi = 1 and i = 1
+                                ' This case lays out the table through Monthi = StartMonth and i = 1
                                 ' instead of through showMonthTable.
-                                If Monthi = 1 And i = 1 Then
+                                If Monthi = StartMonth And i = 1 Then
                                     ViewNrMonth(Middle, 510)
                                     showMonthTable = False
                                 End If
