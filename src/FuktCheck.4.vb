@@ -151,7 +151,7 @@ Partial Public Class FuktCheck
                 GetTextBox(i, 3).Visible = True
                 GetSortLabel(i).Visible = True
             Next
-            For i As Integer = Antal + 1 To 24 Step +1
+            For i As Integer = Antal + 1 To 25 Step +1
                 GetLabel(i).Visible = False
                 GetTextBox(i, 0).Visible = False
                 GetTextBox(i, 1).Visible = False
@@ -931,9 +931,9 @@ Partial Public Class FuktCheck
 
         folderPath = MyDocumentArea & "\EKUB_Resultat_Tabell"
         Dim i As Integer
-        Dim docName As String = folderPath & ".xls"
+        Dim docName As String = folderPath & ".xlsx"
 
-        ' The first candidate is EKUB_Resultat_Tabell.xls. While a name exists,
+        ' The first candidate is EKUB_Resultat_Tabell.xlsx. While a name exists,
         ' EKUB_Resultat_Tabell_1.xlsx, _2.xlsx and so on are tried in turn.
         i = 0
         While IO.File.Exists(docName)
@@ -987,7 +987,7 @@ Partial Public Class FuktCheck
 
         folderPath = MyDocumentArea & "\EKUB_Resultat_Tabell"
         Dim i As Integer
-        Dim docName As String = folderPath & ".xls"
+        Dim docName As String = folderPath & ".xlsx"
 
         i = 0
         While IO.File.Exists(docName)
