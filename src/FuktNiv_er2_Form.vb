@@ -198,6 +198,13 @@ Public Class FuktNivåer2_Form
         temp.Avfuktare(2) = DVal(Avfuktare_F2_TextBox.Text)
         temp.Avfuktare(3) = DVal(Avfuktare_F3_TextBox.Text)
 
+        temp.Avfuktare_power(1) = DVal(Avfuktare_Power_F1_TextBox.Text)
+        temp.Avfuktare_power(2) = DVal(Avfuktare_Power_F2_TextBox.Text)
+        temp.Avfuktare_power(3) = DVal(Avfuktare_Power_F3_TextBox.Text)
+
+        temp.MoisterReducing_on = MoisterReducing_CheckBox.Checked
+        temp.MoisterReducing_value = DVal(MoisterReducing_TextBox.Text)
+
         temp.TorkFörlopp = FuktTal
         temp.TorkSlutvärde = FuktSlutvärde
 
