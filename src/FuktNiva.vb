@@ -194,6 +194,7 @@ Public Class FuktProduktion_Class
     Public Sub calc()
 
         ' Each result is the component area from Plan(0) times its source value.
+        YtterVägg_Result = Mother.Mother.Ytor.Plan(0).YtterVägg * YtterVägg_Source
         Tak_Result = Mother.Mother.Ytor.Plan(0).Tak * Tak_Source
         Bjälklag_underkant_Result = Mother.Mother.Ytor.Plan(0).Bjälklag_underkant * Bjälklag_underkant_Source
         Bjälklag_överkant_Result = Mother.Mother.Ytor.Plan(0).Bjälklag_överkant * Bjälklag_överkant_Source
