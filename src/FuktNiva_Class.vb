@@ -254,7 +254,7 @@ Public Class FuktNiva_Class
 
         For j = 1 To 3
             Tot_FuktGenerering_Yttervägg_gph(j) = FuktGenerering_Yttervägg(j) * Building.GEOMETRI.Yta_Yttervägg
-            Tot_FuktGenerering_Tak_gph(j) = FuktGenerering_Tak(j) * Building.GEOMETRI.TakArea
+            Tot_FuktGenerering_Tak_gph(j) = FuktGenerering_Tak(j) * Building.GEOMETRI.Yta_Tak
             Tot_FuktGenerering_Bjkl_ovansida_gph(j) = FuktGenerering_Bjkl_ovansida(j) * Building.GEOMETRI.Yta_Bjkl_ovansida
             Tot_FuktGenerering_Bjkl_undersida_gph(j) = FuktGenerering_Bjkl_undersida(j) * Building.GEOMETRI.Yta_Bjkl_undersida
             Tot_FuktGenerering_Grund_gph(j) = FuktGenerering_Grund(j) * Building.GEOMETRI.Yta_Grund

@@ -514,6 +514,7 @@ Public Class Geometri_Class
                 TakArea = Z * Längd
             End If
             TotalareaToAir = TotalFasadarea + TakArea
+            Yta_Tak = TakArea
 
             Dim Index_ As Integer
             ' Seed rates per FasIndex 0 to 4. CalcFlow overwrites rows 1 to 3 for every month it
