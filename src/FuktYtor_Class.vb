@@ -68,7 +68,7 @@ Public Class FuktYtor_Class
                         Index = Load_Var_D(Index, Planetshöjd)
                     Case Else
                         If InStr(GS.Part(Index).Name, "FuktYtor") > 0 Then
-                            BlockName = Load_Var_S(Index, Version)
+                            Load_Var_S(Index, BlockName)
                             If BlockName = "START" Then Index += 1
                             If BlockName = "END" Then
                                 Index += 1
@@ -141,7 +141,7 @@ Public Class FuktYtor_Class
             Planetshöjd = ALT(1).GEOMETRI.Våning(Index).HöjdTillTak
             ' Only floor 1 gets foundation area. Example: width 10 and length 20 give 200.
             If Index = 1 Then Plan(Index).Grund = ByggnadensBredd * ByggnadensLängd Else Plan(Index).Grund = 0
-            Plan(Index).Yttervägg = ByggnadensBredd * ByggnadensLängd * 2 * Planetshöjd
+            Plan(Index).Yttervägg = (ByggnadensBredd + ByggnadensLängd) * 2 * Planetshöjd
             If Index = AntalPlan Then Plan(Index).Tak = ByggnadensBredd * ByggnadensLängd Else Plan(Index).Tak = 0
             ' Only floors strictly between the first and the last get an underside slab. With one
             ' floor, floor 1 gets both the foundation and the roof.
