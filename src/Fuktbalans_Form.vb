@@ -423,16 +423,17 @@ Public Class Fuktbalans_Form
 
         Dim Vattentillförsel_Från_Ute, X_Ute_Med_Vatten, Inne_Med_Vatten As Double
 
-        ' If airflow or outdoor density is zero, this is zero. The division below then gives
-        ' Infinity or NaN as a Double rather than raising an error.
-        Vattentillförsel_Från_Ute = Luftflöde * Densitet_Ute
+        ' If airflow, outdoor density or outdoor X is zero, this is zero. The division below then
+        ' gives Infinity or NaN as a Double rather than raising an error. l/s times kg/m³ is g/s of
+        ' air, and times g/kg divided by 1000 it is g/s of water.
+        Vattentillförsel_Från_Ute = Luftflöde * Densitet_Ute * X_Ute / 1000
         TextBox_Vattentillförsel_utifrån.Text = Format$(Vattentillförsel_Från_Ute, "0.0")
         TextBox_Vattentillförsel_utifrån.BackColor = Color.LightGreen
 
         Inne_Med_Vatten = Vattentillförsel_Från_Ute + Fuktgenerering_Inne
-        ' Outdoor X is scaled by total moisture input over the outdoor supply. With airflow 20 and
-        ' outdoor density 1.2, the supply is 24. Adding 2 of indoor generation gives 26, so an
-        ' outdoor X of 8.0 becomes 8.0 * 26 / 24 ≈ 8.7 g/kg.
+        ' Outdoor X is scaled by total moisture input over the outdoor supply. With airflow 20,
+        ' outdoor density 1.2 and outdoor X 8.0, the supply is 0.192. Adding 0.2 of indoor
+        ' generation gives 0.392, so an outdoor X of 8.0 becomes 8.0 * 0.392 / 0.192 ≈ 16.3 g/kg.
         X_Ute_Med_Vatten = X_Ute * Inne_Med_Vatten / Vattentillförsel_Från_Ute
 
         TextBox_X_Inne.Text = Format$(X_Ute_Med_Vatten, "0.0")
