@@ -67,7 +67,7 @@ Public Class Fuktinnehållivägg_Form
             If Fukthalt_Min > Fuktnivåer(i) Then Fukthalt_Min = Fuktnivåer(i)
 
 
-            Diffhast(i) = NumVal(Fukthalt_TextBox(i).Text)
+            Diffhast(i) = NumVal(DiffHast_TextBox(i).Text)
             If Diffhast(i) < 0 Then Diffhast(i) = 0
             If Diffhast(i) > 1000 Then Diffhast(i) = 1000
             ' Math.Log10 of a value clamped to 0 gives negative infinity, which then reaches the
@@ -128,8 +128,9 @@ Public Class Fuktinnehållivägg_Form
             FukThalt_Scale = 10
         End If
         X_Diff = Fukthalt_Max - Fukthalt_Min
-        ' If all breakpoints share one value, Y_Diff is 0 and Get_DHY divides by zero.
+        ' If all breakpoints share one value, Y_Diff would be 0, so a span of one decade is used.
         Y_Diff = X_Min - Y_Min
+        If Y_Diff = 0 Then Y_Diff = 1
 
         Dim Scale(14) As Double
         Scale(0) = 1
@@ -193,7 +194,7 @@ Public Class Fuktinnehållivägg_Form
             point2.Y = point1.Y
             ' The dot's box starts 5 px above the point. Adding 5 afterwards returns to the
             ' point's level for the connecting line, which is drawn only from the second point on.
-            point1.X = Get_DHX(bmp, Fuktnivåer(i), 0, 100) - 0.5
+            point1.X = Get_DHX(bmp, Fuktnivåer(i), 0, 100) - 5
             point1.Y = Get_DHY(bmp, Diffhast_Log(i), Y_Min, Y_Diff) - 5
 
             Dim rec As New Rectangle(point1, size)
