@@ -287,6 +287,7 @@ Public Class Fukttillskott
 
                     ' Values are added in the same order as the table columns, Chock first and
                     ' Fasader last; the columns are the ones Series(0) to Series(6) bind to below.
+                    xField = ALT(1).Schedule.MV(ConstrNr).Display_Name_Short
                     tabell.Rows.Add(xField, Txt7, Txt6, Txt5, Txt4, Txt3, Txt2, Txt1)
 
                 End If
