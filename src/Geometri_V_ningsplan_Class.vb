@@ -119,6 +119,10 @@ Public Class Geometri_Våningsplan_Class
         For F As Integer = 1 To 3
             S = S & "<" & MotherName & "..Fan_Flow_Data(" & F & ")>" & Fan_Flow_Data(F) & "</>" & EndOfLineSign
             S = S & "<" & MotherName & "..Fan_SFP_Data(" & F & ")>" & Fan_SFP_Data(F) & "</>" & EndOfLineSign
+            S = S & "<" & MotherName & "..Fan_Flow_In_Data(" & F & ")>" & Fan_Flow_In_Data(F) & "</>" & EndOfLineSign
+            S = S & "<" & MotherName & "..Fan_SFP_In_Data(" & F & ")>" & Fan_SFP_In_Data(F) & "</>" & EndOfLineSign
+            S = S & "<" & MotherName & "..Fan_Flow_Out_Data(" & F & ")>" & Fan_Flow_Out_Data(F) & "</>" & EndOfLineSign
+            S = S & "<" & MotherName & "..Fan_SFP_Out_Data(" & F & ")>" & Fan_SFP_Out_Data(F) & "</>" & EndOfLineSign
         Next
 
         For F As Integer = 1 To 5
@@ -211,12 +215,11 @@ Public Class Geometri_Våningsplan_Class
                 Case "Fasade(4)" : Dim ThisPart As String = Replace(Text, "Fasade(4)|", "") : Fasade(4).SetData(ThisPart)
                 Case "Fasade(5)" : Dim ThisPart As String = Replace(Text, "Fasade(5)|", "") : Fasade(5).SetData(ThisPart)
 
-                ' An unknown name shows a message and then End stops the whole application, so
-                ' every tag GetSavestring writes, including those written by each Fasade, needs a
-                ' Case here.
+                ' An unknown name shows a message and the entry is skipped, so every tag
+                ' GetSavestring writes, including those written by each Fasade, needs a Case here.
                 Case Else
                     MsgBox("Hittar inte " & vbCrLf & Name & vbCrLf & Text & vbCrLf & " i class Geometri_Våningsplan_Class!")
-                    End
+                    Exit Sub
             End Select
 
         Catch ex As Exception
@@ -235,6 +238,7 @@ Public Class Geometri_Våningsplan_Class
                     Case "Höjd" : Index = Load_Var_D(Index, Höjd)
                     Case "TotalHöjdTillGolv" : Index = Load_Var_D(Index, TotalHöjdTillGolv)
                     Case "TotalHöjdTillTak" : Index = Load_Var_D(Index, TotalHöjdTillTak)
+                    Case Else : Index += 1
                 End Select
             Loop
         End If
