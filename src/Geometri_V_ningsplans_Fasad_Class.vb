@@ -15,13 +15,12 @@ Public Class Geometri_Våningsplans_Fasad_Class
     Public CalcedFlow As Double
     Public Parts As New FacadePartsClass
     ''' <summary>
-    ''' Field initializers run before the body of Sub New, so Building is still Nothing when these
-    ''' four shells are created. Assigning it in the constructor does not reach them.
+    ''' These four shells are created in Sub New, after Building has been assigned.
     ''' </summary>
-    Public Wall As New ShellClass(Building, "Wall")
-    Public Window_ As New ShellClass(Building, "Window")
-    Public Roof As New ShellClass(Building, "Roof")
-    Public Floor As New ShellClass(Building, "Floor")
+    Public Wall As ShellClass
+    Public Window_ As ShellClass
+    Public Roof As ShellClass
+    Public Floor As ShellClass
     ''' <summary>
     ''' Arrays are indexed (Prop 0..3, MonthTotal 0..600).
     ''' </summary>
@@ -55,6 +54,10 @@ Public Class Geometri_Våningsplans_Fasad_Class
         Name = Name_
         VåningsNr = VåningsNr_
         Index = Index_
+        Wall = New ShellClass(Building, "Wall")
+        Window_ = New ShellClass(Building, "Window")
+        Roof = New ShellClass(Building, "Roof")
+        Floor = New ShellClass(Building, "Floor")
         ' Only facade index 1 gets a default auxiliary opening, 1.0 × 2.0 × 1 = 2.0. Slots 2 and 3
         ' and all other facades start at 0.
         If Index = 1 Then
@@ -148,7 +151,7 @@ Public Class Geometri_Våningsplans_Fasad_Class
                 Case "IsRoof"
                     IsRoof = InLine
                 Case "Name"
-                    Line = InLine
+                    Me.Name = InLine
                 Case "Valid"
                     Valid = InLine
                 Case "CalcedFlow"
@@ -186,13 +189,13 @@ Public Class Geometri_Våningsplans_Fasad_Class
                 Case "UE_General"
                     UE_General = InLine
                 Case Else
-                    ' An unknown field name shows a message and End then terminates the whole
-                    ' application. Unlike an exception, loading does not continue.
+                    ' An unknown field name shows a message and the entry is skipped, so
+                    ' loading continues with the next entry.
                     MsgBox("Hittar inte " & vbCrLf & _
                            Name & vbCrLf & _
                            Text & vbCrLf & _
                            " i class Geometri_Våningsplans_Fasad_Class!")
-                    End
+                    Exit Sub
 
             End Select
 
@@ -258,7 +261,7 @@ Public Class Geometri_Våningsplans_Fasad_Class
             TotalPressure(Prop, MonthTotal) = WindPressure(Prop, MonthTotal) - BasePressure
         End If
 
-        If Building.Leakage_Wall(Fas).SBredd < 0.000001 Then
+        If Building.Leakage_Roof(Fas).SBredd < 0.000001 Then
             WindLeftPart = 0.0#
         Else
             WindLeftPart = (48.0# * _
@@ -510,11 +513,6 @@ Public Class Geometri_Våningsplans_Fasad_Class
 
 
             Dim IsPos As Integer
-            If WindPressure(Prop, MonthTotal) > 0 Then
-                IsPos = -1
-            Else
-                IsPos = 1
-            End If
 
             ' In this method Bastryck is added to the total, and the total is forced to 0 unless
             ' chimney pressure is positive.
@@ -522,6 +520,12 @@ Public Class Geometri_Våningsplans_Fasad_Class
                 TotalPressure(Prop, MonthTotal) = WindPressure(Prop, MonthTotal) - Våning.ChimneyPressure(Prop, MonthTotal) + ALT(1).GEOMETRI.Bastryck(Prop, MonthTotal)
             Else
                 TotalPressure(Prop, MonthTotal) = 0.0#
+            End If
+
+            If TotalPressure(Prop, MonthTotal) > 0 Then
+                IsPos = -1
+            Else
+                IsPos = 1
             End If
 
             Dim AreaWindFlow As Double = Building.Leakage_Roof(Fas).AA
@@ -550,12 +554,13 @@ Public Class Geometri_Våningsplans_Fasad_Class
 
 
             If LeakFlow_m3ph(Prop, MonthTotal) > 0.0# Then
-                ' Here In and Out are accumulated with += and Out keeps the negative sign.
-                ' CalcFlow_Roof and CalcFlow_Wall overwrite them and store Out as a positive
-                ' value.
-                LeakFlow_In_m3ph(Prop, MonthTotal) += LeakFlow_m3ph(Prop, MonthTotal)
+                ' In and Out are overwritten and Out is stored as a positive value, as in
+                ' CalcFlow_Roof and CalcFlow_Wall.
+                LeakFlow_In_m3ph(Prop, MonthTotal) = LeakFlow_m3ph(Prop, MonthTotal)
+                LeakFlow_Out_m3ph(Prop, MonthTotal) = 0.0#
             Else
-                LeakFlow_Out_m3ph(Prop, MonthTotal) += LeakFlow_m3ph(Prop, MonthTotal)
+                LeakFlow_In_m3ph(Prop, MonthTotal) = 0.0#
+                LeakFlow_Out_m3ph(Prop, MonthTotal) = -LeakFlow_m3ph(Prop, MonthTotal)
 
             End If
 
@@ -637,9 +642,11 @@ Public Class Geometri_Våningsplans_Fasad_Class
             LeakFlow_m3ph(Prop, MonthTotal) = ((AreaAuxFlowWall * 3600.0#) * temp5Wall + (AreaWindFlowFra * 3600.0#) * (-temp3Window + RotTemp2Window) + temp4Aux) * -IsPos
  
             If LeakFlow_m3ph(Prop, MonthTotal) > 0 Then
-                LeakFlow_In_m3ph(Prop, MonthTotal) += LeakFlow_m3ph(Prop, MonthTotal)
+                LeakFlow_In_m3ph(Prop, MonthTotal) = LeakFlow_m3ph(Prop, MonthTotal)
+                LeakFlow_Out_m3ph(Prop, MonthTotal) = 0.0#
             Else
-                LeakFlow_Out_m3ph(Prop, MonthTotal) += LeakFlow_m3ph(Prop, MonthTotal)
+                LeakFlow_In_m3ph(Prop, MonthTotal) = 0.0#
+                LeakFlow_Out_m3ph(Prop, MonthTotal) = -LeakFlow_m3ph(Prop, MonthTotal)
             End If
 
         End If
@@ -738,7 +745,7 @@ Public Class Geometri_Våningsplans_Fasad_Class
 
     End Function
     ''' <summary>
-    ''' The Name parameter shadows the Name field, so the value saved as "Name" is the argument.
+    ''' The Name parameter is the block name; the facade's own Name field is saved as "Name".
     ''' </summary>
     Sub Savedata(ByVal Name As String)
         Dim BlockN As String
@@ -753,7 +760,7 @@ Public Class Geometri_Våningsplans_Fasad_Class
 
         GS.All &= Save_Var_S("Version", Version)
         GS.All &= Save_Var_I("Index", Index)
-        GS.All &= Save_Var_S("Name", Name)
+        GS.All &= Save_Var_S("Name", Me.Name)
         GS.All &= Save_Var_B("Valid", Valid)
 
 
