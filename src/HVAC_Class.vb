@@ -157,9 +157,9 @@ Public Class HVAC_Class
                         Dim ss As String = "T(" & i & ";" & e & ";" & k & ")|"
                         Dim Rest As String = Replace(Text, ss, "")
                     Case Else
-                        ' End stops the whole application after this message.
+                        ' The unknown entry is skipped after this message.
                         MsgBox("Hittar inte " & Variable & " i class HVAC_Class!")
-                        End
+                        Exit Sub
                 End Select
                 Exit Sub
 
@@ -244,7 +244,10 @@ Public Class HVAC_Class
                             ' returns the index of the line after the block.
                             If T1 = Block Then
                                 Dim A1 As String = GS.Part(I1).Data
-                                If A1 = "START" Then I1 += 1
+                                If A1 = "START" Then
+                                    I1 += 1
+                                    Continue While
+                                End If
                                 If A1 = "END" Then
                                     I1 += 1
                                     Return I1 'Hela arrayen är laddad
