@@ -188,9 +188,11 @@ Public Class HVAC_Form
                 Sammatemp_CheckBox_3.Checked = ALT(1).HVAC.SameIndoorTemp(3)
             End If
         Next
-        TextBox_Fan_1.Text = ALT(1).HVAC.Fan(1)
-        TextBox_Fan_2.Text = ALT(1).HVAC.Fan(2)
-        TextBox_Fan_3.Text = ALT(1).HVAC.Fan(3)
+        If ALT(1).HVAC IsNot Nothing Then
+            TextBox_Fan_1.Text = ALT(1).HVAC.Fan(1)
+            TextBox_Fan_2.Text = ALT(1).HVAC.Fan(2)
+            TextBox_Fan_3.Text = ALT(1).HVAC.Fan(3)
+        End If
     End Sub
 
     ''' <summary>
