@@ -114,10 +114,10 @@ Public Class HVAC_T_Class
                 Case "DeltaDynamicViscosity"
                     DeltaDynamicViscosity = Text_var
                 Case Else
-                    ' An unknown name shows a message and then End stops the whole program, so
-                    ' every tag written by GetSavestring needs a Case here.
+                    ' An unknown name shows a message and the entry is skipped, so every tag
+                    ' written by GetSavestring needs a Case here.
                     MsgBox("Hittar inte " & Name & " i class HVAC_T_Class!")
-                    End
+                    Exit Sub
             End Select
 
 
@@ -145,10 +145,10 @@ Public Class HVAC_T_Class
 
         ' DeltaTemp is set first because the two Delta lines below are computed from it.
         DeltaTemp = IndoorTemp - OutdoorTemp
-        ' For 20 degrees: 293.15 * 1.25 / 273.15 gives about 1.342.
-        IndoorAirDensity = ((273.15 + IndoorTemp) * 1.25 / 273.15)
-        OutdoorAirDensity = ((273.15 + OutdoorTemp) * 1.25 / 273.15)
-        DeltaAirDensity = ((273.15 + DeltaTemp) * 1.25 / 273.15)
+        ' For 20 degrees: 273.15 * 1.25 / 293.15 gives about 1.165.
+        IndoorAirDensity = (273.15 * 1.25 / (273.15 + IndoorTemp))
+        OutdoorAirDensity = (273.15 * 1.25 / (273.15 + OutdoorTemp))
+        DeltaAirDensity = (273.15 * 1.25 / (273.15 + DeltaTemp))
         ' For 20 degrees: (17.1 + 0.98) / 10^6 gives 1.808E-5.
         IndoorDynamicViscosity = (17.1 + 0.049 * IndoorTemp) / (10 ^ 6)
         OutdoorDynamicViscosity = (17.1 + 0.049 * OutdoorTemp) / (10 ^ 6)
@@ -233,6 +233,7 @@ Public Class HVAC_T_Class
                             Data = ModuleMain.GS.Part(i1).Data
                             If Data = "START" Then
                                 i1 += 1 '(går vidare)
+                                Continue Do
                             End If
                             If Data = "END" Then
                                 i1 += 1
