@@ -31,7 +31,7 @@ Public Class Info_Form2
         DirectoryNameToList(3) = "SvebyTyp_2011_2040"
         '
         NameToList(4) = "Sveby filer för typiskt år 2021-2050"
-        DirectoryNameToList(4) = "SvebyTyp_2001_2050"
+        DirectoryNameToList(4) = "SvebyTyp_2021_2050"
         '
         For i = 15 To 30
             Counter = i - 10
@@ -171,7 +171,9 @@ Public Class Info_Form2
                 ' The path is set before the image is loaded. On failure the Catch restores the
                 ' old text.
                 Bild1_Länkadress_TextBox.Text = filePath
+                Dim oldImage As Image = PictureBox1.Image
                 PictureBox1.Image = Image.FromFile(filePath)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         Catch ex As Exception
             MsgBox("Den bilden gick inte att läsa in!")
@@ -217,7 +219,9 @@ Public Class Info_Form2
                 filePath = myFileDialog.FileName ' Retrieve the file path selected by the user.
 
                 Bild2_Länkadress_TextBox.Text = filePath
+                Dim oldImage As Image = PictureBox2.Image
                 PictureBox2.Image = Image.FromFile(filePath)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         Catch ex As Exception
             MsgBox("Den bilden gick inte att läsa in!")
@@ -249,9 +253,9 @@ Public Class Info_Form2
         ALT(1).Konsulter = TextBox_Konsulter.Text
         ALT(1).Projektbeskrivning = TextBox_Projektbeskrivning.Text
 
-        ' The climate files are reloaded only when the site name differs from the current one.
-        ' Otherwise CLIMATE is left untouched.
-        IsDifferent = Not (CLIMATE.Site = MyCLIMATE.Site)
+        ' The climate files are reloaded only when the site name or climate file differs from the
+        ' current one. Otherwise CLIMATE is left untouched.
+        IsDifferent = Not (CLIMATE.Site = MyCLIMATE.Site AndAlso CLIMATE.Klimatfil = MyCLIMATE.Klimatfil)
         If IsDifferent Then
             CLIMATE.Site = MyCLIMATE.Site
             CLIMATE.Klimatfil = MyCLIMATE.Klimatfil
@@ -416,7 +420,7 @@ Public Class Info_Form2
     Private Sub Site_ListBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Site_ListBox.SelectedIndexChanged
         SelectedSite = Site_ListBox.SelectedIndex
         ' The OK button is enabled only once a real entry is selected. A cleared list gives -1.
-        If SelectedSite >= 0 Then SelectSite_OK_Button.Enabled = True
+        SelectSite_OK_Button.Enabled = (SelectedSite >= 0)
     End Sub
 
     Private Sub FileType_ComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles FileType_ComboBox.SelectedIndexChanged
