@@ -9,12 +9,15 @@ Public Class KillBackGrounds
     Private Sub KillExcelProcess()
         Dim instances As Process() = Process.GetProcesses
         For Each instance As Process In instances
-            If UCase(instance.ProcessName) = "BV2" Then instance.Kill()
+            If UCase(instance.ProcessName) = "BV2" Then
+                instance.Kill()
+                instance.WaitForExit()
+            End If
         Next
 
 
-        My.Computer.Registry.CurrentUser.DeleteSubKey("Software\IXRERIA Energy Management AB")
-        My.Computer.Registry.CurrentUser.DeleteSubKey("Software\BV2")
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\IXRERIA Energy Management AB", False)
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\BV2", False)
         ' A failed rename is reported in a message box, and the error is not rethrown.
         Try
             My.Computer.FileSystem.RenameDirectory("c:\Program Files (x86)\BV2", "BV2_old")
