@@ -408,7 +408,7 @@ Public Class FileDataBlock_Class
 
             GS.All &= Save_Var_S("Array", Array, -1, -1)
             GS.All &= Save_Var_S("Type", Type, -1, -1)
-            GS.All &= Save_Var_S("Name", Name, -1, -1)
+            GS.All &= Save_Var_S("Name", Me.Name, -1, -1)
             GS.All &= Save_Var_S("Data", Data, -1, -1)
             GS.All &= Save_Var_B("Done", Done, -1, -1)
 
