@@ -17,6 +17,7 @@ Public Class Klimatskalvalue_class
         ' Cleared first so a field absent from the file reads as 0, not the default 6.
         Zero()
         While Index < GS.Nr And Index <= GS.Maxindex
+            Dim StartIndex As Integer = Index
             If GS.Part(Index).Name = "Version" Then Index = Load_Var_S(Index, Version)
             If GS.Part(Index).Name = "Uvärde" Then Index = Load_Var_D(Index, Uvärde)
             If GS.Part(Index).Name = "Area" Then Index = Load_Var_D(Index, Area)
@@ -28,6 +29,7 @@ Public Class Klimatskalvalue_class
                     Return Index
                 End If
             End If
+            If Index = StartIndex Then Index += 1
         End While
         Return Index
     End Function
