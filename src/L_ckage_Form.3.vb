@@ -148,9 +148,8 @@ Partial Public Class Läckage_Form
         Dim Ar As Double
         AB = DVal(Ab_Win_TextBox_1.Text)
         AL = DVal(Al_Win_TextBox_1.Text)
-        ' SB is read from the stored model, not from a text box. Values typed in this dialog only
-        ' reach it after OK stores them.
-        SB = DVal(ALT(1).GEOMETRI.Leakage_Window(1).SBredd)
+        ' SB is read from the gap width text box, so a typed value is used at once.
+        SB = DVal(Sbredd_Win_TextBox_1.Text)
 
         ' This guard avoids dividing by zero when either size is zero or empty. Math.Abs lets a
         ' negative product still count as nonzero.
@@ -187,7 +186,7 @@ Partial Public Class Läckage_Form
         Dim Ar As Double
         AB = DVal(Ab_Wall_TextBox_1.Text)
         AL = DVal(Al_Wall_TextBox_1.Text)
-        SB = DVal(ALT(1).GEOMETRI.Leakage_Wall(1).SBredd)
+        SB = DVal(Sbredd_Wall_TextBox_1.Text)
 
         If Math.Abs(AB * AL) > 0 Then
             Ar = ((AB + AL) * 2 * SB) / (AB * AL)
@@ -220,7 +219,7 @@ Partial Public Class Läckage_Form
         Dim Ar As Double
         AB = DVal(Ab_Roof_TextBox_1.Text)
         AL = DVal(Al_Roof_TextBox_1.Text)
-        SB = DVal(ALT(1).GEOMETRI.Leakage_Roof(1).SBredd)
+        SB = DVal(Sbredd_Roof_TextBox_1.Text)
 
         If Math.Abs(AB * AL) > 0 Then
             Ar = ((AB + AL) * 2 * SB) / (AB * AL)
@@ -423,8 +422,8 @@ Partial Public Class Läckage_Form
     Sub Change_Bm(ByVal I As Integer)
         AUX_B(Actual_Våning, Actual_Fas, I) = DVal(Get_Bm_TextBox(I).Text)
 
-        ' Only the current floor and face get a new Aux_Area. The copies to other faces and floors
-        ' below change AUX_B alone.
+        ' The current floor and face get a new Aux_Area here. Copies to other faces also update
+        ' Aux_Area, but the copies to other floors below change AUX_B alone.
         Aux_Area(Actual_Våning, Actual_Fas, I) = AUX_B(Actual_Våning, Actual_Fas, I) * AUX_H(Actual_Våning, Actual_Fas, I) * AUX_St(Actual_Våning, Actual_Fas, I)
         Get_LeakageArea_TextBox(I).Text = Aux_Area(Actual_Våning, Actual_Fas, I)
 
@@ -432,6 +431,9 @@ Partial Public Class Läckage_Form
             AUX_B(Actual_Våning, 1, I) = AUX_B(Actual_Våning, Actual_Fas, I)
             AUX_B(Actual_Våning, 2, I) = AUX_B(Actual_Våning, Actual_Fas, I)
             AUX_B(Actual_Våning, 3, I) = AUX_B(Actual_Våning, Actual_Fas, I)
+            Aux_Area(Actual_Våning, 1, I) = AUX_B(Actual_Våning, 1, I) * AUX_H(Actual_Våning, 1, I) * AUX_St(Actual_Våning, 1, I)
+            Aux_Area(Actual_Våning, 2, I) = AUX_B(Actual_Våning, 2, I) * AUX_H(Actual_Våning, 2, I) * AUX_St(Actual_Våning, 2, I)
+            Aux_Area(Actual_Våning, 3, I) = AUX_B(Actual_Våning, 3, I) * AUX_H(Actual_Våning, 3, I) * AUX_St(Actual_Våning, 3, I)
         End If
 
         If SammaPåAllaPlan_CheckBox.Checked Then
