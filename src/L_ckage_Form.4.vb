@@ -241,27 +241,36 @@ Partial Public Class Läckage_Form
 
     End Sub
     ''' <summary>
-    ''' Index 0 means the phase in MyFas. Each value is stored exactly as the box holds it, with no
-    ''' CF applied.
+    ''' Index 0 means the phase in MyFas. Each value is divided by the same CF that ShowMyFas
+    ''' applied before it is stored.
     ''' </summary>
     Sub SaveMyFas(Optional Index As Integer = 0)
         If Index = 0 Then Index = MyFas
+        Dim CF As Double = 1.0
+        Select Case TypiskLäckage(MyFas)
+            Case 1
+                CF = 1.25
+            Case 2
+                CF = 1
+            Case 3
+                CF = 0.8
+        End Select
 
-        MyGEOMETRI.Leakage_Window(Index).SBredd = NumVal(Sbredd_Win_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Wall(Index).SBredd = NumVal(Sbredd_Wall_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Roof(Index).SBredd = NumVal(Sbredd_Roof_TextBox_1.Text)
+        MyGEOMETRI.Leakage_Window(Index).SBredd = NumVal(Sbredd_Win_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Wall(Index).SBredd = NumVal(Sbredd_Wall_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Roof(Index).SBredd = NumVal(Sbredd_Roof_TextBox_1.Text) / CF
 
-        MyGEOMETRI.Leakage_Window(Index).SDjup = NumVal(Sdjup_Win_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Wall(Index).SDjup = NumVal(Sdjup_Wall_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Roof(Index).SDjup = NumVal(Sdjup_Roof_TextBox_1.Text)
+        MyGEOMETRI.Leakage_Window(Index).SDjup = NumVal(Sdjup_Win_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Wall(Index).SDjup = NumVal(Sdjup_Wall_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Roof(Index).SDjup = NumVal(Sdjup_Roof_TextBox_1.Text) / CF
 
-        MyGEOMETRI.Leakage_Window(Index).AB = NumVal(Ab_Win_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Wall(Index).AB = NumVal(Ab_Wall_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Roof(Index).AB = NumVal(Ab_Roof_TextBox_1.Text)
+        MyGEOMETRI.Leakage_Window(Index).AB = NumVal(Ab_Win_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Wall(Index).AB = NumVal(Ab_Wall_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Roof(Index).AB = NumVal(Ab_Roof_TextBox_1.Text) / CF
 
-        MyGEOMETRI.Leakage_Window(Index).AL = NumVal(Al_Win_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Wall(Index).AL = NumVal(Al_Wall_TextBox_1.Text)
-        MyGEOMETRI.Leakage_Roof(Index).AL = NumVal(Al_Roof_TextBox_1.Text)
+        MyGEOMETRI.Leakage_Window(Index).AL = NumVal(Al_Win_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Wall(Index).AL = NumVal(Al_Wall_TextBox_1.Text) / CF
+        MyGEOMETRI.Leakage_Roof(Index).AL = NumVal(Al_Roof_TextBox_1.Text) / CF
 
 
     End Sub
@@ -508,18 +517,21 @@ Partial Public Class Läckage_Form
                     AUX_B_2(Actual_Våning, MyFas, Index) = NumVal(Data)
                     Carea = AUX_B_2(Actual_Våning, MyFas, Index) * Ch * Cst
                     ' Setting this box fires LeakageArea_TextBox_n_TextChanged while Ready is
-                    ' still True, so Aux_Area_2 receives NumVal of the two-decimal text rather
-                    ' than the full product. For example, B 0.123, H 1 and St 1 show 0.12, and
-                    ' that rounded value is what gets stored.
+                    ' still True, so Aux_Area_2 first receives NumVal of the two-decimal text.
+                    ' The full product is then stored over it. For example, B 0.123, H 1 and
+                    ' St 1 show 0.12, and 0.123 is what gets stored.
                     Get_LeakageArea_TextBox(Index).Text = VB.Format(Carea, "0.00")
+                    Aux_Area_2(Actual_Våning, MyFas, Index) = Carea
                 Case "H"
                     AUX_H_2(Actual_Våning, MyFas, Index) = NumVal(Data)
                     Carea = Cbm * AUX_H_2(Actual_Våning, MyFas, Index) * Cst
                     Get_LeakageArea_TextBox(Index).Text = VB.Format(Carea, "0.00")
+                    Aux_Area_2(Actual_Våning, MyFas, Index) = Carea
                 Case "St"
                     AUX_St_2(Actual_Våning, MyFas, Index) = NumVal(Data)
                     Carea = Cbm * Ch * AUX_St_2(Actual_Våning, MyFas, Index)
                     Get_LeakageArea_TextBox(Index).Text = VB.Format(Carea, "0.00")
+                    Aux_Area_2(Actual_Våning, MyFas, Index) = Carea
                 ' A typed area is stored as it is and leaves B, H and St untouched. It can
                 ' disagree with their product until one of them is edited again.
                 Case "Area"
