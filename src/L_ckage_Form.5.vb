@@ -50,8 +50,9 @@ Partial Public Class Läckage_Form
         Dim Plan = Våningsplan_ComboBox.SelectedIndex + 1
         ' Setting these texts raises TextChanged. With Ready True, each one runs FanChanged, which
         ' writes both boxes back into the arrays of the newly selected plan.
+        Dim SFP = Fan_SFP_2(Plan, MyFas)
         TextBox_Fan_1.Text = Fan_Flow_2(Plan, MyFas)
-        TextBox_Fan_2.Text = Fan_SFP_2(Plan, MyFas)
+        TextBox_Fan_2.Text = SFP
     End Sub
 
     Private Sub TextBox_Fan_1_TextChanged_1(sender As Object, e As EventArgs) Handles TextBox_Fan_1.TextChanged
@@ -113,7 +114,7 @@ Partial Public Class Läckage_Form
                 End Select
 
                 FanResultat_Label.Text &= "För plan " & Plan & ", ger fläkten extra  " & S1 & vbCr
-                omsättningarPerTimme = Flow / Volym
+                omsättningarPerTimme = Flow / Volym * 3.6
                 Select Case omsättningarPerTimme
                     Case Is > 10
                         S1 = Format(omsättningarPerTimme, "0") & " omsättningar per timma"
@@ -189,6 +190,8 @@ Partial Public Class Läckage_Form
                 Fan_SFP_In_2(Våningsplan_ComboBox.SelectedIndex + 1, L) = Fan_SFP_In_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                 Fan_Flow_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, L) = Fan_Flow_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                 Fan_SFP_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, L) = Fan_SFP_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
+                Fan_Flow_2(Våningsplan_ComboBox.SelectedIndex + 1, L) = Fan_Flow_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
+                Fan_SFP_2(Våningsplan_ComboBox.SelectedIndex + 1, L) = Fan_SFP_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                 If FanSamePlan_CheckBox.Checked = True Then
                     ' Inside this loop the In values are read from (selected plan, L). The lines
                     ' above have just set that slot equal to the MyFas values, so every plan gets
@@ -198,6 +201,8 @@ Partial Public Class Läckage_Form
                         Fan_SFP_In_2(Planen, L) = Fan_SFP_In_2(Våningsplan_ComboBox.SelectedIndex + 1, L)
                         Fan_Flow_Out_2(Planen, L) = Fan_Flow_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                         Fan_SFP_Out_2(Planen, L) = Fan_SFP_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
+                        Fan_Flow_2(Planen, L) = Fan_Flow_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
+                        Fan_SFP_2(Planen, L) = Fan_SFP_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                     Next Planen
                 End If
             Next L
@@ -219,6 +224,8 @@ Partial Public Class Läckage_Form
                 Fan_SFP_In_2(Plan, MyFas) = Fan_SFP_In_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                 Fan_Flow_Out_2(Plan, MyFas) = Fan_Flow_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                 Fan_SFP_Out_2(Plan, MyFas) = Fan_SFP_Out_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
+                Fan_Flow_2(Plan, MyFas) = Fan_Flow_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
+                Fan_SFP_2(Plan, MyFas) = Fan_SFP_2(Våningsplan_ComboBox.SelectedIndex + 1, MyFas)
                 If FanSamefas_CheckBox.Checked = True Then
                     ' Reads (Plan, MyFas), which was filled from the selected plan just above.
                     ' Each plan's three phases therefore end up equal to the selected plan's MyFas
@@ -228,6 +235,8 @@ Partial Public Class Läckage_Form
                         Fan_SFP_In_2(Plan, L) = Fan_SFP_In_2(Plan, MyFas)
                         Fan_Flow_Out_2(Plan, L) = Fan_Flow_Out_2(Plan, MyFas)
                         Fan_SFP_Out_2(Plan, L) = Fan_SFP_Out_2(Plan, MyFas)
+                        Fan_Flow_2(Plan, L) = Fan_Flow_2(Plan, MyFas)
+                        Fan_SFP_2(Plan, L) = Fan_SFP_2(Plan, MyFas)
                     Next L
                 End If
             Next Plan
@@ -349,9 +358,10 @@ Partial Public Class Läckage_Form
     End Sub
 
     Private Sub Fasad_Spaltbredd_TextBox_Fas1_TextChanged(sender As Object, e As EventArgs) Handles Fasad_Spaltbredd_TextBox_Fas1.TextChanged
-        ' The gap width and depth handlers store their value without the Ready check and without
-        ' recomputing the result. The label changes only when section width or height is edited.
+        ' The gap width and depth handlers store their value without the Ready check. The label
+        ' changes only when section width, section height or this phase-1 gap width is edited.
         MyGEOMETRI.Leakage_Wall(1).SBredd = DVal(Fasad_Spaltbredd_TextBox_Fas1.Text)
+        ChangeFasad()
     End Sub
 
     Private Sub Fasad_Spaltdjup_TextBox_Fas1_TextChanged(sender As Object, e As EventArgs) Handles Fasad_Spaltdjup_TextBox_Fas1.TextChanged
@@ -405,9 +415,10 @@ Partial Public Class Läckage_Form
     End Sub
 
     Private Sub Fönster_Spaltbredd_TextBox_Fas1_TextChanged(sender As Object, e As EventArgs) Handles Fönster_Spaltbredd_TextBox_Fas1.TextChanged
-        ' As with the facade, this stores the value without the Ready check and without refreshing
+        ' As with the facade, this stores the value without the Ready check and refreshes
         ' ResultatWindow_Label.
         MyGEOMETRI.Leakage_Window(1).SBredd = DVal(Fönster_Spaltbredd_TextBox_Fas1.Text)
+        ChangeWindow()
     End Sub
 
     Private Sub Fönster_Spaltdjup_TextBox_Fas1_TextChanged(sender As Object, e As EventArgs) Handles Fönster_Spaltdjup_TextBox_Fas1.TextChanged
@@ -460,9 +471,10 @@ Partial Public Class Läckage_Form
     End Sub
 
     Private Sub Tak_Spaltbredd_TextBox_Fas1_TextChanged(sender As Object, e As EventArgs) Handles Tak_Spaltbredd_TextBox_Fas1.TextChanged
-        ' As with the facade, this stores the value without the Ready check and without refreshing
+        ' As with the facade, this stores the value without the Ready check and refreshes
         ' ResultatRoof_Label.
         MyGEOMETRI.Leakage_Roof(1).SBredd = DVal(Tak_Spaltbredd_TextBox_Fas1.Text)
+        ChangeRoof()
     End Sub
 
     Private Sub Tak_Spaltdjup_TextBox_Fas1_TextChanged(sender As Object, e As EventArgs) Handles Tak_Spaltdjup_TextBox_Fas1.TextChanged
