@@ -188,12 +188,12 @@ Partial Public Class Läckage_Form
             ' area, times 10000. With AB 1, AL 2 and Sbredd 0.001: 6 * 0.001 / 2 * 10000 = 30.
             ' Only entry 1 of Leakage_Wall and Sbredd_Fasad is read, so every floor gets the same
             ' Alfa. A zero AB or AL gives Infinity or NaN, not an exception, and that text reaches
-            ' the label. With Alfa 30, Q_GP 180 and FönsterArea 20, Q_F = 30 * 180 * 20 / 10000 =
-            ' 10.8.
-            Q_F(i) = Alfa * Q_GP * ALT(1).GEOMETRI.FönsterArea / 10000
+            ' the label. With Alfa 30, Q_GP 180 and FönsterArea 20, Q_F = 30 * 180 * (100 - 20) /
+            ' 100 / 10000 = 0.432.
+            Q_F(i) = Alfa * Q_GP * (100 - ALT(1).GEOMETRI.FönsterArea) / 100 / 10000
             'Q_W
             Alfa = (MyGEOMETRI.Leakage_Window(1).AB + MyGEOMETRI.Leakage_Window(1).AL) * 2 * Sbredd_Fönster(1) / (MyGEOMETRI.Leakage_Window(1).AB * MyGEOMETRI.Leakage_Window(1).AL) * 10000
-            ' Same product as Q_F, with FönsterArea also divided by 100. With the figures above,
+            ' Same product as Q_F, with the window share FönsterArea / 100. With the figures above,
             ' 30 * 180 * 20 / 100 / 10000 = 0.108.
             Q_W(i) = Alfa * Q_GP * ALT(1).GEOMETRI.FönsterArea / 100 / 10000
             'Q_T
@@ -237,15 +237,15 @@ Partial Public Class Läckage_Form
 
         Next
 
-        ' Only rows 1 to AntalVåningar are set here. Rows above that keep whatever visibility they
-        ' had. Column 3 follows CalcRoof, so roof values are still computed and written when the
+        ' Rows 1 to AntalVåningar are shown here. Rows above that are hidden. Column 3 follows
+        ' CalcRoof, so roof values are still computed and written when the
         ' column is hidden.
-        For i = 1 To AntalVåningar
+        For i = 1 To 10
             For j = 0 To 5
                 If j = 3 Then
-                    GetLabel(j, i).Visible = CalcRoof
+                    GetLabel(j, i).Visible = CalcRoof AndAlso i <= AntalVåningar
                 Else
-                    GetLabel(j, i).Visible = True
+                    GetLabel(j, i).Visible = i <= AntalVåningar
                 End If
             Next
         Next
