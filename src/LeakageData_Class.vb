@@ -143,6 +143,9 @@ Public Class LeakageData_Class
 
             While Pointer < GS.Nr And Pointer <= PartCount
                 Select Case GS.Part(Pointer).Name
+                    Case "Version"
+                        LoadVersion = GS.Part(Pointer).Data
+                        Pointer = Pointer + 1
                     Case "SBredd"
                         Pointer = Load_Var_D(Pointer, SBredd)
                     Case "SDjup"
@@ -292,7 +295,7 @@ Public Class LayerClass
             GS.All += Save_Var_S("Version", Version)
             GS.All += Save_Var_S("Name", Name)
             GS.All += Save_Var_B("IsR", IsR)
-            GS.All += Save_Var_I("Tjocklek", Tjocklek)
+            GS.All += Save_Var_D("Tjocklek", Tjocklek)
             GS.All += Save_Var_D("Lambda", Lambda)
             GS.All += Save_Var_D("Rvärde", Rvärde)
 
@@ -343,7 +346,6 @@ Public Class FacadePartsClass
         'I m3 / h och byggnadsdel
         Aux.Airflow_m3ph(Pres, Month) = Value
         If Math.Abs(Value) > 0 Then
-            Total.Airflow_m3ph(Pres, Month) += Value
             Total.Airflow_m3ph(Pres, Month) += Value
         End If
 
