@@ -292,9 +292,9 @@ Partial Public Class MashinePark_Form
             ' Start_Månad still holds the offset of the year being left, so the boxes go back to
             ' that year's months. It must only be updated after this loop.
             For Månad = 1 To 12
-                MyMPA.Mashines(Maskin).Användande.Face(1).AntalPerMånadsvärden(Start_Månad + Månad) = NumVal(GetFasTextBox(1, Månad).Text)
-                MyMPA.Mashines(Maskin).Användande.Face(2).AntalPerMånadsvärden(Start_Månad + Månad) = NumVal(GetFasTextBox(2, Månad).Text)
-                MyMPA.Mashines(Maskin).Användande.Face(3).AntalPerMånadsvärden(Start_Månad + Månad) = NumVal(GetFasTextBox(3, Månad).Text)
+                EditData(1, Start_Månad + Månad) = GetFasTextBox(1, Månad).Text
+                EditData(2, Start_Månad + Månad) = GetFasTextBox(2, Månad).Text
+                EditData(3, Start_Månad + Månad) = GetFasTextBox(3, Månad).Text
             Next
         End If
         ' Year index to month offset: index 2 (År 3) gives Start_Månad 24, so boxes 1..12 map to
