@@ -203,8 +203,12 @@ Partial Public Class MashinePark_Form
             p1.Y = 2
 
             g.DrawLine(BPen, p0, p1)
+            RPen.Dispose() : GPen.Dispose() : BPen.Dispose()
+            g.Dispose()
 
+            Dim OldImage As Image = PB.Image
             PB.Image = bmp
+            If OldImage IsNot Nothing Then OldImage.Dispose()
 
         End If
         ' Runs even when nothing was drawn. It processes pending window messages so the new
@@ -406,7 +410,7 @@ Partial Public Class MashinePark_Form
             ' Box 1 is seeded from the last edited box, then copied to boxes 2 to 12, which are
             ' hidden but keep the value. Each Text assignment that changes the text raises
             ' TextChanged, so SetMonthValue and a full redraw run once per such box.
-            GetFasTextBox(1, 1).Text = GetFasTextBox(1, LastEdit(1)).Text
+            GetFasTextBox(1, 1).Text = EditData(1, LastEdit(1))
             For å As Integer = 2 To 12
                 GetFasTextBox(1, å).Text = GetFasTextBox(1, 1).Text
                 GetFasTextBox(1, å).Visible = False
@@ -421,7 +425,7 @@ Partial Public Class MashinePark_Form
     End Sub
     Private Sub Sammatemp_CheckBox_2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sammatemp_CheckBox_2.CheckedChanged
         If Sammatemp_CheckBox_2.Checked Then
-            GetFasTextBox(2, 1).Text = GetFasTextBox(2, LastEdit(2)).Text
+            GetFasTextBox(2, 1).Text = EditData(2, LastEdit(2))
             For å As Integer = 2 To 12
                 GetFasTextBox(2, å).Text = GetFasTextBox(2, 1).Text
                 GetFasTextBox(2, å).Visible = False
@@ -434,7 +438,7 @@ Partial Public Class MashinePark_Form
     End Sub
     Private Sub Sammatemp_CheckBox_3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sammatemp_CheckBox_3.CheckedChanged
         If Sammatemp_CheckBox_3.Checked Then
-            GetFasTextBox(3, 1).Text = GetFasTextBox(3, LastEdit(3)).Text
+            GetFasTextBox(3, 1).Text = EditData(3, LastEdit(3))
             For å As Integer = 2 To 12
                 GetFasTextBox(3, å).Text = GetFasTextBox(3, 1).Text
                 GetFasTextBox(3, å).Visible = False
