@@ -293,6 +293,8 @@ Public Class Mashine_Park_Class
                 Result(0).Månadvärden(mv).VärmePower_gas = 0
                 Result(0).Månadvärden(mv).VärmePower_other = 0
                 Result(0).Månadvärden(mv).VärmePower = 0
+                Result(0).Månadvärden(mv).VärmePower_Termostat = 0
+                Result(0).Månadvärden(mv).VärmePower_NonTermostat = 0
             Next
         Next
 
