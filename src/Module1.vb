@@ -167,6 +167,7 @@ Public Class fuktberäkning_Class
             Case Else
                 Return -99999
         End Select
+        If DivY = -999 OrElse DivY + DivYPlus = -999 Then Return -999
         Return DeltaX / DivX * DivYPlus + DivY
     End Function
 
