@@ -140,6 +140,7 @@ Partial Module ModuleMain
               ' The 2 is added after graph() converts the width, so neighbouring months overlap by
               ' 2 units.
               RColor.Width = graph(yTemp - xStart) + 2
+              G.FillRectangle(Brushes.LightPink, RColor)
             Case 2
               FuktValue = ALT(1).FUKT.FuktTillskott(2, A)
               FirstValue = FuktValue * 50
@@ -147,6 +148,7 @@ Partial Module ModuleMain
               RColor.Height = graph.YHeight(FirstValue)
               RColor.X = graph.Xvalue(xStart)
               RColor.Width = graph(yTemp - xStart) + 2
+              G.FillRectangle(Brushes.LightGreen, RColor)
 
             Case 3
               FuktValue = ALT(1).FUKT.FuktTillskott(3, A)
@@ -155,6 +157,7 @@ Partial Module ModuleMain
               RColor.Height = graph.YHeight(FirstValue)
               RColor.X = graph.Xvalue(xStart)
               RColor.Width = graph(yTemp - xStart) + 2
+              G.FillRectangle(Brushes.LightBlue, RColor)
             Case 4
 
           End Select
@@ -466,6 +469,23 @@ Partial Module ModuleMain
 
     ' These coordinates are bitmap pixels, not chart units.
     G.FillEllipse(myBrush, 10, 10, 10, 10)
+    myFont.Dispose()
+    SysFont.Dispose()
+    sysFontHeader.Dispose()
+    myFontSub.Dispose()
+    sysFont_Button.Dispose()
+    Pen_MoistureCap_Solid_Red.Dispose()
+    Pen_MoistureCap_RoomAir_BLUE.Dispose()
+    Pen_Moisturecap_Outside_BLUE.Dispose()
+    Pen_NoMoisture__Grey_1.Dispose()
+    Pen_NoMoisturecap_Outside_2.Dispose()
+    Pen_MoistureCap_Outside_Grey.Dispose()
+    mySolidBrush1.Dispose()
+    mySolidBrush2.Dispose()
+    mySolidBrush3.Dispose()
+    myBrush.Dispose()
+    LineFirstValue.Dispose()
+    G.Dispose()
     RF_PictureBox.Image = HumBitmap
 
 
