@@ -109,18 +109,21 @@ Partial Module ModuleMain
                     ' Labels show one decimal place and sit at the segment's centre point.
                     G.DrawString(Format(DataMat(2, M), "0.0"), GraphFont, Brushes.Red, XF)
                     G.DrawLine(bF, XF, XF2)
+                    bF.Dispose()
                 Case 2
                     Dim bF As New Pen(Brushes.Green, 2)
                     'draw the line pice
                     G.DrawLine(bF, XF1, XF)
                     G.DrawString(Format(DataMat(2, M), "0.0"), GraphFont, Brushes.Green, XF)
                     G.DrawLine(bF, XF, XF2)
+                    bF.Dispose()
                 Case 3
                     Dim bF As New Pen(Brushes.Blue, 2)
                     'draw the line pice
                     G.DrawLine(bF, XF1, XF)
                     G.DrawString(Format(DataMat(2, M), "0.0"), GraphFont, Brushes.Blue, XF)
                     G.DrawLine(bF, XF, XF2)
+                    bF.Dispose()
 
             End Select
 
@@ -129,11 +132,14 @@ Partial Module ModuleMain
             G.DrawLine(bV, XV1, XV)
             G.DrawString(Format(DataMat(3, M), "0.0"), GraphFont, Brushes.Black, XV)
             G.DrawLine(bV, XV, XV2)
+            bV.Dispose()
             Dim bX As New Pen(Brushes.LightGray, 2)
             G.DrawLine(bX, p1, pM)
             G.DrawString(Format(DataMat(4, M), "0.0"), GraphFont, Brushes.LightGray, pM)
             G.DrawLine(bX, pM, p2)
+            bX.Dispose()
         End If
+        GraphFont.Dispose()
 
     End Sub
     ''' <summary>
@@ -211,6 +217,16 @@ Partial Module ModuleMain
             p2.X = CInt(X2)
             p3.X = CInt(X3)
         End If
+        GF.Dispose()
+        GF2.Dispose()
+        GFW.Dispose()
+        GUF.Dispose()
+        s1redpen.Dispose()
+        s2greenpen.Dispose()
+        s3bluepen.Dispose()
+        s4blackpen.Dispose()
+        s5graypen.Dispose()
+        s6lgraypen.Dispose()
     End Sub
 
 End Module
