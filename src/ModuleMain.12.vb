@@ -137,6 +137,7 @@ Partial Module ModuleMain
                             NewRect.Height = g2.YHeight(Temp_Value2)
                             NewRect.X = g2.Xvalue(Start)
                             NewRect.Width = g2(EndMonth - Start) + 2
+                            BildGraph.FillRectangle(Brushes.LightPink, NewRect)
 
                         Case 2
                             Temp_Value2 = ALT(1).FUKT.FuktTillskott(2, Years) * 50
@@ -144,6 +145,7 @@ Partial Module ModuleMain
                             NewRect.Height = g2.YHeight(Temp_Value2)
                             NewRect.X = g2.Xvalue(Start)
                             NewRect.Width = g2(EndMonth - Start) + 2
+                            BildGraph.FillRectangle(Brushes.LightGreen, NewRect)
 
                         Case 3
                             Temp_Value2 = ALT(1).FUKT.FuktTillskott(2, Years) * 50
@@ -151,6 +153,7 @@ Partial Module ModuleMain
                             NewRect.Height = g2.YHeight(Temp_Value2)
                             NewRect.X = g2.Xvalue(Start)
                             NewRect.Width = g2(EndMonth - Start) + 2
+                            BildGraph.FillRectangle(Brushes.LightBlue, NewRect)
 
                         Case 4
                             Temp_Value2 = 0
@@ -268,7 +271,7 @@ Partial Module ModuleMain
                     SummaF1(pos) = ALT(1).FUKT.RH_medfukt_2(pos, Mnd) * 10
                 End If
             Else
-                Fas = ALT(1).SCHEDULE.MV(1).FasIndex
+                Fas = ALT(1).SCHEDULE.MV(NumberOfMonth).FasIndex
                 If Fas = 0 Or Fas = 4 Then
                     SummaZ1(pos) = CLIMATE.MonthData(1).RelativeHumidity(pos)
                     SummaS1(pos) = CLIMATE.MonthData(1).RelativeHumidity(pos)
@@ -400,7 +403,7 @@ Partial Module ModuleMain
                                 EPoint = g2.SetPoint(Counter4, SummaQ1(fas1))
 
                                 BildGraph.DrawLine(TestPen, SPoint, EPoint)
-                                If fas1 = 2 Then BildGraph.DrawString(SummaH2(fas1) / 10, FS, Brushes.Red, SPoint)
+                                If fas1 = 2 Then BildGraph.DrawString(SummaQ2(fas1) / 10, FS, Brushes.Red, SPoint)
 
                             End If
 
@@ -416,7 +419,7 @@ Partial Module ModuleMain
                                 EPoint = g2.SetPoint(Counter4, SummaH1(fas1))
 
                                 BildGraph.DrawLine(TestPen, SPoint, EPoint)
-                                If fas1 = 2 Then BildGraph.DrawString(SummaF2(fas1) / 10, FS, Brushes.Green, SPoint)
+                                If fas1 = 2 Then BildGraph.DrawString(SummaH2(fas1) / 10, FS, Brushes.Green, SPoint)
                             End If
 
                             If FasToDraw = 3 Or FasToDraw = 4 Then
@@ -424,7 +427,7 @@ Partial Module ModuleMain
                                 If fas1 = 2 Then TestPen.Width = 3 Else TestPen.Width = 1
 
                                 SummaF2(fas1) = SummaF1(fas1)
-                                SummaF1(fas1) = ALT(1).FUKT.RH_medfukt_2(1, Years) * 10
+                                SummaF1(fas1) = ALT(1).FUKT.RH_medfukt_2(fas1, Years) * 10
 
                                 SPoint = g2.SetPoint(BlockMinX, SummaF2(fas1))
                                 EPoint = g2.SetPoint(Counter4, SummaF1(fas1))
@@ -564,6 +567,7 @@ Partial Module ModuleMain
         ellipseBrush = New System.Drawing.SolidBrush(ellipseColor)
 
         BildGraph.FillEllipse(ellipseBrush, 10, 10, 10, 10)
+        BildGraph.Dispose()
         RF_PictureBox.Image = Bild
     End Sub
 
