@@ -586,7 +586,13 @@ Partial Module ModuleMain
         DrawFase(2, Color.Green, GO, GraphPen, G, bFont)
         DrawFase(3, Color.Blue, GO, GraphPen, G, bFont)
 
+        G.Dispose()
         PB.Image = BM
+        aFont.Dispose()
+        bFont.Dispose()
+        cFont.Dispose()
+        FontMid.Dispose()
+        DefaultFont.Dispose()
 
     End Sub
 #End Region
@@ -691,6 +697,7 @@ Partial Module ModuleMain
                 B = GO.SetPoint(XPos - 5, YValue)
                 B2 = GO.SetPoint(XPos + 75, YValue)
                 G.DrawLine(Pen2, B, B2)
+                Pen2.Dispose()
                 B = GO.SetPoint(XPos, YValue + 25)
                 Select Case Fas
                     Case Is = 1 : G.DrawString("Fas 1", G_Font, Brushes.Red, B)
