@@ -92,16 +92,16 @@ Partial Module ModuleMain
                         ' Absolute values are used so that inflow and outflow through the same
                         ' facade add up instead of cancelling. Facades 1 to 4 of level 0 are
                         ' summed here.
-                        Ansource += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Facade.Airflow_m3ph(2, i))
-                        fromFableInter += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Fönster.Airflow_m3ph(2, i))
-                        EkstraAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Aux.Airflow_m3ph(2, i))
+                        Ansource += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Facade.Airflow_m3ph(2, i) / 3.6)
+                        fromFableInter += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Fönster.Airflow_m3ph(2, i) / 3.6)
+                        EkstraAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Aux.Airflow_m3ph(2, i) / 3.6)
                     Next
 
                     ' Facade 5 feeds the third column, which carries the roof label, so the
                     ' variable names here do not match the series titles.
-                    ExhastAir = Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(5).Parts.Facade.Airflow_m3ph(2, i))
-                    ExhastAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(5).Parts.Fönster.Airflow_m3ph(2, i))
-                    ExhastAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(5).Parts.Aux.Airflow_m3ph(2, i))
+                    ExhastAir = Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(5).Parts.Facade.Airflow_m3ph(2, i) / 3.6)
+                    ExhastAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(5).Parts.Fönster.Airflow_m3ph(2, i) / 3.6)
+                    ExhastAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(5).Parts.Aux.Airflow_m3ph(2, i) / 3.6)
 
                     fläktar = 0
                     ' Fan flows are summed over floors 1 to AntalVåningar without Math.Abs, so
