@@ -33,9 +33,10 @@ Partial Module ModuleMain
                     OpenFileDialog1.Filter = "SPS files (*.sps)|*.sps|All files (*.*)|*.*"
                 Case Else
                     MsgBox("Denna typ av block är ej implementerad! LoadMyBlock, " & Block.GetType.ToString)
+                    Exit Sub
             End Select
             OpenFileDialog1.Title = "Open File Dialog"
-            OpenFileDialog1.InitialDirectory = ALT(1).FileName
+            If ALT(1).FileName <> "" Then OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(ALT(1).FileName)
             OpenFileDialog1.FilterIndex = 1
             OpenFileDialog1.RestoreDirectory = True
 
@@ -78,8 +79,10 @@ Partial Module ModuleMain
                         Dim item As String = split(i)
                         ' "<Tag>value" becomes "Tag¤value", the form SetData receives. Any ".." in
                         ' the text becomes "|", and a leading "|" is removed.
-                        Dim nInParam As String = item.Replace(">", "¤")
-                        Dim nInParam3 As String = nInParam.Replace("<", "")
+                        Dim nInParam As String = item
+                        Dim gtPos As Integer = item.IndexOf(">"c)
+                        If gtPos >= 0 Then nInParam = item.Remove(gtPos, 1).Insert(gtPos, "¤")
+                        Dim nInParam3 As String = If(nInParam.StartsWith("<"), nInParam.Substring(1), nInParam)
                         Dim nInParam7 As String = nInParam3.Replace("..", "|")
                         If InStr(nInParam7, "|") = 1 Then
                             nInParam7 = Mid(nInParam7, 2)
@@ -97,6 +100,7 @@ Partial Module ModuleMain
             My.Application.DoEvents()
 
         Catch ex As Exception
+            MsgBox("Error in LoadMyBlock. " & vbCrLf & ex.ToString)
         End Try
     End Sub
 
@@ -138,7 +142,7 @@ Partial Module ModuleMain
         My.Application.DoEvents()
 
         SFDKUB.Title = "Open File Dialog"
-        SFDKUB.InitialDirectory = ALT(1).FileName
+        If ALT(1).FileName <> "" Then SFDKUB.InitialDirectory = Path.GetDirectoryName(ALT(1).FileName)
         SFDKUB.FilterIndex = 1
         SFDKUB.RestoreDirectory = True
 
@@ -178,7 +182,8 @@ Partial Module ModuleMain
                 LogFileText = System.IO.File.CreateText(FileNameFull)
                 LogFileText.WriteLine(SaveString)
             Else
-                LogFileText = System.IO.File.AppendText(SaveString)
+                LogFileText = System.IO.File.AppendText(FileNameFull)
+                LogFileText.WriteLine(SaveString)
             End If
 
             ' Every saved file ends with an "EOF -- " line stamped with the current time.
@@ -240,7 +245,7 @@ Partial Module ModuleMain
 
         Dim TempDouble As Double = Math.Abs(Value)
 
-        ' Only an exact zero gives "0". Tiny nonzero magnitudes fall through to the "p" branch.
+        ' Only an exact zero gives "0". Tiny nonzero magnitudes fall through to the "n" branch.
         If TempDouble = 0 Then Return "0"
         ' The limits are strict, so exactly 1000 stays unscaled as "1000.000".
         If TempDouble > 1000000000000.0# Then Return Format(Value / 1000000000000.0#, "0.000T")
@@ -248,7 +253,7 @@ Partial Module ModuleMain
         If TempDouble > 1000000.0# Then Return Format(Value / 1000000.0#, "0.000M")
         If TempDouble > 1000.0# Then Return Format(Value / 1000.0#, "0.000k")
         ' Below 1e-7 the value is multiplied by 1e9. From 1e-7 up to 1e-4 it is multiplied by 1e6.
-        If TempDouble < 0.0000001 Then Return Format(Value * 1000000000.0#, "0.000p")
+        If TempDouble < 0.0000001 Then Return Format(Value * 1000000000.0#, "0.000n")
         If TempDouble < 0.0001 Then Return Format(Value * 1000000.0#, "0.000y")
         If TempDouble < 0.001 Then Return Format(Value * 1000.0#, "0.000m")
         If TempDouble < 0.01 Then Return Format(Value, "0.00000")
@@ -376,7 +381,8 @@ Partial Module ModuleMain
                         LogFileText = System.IO.File.CreateText(FileNameFull)
                         LogFileText.WriteLine(TextLine)
                     Else
-                        LogFileText = System.IO.File.AppendText(TextLine)
+                        LogFileText = System.IO.File.AppendText(FileNameFull)
+                        LogFileText.WriteLine(TextLine)
                     End If
 
                     LogFileText.WriteLine("EOF -- " & Date.Now)
