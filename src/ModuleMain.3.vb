@@ -45,12 +45,12 @@ Partial Module ModuleMain
             Fnamebackup = getNewName(Backuparea & "\Backup.kub")
             If IO.Directory.Exists(Backuparea) Then
                 Dim d As New IO.DirectoryInfo(Backuparea)
-                Dim query = From f In d.GetFiles("*.kub") Order By f.CreationTime
+                Dim query = From f In d.GetFiles("Backup*.kub") Order By f.CreationTime
                 Dim N = query.Count
                 Dim NN As Integer = 0
                 If N >= Backuparea_MaxFiles And Backuparea_MaxFiles > 0 Then
                     For Each FI In query
-                        N = N
+                        FI.Delete()
                         NN = NN + 1
                         If NN > N - Backuparea_MaxFiles Then Exit For
                     Next
@@ -83,7 +83,7 @@ Partial Module ModuleMain
                     ' The text after the last </> is an empty record. It splits to one element, so
                     ' the Exit For below ends the loop there. Any other record without ">" also
                     ' ends the whole read, not just that record.
-                    For j = 0 To Antal
+                    For j = 0 To Antal - 1
                         F1 = LastRow
                         LastRow = Fra(j)
                         If LastRow IsNot Nothing Then
