@@ -419,7 +419,7 @@ Partial Module ModuleMain
 
             Cformat = Format(Data, Frmt)
             ' kolla om det fanns decimaler i hela tal och till och med bara en
-            nn = Cformat.Count - 1
+            nn = Cformat.Count
             Ch = Mid(Cformat, nn, 1)
 
             Do While Cformat.Count > 3 And Mid(Cformat, nn, 1) = "0"
