@@ -57,7 +57,7 @@ Partial Module ModuleMain
 
         ' Grows MV so that index Max_Project_Month exists, keeping the existing entries. The array
         ' is never shrunk here.
-        If ALT(1).SCHEDULE.MV.Length < Max_Project_Month Then
+        If ALT(1).SCHEDULE.MV.Length <= Max_Project_Month Then
             ReDim Preserve ALT(1).SCHEDULE.MV(Max_Project_Month)
         End If
 
@@ -340,7 +340,7 @@ Partial Module ModuleMain
                 Case 9
                     Return ("Sep")
                 Case 10
-                    Return ("Okt")
+                    Return ("Oct")
                 Case 11
                     Return ("Nov")
                 Case 12
@@ -397,7 +397,7 @@ Partial Module ModuleMain
                 Case 2
                     Return ("February")
                 Case 3
-                    Return ("Mars")
+                    Return ("March")
                 Case 4
                     Return ("April")
                 Case 5
@@ -411,7 +411,7 @@ Partial Module ModuleMain
                 Case 9
                     Return ("September")
                 Case 10
-                    Return ("Oktober")
+                    Return ("October")
                 Case 11
                     Return ("November")
                 Case 12
