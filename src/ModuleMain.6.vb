@@ -336,7 +336,7 @@ Partial Module ModuleMain
             Return "Error"
         End Try
     End Function
-    Public Function Load_Var_S(ByVal Index As Integer, ByVal Variable As String) As Integer
+    Public Function Load_Var_S(ByVal Index As Integer, ByRef Variable As String) As Integer
         Try
             ' An Index outside the Part list throws here, which gives -1 and leaves that part not
             ' marked Done.
@@ -352,7 +352,7 @@ Partial Module ModuleMain
             Return -1
         End Try
     End Function
-    Public Function Load_Var_I(ByVal Index As Integer, ByVal Variable As Integer) As Integer
+    Public Function Load_Var_I(ByVal Index As Integer, ByRef Variable As Integer) As Integer
         Try
             ' Val reads up to the first character that cannot belong to a number and returns 0
             ' when no number is found. CInt throws for values outside the Integer range, which
@@ -365,7 +365,7 @@ Partial Module ModuleMain
             Return -1
         End Try
     End Function
-    Public Function Load_Var_D(ByVal Index As Integer, ByVal Variable As Double) As Integer
+    Public Function Load_Var_D(ByVal Index As Integer, ByRef Variable As Double) As Integer
         Try
             ' Val only recognises a period as the decimal separator, so a comma written under a
             ' comma culture is turned into a period first. For example, "3,75" becomes 3.75
@@ -378,7 +378,7 @@ Partial Module ModuleMain
             Return -1
         End Try
     End Function
-    Public Function Load_Var_B(ByVal Index As Integer, ByVal Variable As Boolean) As Integer
+    Public Function Load_Var_B(ByVal Index As Integer, ByRef Variable As Boolean) As Integer
         Try
             ' CBool accepts "True" or "False" in any letter case, and numeric text where non-zero
             ' means True. Any other text, including an empty string, throws and gives -1.
