@@ -3,7 +3,7 @@ Partial Module ModuleMain
     Public Function TolkaRad(ByVal Rad As String) As String
         Dim ID As Integer
 
-        If InStr("StringArray_1_", Rad) > 0 Then
+        If InStr(Rad, "StringArray_1_") > 0 Then
             Dim Temp = Rad.Replace("StringArray_1_", "")
             Dim Name$() = Temp.Split("_")
             ID = Val(Name(1))
@@ -12,7 +12,7 @@ Partial Module ModuleMain
             Loop
         End If
 
-        Return Nothing
+        Return TolkaRad
     End Function
     Public Sub Logg(ByVal LoggType As String, ByVal Time As Date, ByVal E_Class As String, ByVal E_Error As String)
 
@@ -245,7 +245,9 @@ Partial Module ModuleMain
             a = a + 1
         Loop
 
+        Dim oldImage As Image = RF_PictureBox.Image
         RF_PictureBox.Image = bitmap
+        DisposeAll(G, oldImage, drawFont, Font10, Font15, Font12, Font_Footer, BlanchedAlmondPen, BIGRedPen, SmallGreenPen, BIGBluePen, BlackPen, GridPen, BigGreyPen)
     End Sub
     ''' <summary>
     ''' The caller supplies the aspect factors here, and they play the role that xFactor and yFactor
@@ -369,7 +371,15 @@ Partial Module ModuleMain
 
         ' The finished bitmap replaces the PictureBox image, so each call redraws the whole
         ' layout.
+        Dim oldImage As Image = RF_PictureBox.Image
         RF_PictureBox.Image = bitmap
+        DisposeAll(G, oldImage, drawFont, Font10, Font15, Font12, Font_Footer, BlanchedAlmondPen, BIGRedPen, SmallGreenPen, BIGBluePen, BlackPen, GridPen, BigGreyPen)
+    End Sub
+
+    Private Sub DisposeAll(ByVal ParamArray items() As IDisposable)
+        For Each item As IDisposable In items
+            If item IsNot Nothing Then item.Dispose()
+        Next
     End Sub
 
 End Module
