@@ -209,6 +209,7 @@ Partial Module ModuleMain
                             BackRect.Height = CInt(GO.YHeight(v22))
                             BackRect.X = CInt(GO.Xvalue(d3))
                             BackRect.Width = CInt(GO(d4 - d3) + 2)
+                            gr.FillRectangle(Brushes.LightPink, BackRect)
 
 
                         Case 2
@@ -218,6 +219,7 @@ Partial Module ModuleMain
                             BackRect.Height = CInt(GO.YHeight(v22))
                             BackRect.X = CInt(GO.Xvalue(d3))
                             BackRect.Width = CInt(GO(d4 - d3) + 2)
+                            gr.FillRectangle(Brushes.LightGreen, BackRect)
 
                         Case 3
 
@@ -227,6 +229,7 @@ Partial Module ModuleMain
                             BackRect.Height = CInt(GO.YHeight(v22))
                             BackRect.X = CInt(GO.Xvalue(d3))
                             BackRect.Width = CInt(GO(d4 - d3) + 2)
+                            gr.FillRectangle(Brushes.LightBlue, BackRect)
 
                         Case 4
 
@@ -392,7 +395,7 @@ Partial Module ModuleMain
                 data1(1, nr_y_1) = ALT(1).FUKT.RH_medfukt_1(2, nr_y_1)
                 data1(2, nr_y_1) = ALT(1).FUKT.RH_medfukt_2(2, nr_y_1)
                 data1(3, nr_y_1) = ALT(1).FUKT.RH_UtanFukttillskott(2, nr_y_1)
-                data1(4, nr_y_1) = CLIMATE.MonthData(nr_y_1).RelativeHumidity(2)
+                data1(4, nr_y_1) = CLIMATE.MonthData(month3).RelativeHumidity(2)
                 data1(5, nr_y_1) = d4
 
             Next
@@ -678,6 +681,24 @@ Partial Module ModuleMain
         ' The finished bitmap replaces the box's image. Everything drawn through gr before this
         ' point is included.
         RF_PictureBox.Image = Bitmap
+
+        gr.Dispose()
+        ff.Dispose()
+        ff2.Dispose()
+        ff3.Dispose()
+        FontF.Dispose()
+        FontF15.Dispose()
+        MyPen.Dispose()
+        MyPen2.Dispose()
+        MyPen3.Dispose()
+        MyPen4.Dispose()
+        MyPen5.Dispose()
+        MyPen94.Dispose()
+        GridPen.Dispose()
+        Brus.Dispose()
+        Brus2.Dispose()
+        Brus3.Dispose()
+        myBrush3.Dispose()
 
     End Sub
 #End Region
