@@ -40,20 +40,15 @@ Public Class MoisterFromConcrete_Class
         A = 50
         H = 20
         B = 50
-        K = Betongtäthet_kg_Per_M3 * A ^ 2
         ' Vct is compared exactly, so only 0.4, 0.5 and 0.6 set a density; any other value leaves
         ' it unchanged.
         If Vct = 0.4 Then Betongtäthet_kg_Per_M3 = 2
         If Vct = 0.5 Then Betongtäthet_kg_Per_M3 = 3.5
         If Vct = 0.6 Then Betongtäthet_kg_Per_M3 = 5
+        K = Betongtäthet_kg_Per_M3 * A ^ 2
         If H < 10 Then K = K * 1.5
         If H > 70 Then K = K * 1.2
         If C > 100 Then K = K / 1.2
-        K = 8750
-
-        K = 8750
-
-        K = 8750
 
     End Sub
 End Class
