@@ -544,7 +544,10 @@ Public Class MomentData_Class
 
                         If Name = Block Then
                             Data = GS.Part(Index).Data
-                            If Data = "START" Then Index += 1
+                            If Data = "START" Then
+                                Index += 1
+                                Continue While
+                            End If
                             ' Returns the index just after the block's END entry, where the caller
                             ' can continue. Running out of entries without END, or having no
                             ' GS.Part, returns 0.
