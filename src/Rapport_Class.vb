@@ -90,10 +90,9 @@ Public Class Rapport_Class
         Parameteritems(0) = "Luftflöde in i byggnad på grund av otätheter l/s"
         SummaMode(0) = 3
         OrdningsTal(0) = 15
-        ' The m³/h leak flow is summed over the months, while the l/s leak flow in slot 0 is
-        ' averaged.
+        ' The m³/h leak flow is averaged over the months, like the l/s leak flow in slot 0.
         Parameteritems(18) = "Luftflöde in i byggnad på grund av otätheter m³/h"
-        SummaMode(18) = 1
+        SummaMode(18) = 3
         OrdningsTal(18) = 16
         Parameteritems(14) = "Temperatur Inomhus"
         SummaMode(14) = 3
@@ -218,6 +217,9 @@ Public Class Rapport_Class
         ' Per-year month counters. NrOfYear must stay within the 100-slot year arrays.
         For LP = 0 To ALT(1).SCHEDULE.NrOfYear
             SummaCounter_Year(LP) = 0
+            ValueDBL_Year(LP, 1) = 0
+            ValueDBL_Year(LP, 2) = 0
+            ValueDBL_Year(LP, 3) = 0
         Next LP
 
 
@@ -326,10 +328,10 @@ Public Class Rapport_Class
                         ' Det material som går att räkna ut typ l/s är, Luftflöde av fläkt, transmission, ventilation fläkt, ventilationsläckor och inomhustemperatur
                         '--------------------------------------------------------------------------------------------------------------------
 
+                        SUMMAX = -9999999999999.0#
                         For it = 1 To 3
 
 
-                            SUMMAX = -9999999999999.0#
                             ' Teckenutrymme picks the unit family used by GetSort and GetSortUpp.
                             ' 0 is W, 3 is Wh, 4 is m³/h, 5 is °C, 9 is % and 12 is l/s.
                             Select Case Parameter
@@ -741,7 +743,7 @@ Public Class Rapport_Class
             ' from the month rows.
             RowSort(0) = GetSort(Teckenutrymme, UpperPart)
             For YYY = 1 To ALT(1).SCHEDULE.NrOfYear
-                XX1 = Math.Abs(ValueDBL(0, Za))
+                XX1 = Math.Abs(ValueDBL_Year(YYY, Za))
                 If XX1 > 1000 Then
                     ValueName_Year(YYY, Za) = Format(ValueDBL_Year(YYY, Za), "0")
 
