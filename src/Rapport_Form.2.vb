@@ -26,16 +26,20 @@ Partial Public Class Rapport_Form
         RectangleShape00.FillColor = Color.Red()
 
         Dim app As New Microsoft.Office.Interop.Excel.Application
+        Dim book As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim stegsavanlig_filnamn_fullfj As String = ""
+        Try
 
         RectangleShape0.FillColor = Color.Red()
 
-        Dim book = app.Workbooks.Add()
+        book = app.Workbooks.Add()
 
         RectangleShape1.FillColor = Color.Red()
 
         ' The sheet is looked up by name, so the first sheet of the new workbook must be called
         ' "sheet1".
-        Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = book.Sheets("sheet1")
+        sheet = book.Sheets("sheet1")
 
 
         Dim j As Integer
@@ -217,7 +221,7 @@ Partial Public Class Rapport_Form
         sheet.Cells(RowNo, 5) = ALT(1).UVAL.Face(2).Roof.GetValueString
         sheet.Cells(RowNo, 6) = "Vid fas 3"
         sheet.Cells(RowNo, 7) = ALT(1).UVAL.Face(3).Roof.GetValueString
-        sheet.Cells(RowNo, 8) = "kWh/m²"
+        sheet.Cells(RowNo, 8) = "W/m²K"
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Uvärden för fasader"
         sheet.Cells(RowNo, 2) = "Vid fas 1"
@@ -226,7 +230,7 @@ Partial Public Class Rapport_Form
         sheet.Cells(RowNo, 5) = ALT(1).UVAL.Face(2).Wall.GetValueString
         sheet.Cells(RowNo, 6) = "Vid fas 3"
         sheet.Cells(RowNo, 7) = ALT(1).UVAL.Face(3).Wall.GetValueString
-        sheet.Cells(RowNo, 8) = "kWh/m²"
+        sheet.Cells(RowNo, 8) = "W/m²K"
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Uvärden för golv"
         sheet.Cells(RowNo, 2) = "Vid fas 1"
@@ -235,7 +239,7 @@ Partial Public Class Rapport_Form
         sheet.Cells(RowNo, 5) = ALT(1).UVAL.Face(2).Floor.GetValueString
         sheet.Cells(RowNo, 6) = "Vid fas 3"
         sheet.Cells(RowNo, 7) = ALT(1).UVAL.Face(3).Floor.GetValueString
-        sheet.Cells(RowNo, 8) = "kWh/m²"
+        sheet.Cells(RowNo, 8) = "W/m²K"
         RowNo = RowNo + 1
         sheet.Cells(RowNo, 1) = "Uvärden för fönster"
         sheet.Cells(RowNo, 2) = "Vid fas 1"
@@ -244,7 +248,7 @@ Partial Public Class Rapport_Form
         sheet.Cells(RowNo, 5) = ALT(1).UVAL.Face(2).Window.GetValueString
         sheet.Cells(RowNo, 6) = "Vid fas 3"
         sheet.Cells(RowNo, 7) = ALT(1).UVAL.Face(3).Window.GetValueString
-        sheet.Cells(RowNo, 8) = "kWh/m²"
+        sheet.Cells(RowNo, 8) = "W/m²K"
 
         'Rader
         For j = 1 To 12
@@ -460,7 +464,7 @@ Partial Public Class Rapport_Form
 
         'Spara filen i EKUB mapen men ge namn som matchar projektbeskrivning
         Dim stegsavanlig_filnamn = MyDocumentArea + "\" + ALT(1).Projektbeskrivning + "_EKUB_Indatatabell"
-        Dim stegsavanlig_filnamn_fullfj = stegsavanlig_filnamn + ".xlsx"
+        stegsavanlig_filnamn_fullfj = stegsavanlig_filnamn + ".xlsx"
 
         Dim O As Integer = 0
         ' If the name is taken, a counter is added until a free name is found. For example, if
@@ -473,10 +477,12 @@ Partial Public Class Rapport_Form
         Loop
 
         sheet.SaveAs(stegsavanlig_filnamn_fullfj)
-        ' Closing the workbook and quitting Excel stops the Excel instance started above from
-        ' being left running after the export.
-        book.Close()
-        app.Quit()
+        Finally
+            ' Closing the workbook and quitting Excel stops the Excel instance started above from
+            ' being left running after the export.
+            If book IsNot Nothing Then book.Close(False)
+            app.Quit()
+        End Try
 
         ' The references are cleared so the form holds no Excel objects after Quit.
         app = Nothing
@@ -535,9 +541,12 @@ Partial Public Class Rapport_Form
         RectangleShape00.FillColor = Color.Red()
         ' Late binding as in PrintWordDocument: no Word interop reference is needed.
         Dim objWordApp As Object = CreateObject("Word.Application")
+        Dim objWordDocument As Object = Nothing
+        Dim stegsavanlig_filnamn_fullfj As String = ""
+        Try
 
         RectangleShape0.FillColor = Color.Red()
-        Dim objWordDocument As Object = objWordApp.Documents.Add()
+        objWordDocument = objWordApp.Documents.Add()
 
         RectangleShape1.FillColor = Color.Red()
         ' Everything is typed at the insertion point, so the report reads in the order written.
@@ -598,10 +607,10 @@ Partial Public Class Rapport_Form
 
         'Uvärde beskrivning
         RectangleShape11.FillColor = Color.Red()
-        WordRad(Sel, "Uvärden för tak", "Vid fas 1", ALT(1).UVAL.Face(1).Roof.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Roof.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Roof.GetValueString, "kWh/m²")
-        WordRad(Sel, "Uvärden för fasader", "Vid fas 1", ALT(1).UVAL.Face(1).Wall.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Wall.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Wall.GetValueString, "kWh/m²")
-        WordRad(Sel, "Uvärden för golv", "Vid fas 1", ALT(1).UVAL.Face(1).Floor.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Floor.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Floor.GetValueString, "kWh/m²")
-        WordRad(Sel, "Uvärden för fönster", "Vid fas 1", ALT(1).UVAL.Face(1).Window.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Window.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Window.GetValueString, "kWh/m²")
+        WordRad(Sel, "Uvärden för tak", "Vid fas 1", ALT(1).UVAL.Face(1).Roof.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Roof.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Roof.GetValueString, "W/m²K")
+        WordRad(Sel, "Uvärden för fasader", "Vid fas 1", ALT(1).UVAL.Face(1).Wall.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Wall.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Wall.GetValueString, "W/m²K")
+        WordRad(Sel, "Uvärden för golv", "Vid fas 1", ALT(1).UVAL.Face(1).Floor.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Floor.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Floor.GetValueString, "W/m²K")
+        WordRad(Sel, "Uvärden för fönster", "Vid fas 1", ALT(1).UVAL.Face(1).Window.GetValueString, "Vid fas 2", ALT(1).UVAL.Face(2).Window.GetValueString, "Vid fas 3", ALT(1).UVAL.Face(3).Window.GetValueString, "W/m²K")
 
         'Byggnadens läckage
         RectangleShape12.FillColor = Color.Red()
@@ -678,7 +687,7 @@ Partial Public Class Rapport_Form
         Dim SomPDF As Boolean = PDF_RadioButton.Checked
         Dim Ändelse As String = If(SomPDF, ".pdf", ".docx")
         Dim stegsavanlig_filnamn = MyDocumentArea + "\" + ALT(1).Projektbeskrivning + "_EKUB_Rapport"
-        Dim stegsavanlig_filnamn_fullfj = stegsavanlig_filnamn + Ändelse
+        stegsavanlig_filnamn_fullfj = stegsavanlig_filnamn + Ändelse
 
         Dim O As Integer = 0
         ' As in Excel_Click, _1, _2 and so on are added until the name is free.
@@ -689,9 +698,11 @@ Partial Public Class Rapport_Form
 
         ' Word's file formats: 17 is wdFormatPDF, 16 wdFormatDocumentDefault (.docx).
         objWordDocument.SaveAs(stegsavanlig_filnamn_fullfj, If(SomPDF, 17, 16))
-        ' Not saving on close: the file is already written, and Word would otherwise ask.
-        objWordDocument.Close(False)
-        objWordApp.Quit()
+        Finally
+            ' Not saving on close: the file is already written, and Word would otherwise ask.
+            If objWordDocument IsNot Nothing Then objWordDocument.Close(False)
+            objWordApp.Quit()
+        End Try
 
         objWordDocument = Nothing
         objWordApp = Nothing

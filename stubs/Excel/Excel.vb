@@ -27,7 +27,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
     Public Class Workbook
         Public ReadOnly Property Sheets As New Sheets
 
-        Public Sub Close()
+        Public Sub Close(Optional SaveChanges As Object = Nothing)
         End Sub
     End Class
 
