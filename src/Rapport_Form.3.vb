@@ -14,12 +14,14 @@ Partial Public Class Rapport_Form
         ' Late binding needs no Word interop reference; members on these Object variables resolve
         ' at run time.
         objWordApp = CreateObject("Word.Application")
+        objWordDocuments = objWordApp.Documents
+        objWordDocument = objWordDocuments.Open(strFilePath)
 
         With objWordDocument
-            .Range("A1").Value = "AAA"
-            .Range("B1").Value = "BBB"
-            .Range("C1").Value = "CCC"
-            .Range("A1:C1").Font.Bold = True
+            .Range(0, 0).InsertAfter("AAA")
+            .Range(3, 3).InsertAfter("BBB")
+            .Range(6, 6).InsertAfter("CCC")
+            .Range(0, 9).Font.Bold = True
 
         End With
 
@@ -28,8 +30,7 @@ Partial Public Class Rapport_Form
         System.GC.Collect()
 
         ' Creates a PrintDialog object and sets its printer as the default printer.
-        On Error Resume Next
-        objWordApp = Nothing
+        On Error GoTo 0
 
         printdialog1 = New Windows.Forms.PrintDialog()
 
@@ -38,8 +39,8 @@ Partial Public Class Rapport_Form
         WSHNetwork = CreateObject("WScript.Network")
         WSHNetwork.SetDefaultPrinter(printdialog1.PrinterSettings.PrinterName)
 
-        If objWordApp = -1 Then
-            objWordApp.Close()
+        If objWordApp IsNot Nothing Then
+            objWordApp.Quit(False)
             objWordApp = Nothing
         End If
 
