@@ -76,8 +76,8 @@ Public Class Schedule_Class
             If FirstMonth > Face(I).Start Then FirstMonth = Face(I).Start
             If LastMonth < Face(I).Stopp Then LastMonth = Face(I).Stopp
         Next I
-        ' MV_NrOf is rounded up to whole years, so LastMonth 25 gives 36, while MV itself is sized
-        ' to LastMonth.
+        ' MV_NrOf is rounded up to whole years, so LastMonth 25 gives 36, and MV itself is sized
+        ' to MV_NrOf.
         MV_NrOf = 12
         Do While LastMonth > MV_NrOf
             MV_NrOf += 12
@@ -85,8 +85,8 @@ Public Class Schedule_Class
 
         ' ReDim Preserve keeps the existing months. Only the added slots are Nothing and get a new
         ' entry.
-        ReDim Preserve MV(LastMonth)
-        For I = 0 To LastMonth
+        ReDim Preserve MV(MV_NrOf)
+        For I = 0 To MV_NrOf
             If MV(I) Is Nothing Then
                 MV(I) = New MonthValueClass(Me, 0, "MV(" & I & ")")
             End If
@@ -231,7 +231,7 @@ Public Class Schedule_Class
                 End If
                 PrintString(3) = FixLength("  Temp = " & MV(MonthTotal).IndoorTemp & " °C", Length(3) + 2)
 
-                If Objekt.GetType.ToString = "" Then
+                If Objekt.GetType.ToString <> "System.String" Then
                     Objekt.Items.Add(PrintString(1) + PrintString(2) + PrintString(3))
                 End If
                 ' Objekt is passed ByRef, so text appended to a String reaches the caller. Rows
@@ -550,7 +550,7 @@ Public Class Schedule_Class
         Dim Fas As Integer
         Dim Temp As Double
 
-        ' Only growth is handled here. The new months copy the phase and temperature of the
+        ' When growing, the new months copy the phase and temperature of the
         ' current last month.
         If MonthTotal > NrOfMonthTotal Then
             Fas = MV(NrOfMonthTotal).FasIndex
@@ -569,18 +569,18 @@ Public Class Schedule_Class
                 For Month_ = 1 To 12
                     I = (Year_ - 1) * 12 + Month_
                     MV(I).Display_Name = MonthNameLong(Month_) & " år " & YearName(Year_)
-                    MV(I).Display_Name_Short = MonthName(Month_, False) & " år " & YearName(Year_)
-                    MV(I).Consistent_Name = YearName(Year_) & "-" & Month_
+                    MV(I).Display_Name_Short = MonthNameShort(Month_) & " år " & YearName(Year_)
+                    MV(I).Consistent_Name = YearName_Resistance(Year_) & "-" & Month_
                 Next Month_
             Next Year_
+        End If
 
-            If MonthTotal < NrOfMonthTotal Then
+        If MonthTotal < NrOfMonthTotal Then
                 For I = MonthTotal + 1 To NrOfMonthTotal
                     MV(I) = Nothing
                 Next I
                 ReDim Preserve MV(MonthTotal)
             Else
-            End If
         End If
         NrOfMonthTotal = MonthTotal
 
