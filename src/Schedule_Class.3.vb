@@ -265,10 +265,10 @@ Public Class Schedule_Point_Class
         Return NrOFDayPerMonth(Month_) & " " + MonthNameShort(Month_)
     End Function
     Function GetDate() As Date
-        ' Only Pos 1 and 2 map to dates. Any other value, 0 included, returns the default Date.
+        ' Only Pos 0 and 1 map to dates. Any other value returns the default Date.
         Select Case Pos
-            Case 1 : Return StartDate()
-            Case 2 : Return StoppDate()
+            Case 0 : Return StartDate()
+            Case 1 : Return StoppDate()
         End Select
         Return Nothing
     End Function
