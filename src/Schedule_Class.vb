@@ -91,6 +91,7 @@ Public Class Diagram_A_W_F_Class
     Public Sub SetNrOfMonth(NrOfMonth As Integer)
 
         ' Gives entries 0 to NrOfMonth, so months index from 1; earlier values are discarded.
+        Me.NrOfMonth = NrOfMonth
         ReDim EnergyNeed(NrOfMonth)
 
     End Sub
@@ -220,15 +221,14 @@ Public Class Schedule_A_Class
             MonthList(CurrNumber).Datum = D
             ' The date becomes text in the current culture's format.
             MonthList(CurrNumber).Name = D
-            MonthList(CurrNumber).Year = StartSpan_Date.Year
+            MonthList(CurrNumber).Year = D.Year
             If Face(1).StartDate >= D And Face(1).StartDate <= D Then
                 Face(1).DayCount = 31
             End If
 
 
-            ' AddMonths clamps to month length, so a start on day 31 drops to day 28 or 29 after
-            ' February and stays there.
-            D = D.AddMonths(1)
+            ' Each step is counted from StartSpan_Date, so a short month does not shift later steps.
+            D = StartSpan_Date.AddMonths(CurrNumber)
 
         Loop While D < StopSpan_Date
 
