@@ -138,8 +138,8 @@ Partial Public Class Schedule_Form
     End Sub
     Sub SetSeveralYears()
         For AA = 1 To 3
-            GetStartYear(1).Visible = True
-            Fas_1_Start_Year_ComboBox.Items.Clear()
+            GetStartYear(AA).Visible = True
+            GetStartYear(AA).Items.Clear()
         Next
     End Sub
     ''' <summary>
