@@ -96,7 +96,7 @@ Partial Public Class Schedule_Form
         End If
         '=========================
 
-        If Me.Fas_3_Start_Month_ComboBox.SelectedIndex > Me.Fas_3_Stop_Month_ComboBox.SelectedIndex Then
+        If (newNrOfYear > 1 AndAlso CBool(GetDiff_YM(Me.Fas_3_Start_Year_ComboBox, Me.Fas_3_Start_Month_ComboBox, Me.Fas_3_Stop_Year_ComboBox, Me.Fas_3_Stop_Month_ComboBox))) OrElse (newNrOfYear <= 1 AndAlso Me.Fas_3_Start_Month_ComboBox.SelectedIndex > Me.Fas_3_Stop_Month_ComboBox.SelectedIndex) Then
             FelOrdning_3_Label.Visible = True
             PictureBox3.Visible = False
         Else
@@ -336,7 +336,11 @@ Partial Public Class Schedule_Form
             gr.FillRectangle(Brushes.LightGreen, r)
             gr.DrawRectangle(Brus1, r)
         Next i
+        gr.Dispose()
+        Brus1.Dispose()
+        Dim oldImage As Image = Base.Image
         Base.Image = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         ' Invalidate makes the new image repaint at once.
         Base.Invalidate()
     End Sub
@@ -405,7 +409,11 @@ Partial Public Class Schedule_Form
             End If
         Next
         '=============================================================
+        gr.Dispose()
+        Brus1.Dispose()
+        Dim oldImage As Image = Base.Image
         Base.Image = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Base.Invalidate()
     End Sub
     '============== Ny Draw Scale for 20 Years ==============
@@ -497,7 +505,11 @@ Partial Public Class Schedule_Form
             Next
         End If
         '======================
+        gr.Dispose()
+        Brus1.Dispose()
+        Dim oldImage As Image = Head_PictureBox.Image
         Head_PictureBox.Image = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Head_PictureBox.Invalidate()
     End Sub
     ''' <summary>
@@ -626,6 +638,13 @@ Partial Public Class Schedule_Form
             Next
         End If
         '=========================  Next drawing =======================
+        gr.Dispose()
+        Brus1.Dispose()
+        Brus2.Dispose()
+        Brus3.Dispose()
+        sb.Dispose()
+        stringFormat.Dispose()
+        arialFont.Dispose()
         Head_PictureBox.Image = bm
         Head_PictureBox.Invalidate()
     End Sub
