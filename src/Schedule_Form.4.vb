@@ -178,7 +178,7 @@ Partial Public Class Schedule_Form
         ' Changes made while Ready is False leave MySchedule and the drawing untouched.
         If Ready Then
             With MySchedule.Face(1)
-                .Start = Fas_1_Start_Month_ComboBox.SelectedIndex
+                .Start = Fas_1_Start_Month_ComboBox.SelectedIndex + 1
             End With
             ' A phase 1 change goes through NrOfYearChanged, while phase 2 and 3 changes go
             ' through Autostart so the linked starts follow.
@@ -291,7 +291,7 @@ Partial Public Class Schedule_Form
     ''' <summary>
     ''' While the check box is on, phase 2 starts in the month after phase 1 stops, with December
     ''' (12) wrapping to January (1). For example, a phase 1 stop of 5 gives a phase 2 start of 6.
-    ''' Phase 3 starts on the phase 2 stop month itself, with 12 again wrapping to 1.
+    ''' Phase 3 likewise starts in the month after phase 2 stops, with 12 again wrapping to 1.
     ''' </summary>
     Sub Autostart()
 
@@ -307,8 +307,8 @@ Partial Public Class Schedule_Form
             If MySchedule.Face(2).Stopp = 12 Then
                 MySchedule.Face(3).Start = 1
             Else
-                MySchedule.Face(3).Start = MySchedule.Face(2).Stopp
-                MySchedule.Face(3).Start = MySchedule.Face(2).Stopp
+                MySchedule.Face(3).Start = MySchedule.Face(2).Stopp + 1
+                MySchedule.Face(3).Start = MySchedule.Face(2).Stopp + 1
             End If
 
 
