@@ -173,6 +173,10 @@ Public Class ShellClass
                 Case "AntalRader"
 
                     AntalRader = CInt(RowData)
+                    ReDim Rad(AntalRader)
+                    For X = 1 To AntalRader
+                        Rad(X) = New LayerClass
+                    Next
                 Case "StartDate"
 
                     StartDate = CDate(RowData)
@@ -234,6 +238,7 @@ Public Class ShellClass
         AntalRader = Source.AntalRader
         ReDim Rad(AntalRader)
         For X = 1 To AntalRader
+            Rad(X) = New LayerClass
             Rad(X).CopyOf(Source.Rad(X))
         Next
 
@@ -369,6 +374,7 @@ Public Class ShellClass
                         ' The START marker row is skipped so the fields after it are read.
                         If Data = "START" Then
                             Index += 1
+                            Continue While
                         End If
                         If Data = "END" Then
                             Index += 1
