@@ -188,7 +188,7 @@ Public Class Solution_Class
     ''' <summary>
     ''' Returns the indoor temperature at which the tabulated power reaches Power. The linear search
     ''' relies on Star_Total_T rising with temperature. Example: 900 at index 19, 1000 at index 20
-    ''' and Power 950 gives ResTemp 20 and fraction 0.5, so the result is 20.5.
+    ''' and Power 950 gives ResTemp 20 and fraction 0.5, so the result is 19.5.
     ''' </summary>
     Public Function GetTempFromPower(YearType As Double, MonthTotal As Double, Power As Double) As Double
         Dim Temp, TempHigh As Double
@@ -209,7 +209,7 @@ Public Class Solution_Class
             NodeA1 = Star_Total_T(YearType, MonthTotal, ResTemp - 1)
             TempHigh = NodeA2 - NodeA1
             Temp = (Power - NodeA1) / TempHigh
-            GetTempFromPower = ResTemp + Temp
+            GetTempFromPower = ResTemp - 1 + Temp
             If Temp > 1 Or Temp < 0 Then GetTempFromPower = ResTemp
         Else
             GetTempFromPower = 0
@@ -359,8 +359,8 @@ Public Class Solution_Class
                 End If
 
                 ' Calculate The Fan and Vent Flow
-                If FasIndex < 4 Then
-                    ' Phases below 4 use their own fan setting. Any other phase uses the phase 3
+                If FasIndex >= 0 And FasIndex < 4 Then
+                    ' Phases 0 to 3 use their own fan setting. Any other phase uses the phase 3
                     ' fan.
                     Res_LuftOmsättning = GEOMETRI.LuftOmsättning(Sannolikhet, iMåndTot) + HVAC.Fan(FasIndex)
                     Flöde_Exakt = HumAbsVatten * Res_LuftOmsättning * GEOMETRI.LuftVolym
@@ -524,9 +524,9 @@ Public Class Solution_Class
 
                     FasIndex = ALT(1).SCHEDULE.MV(MånadYear2).FasIndex
 
-                    ' Phases 0 and 4 produce all-zero results for the month. Every other FasIndex
+                    ' Phases -1, 0 and 4 produce all-zero results for the month. Every other FasIndex
                     ' goes to the Else branch and indexes UVAL.Face with it.
-                    If FasIndex = 0 Or FasIndex = 4 Then
+                    If FasIndex = -1 Or FasIndex = 0 Or FasIndex = 4 Then
                         U_Value_Window = 0
                         U_Value_Roof = 0
                         U_Value_Floor = 0
@@ -629,6 +629,7 @@ Public Class Solution_Class
                         MånadVärme = MASHINEPARK.Result(0).Månadvärden(MånadYear2).VärmePower
                         MånadVatten = MånadVärme / 24 / 31 * 1000
 
+                        EnergySum = Effekt(Sannolikhet, MånadYear2)
                         NewPower = EnergySum - MånadVatten
 
                         If NewPower < 0 Then NewPower = 0
@@ -643,8 +644,8 @@ Public Class Solution_Class
                         EffektPerM3_n(Sannolikhet, MånadYear2) = NewPowerPerM3
 
                         Energi_DagV_n(Sannolikhet, MånadYear2) = EnergySum / 1000 * 24
-                        Energi_VeckaV_n(Sannolikhet, MånadYear2) = Energi_DagV(Sannolikhet, MånadYear2) * 7
-                        Energi_MånadV_n(Sannolikhet, MånadYear2) = Energi_DagV(Sannolikhet, MånadYear2) * 31
+                        Energi_VeckaV_n(Sannolikhet, MånadYear2) = Energi_DagV_n(Sannolikhet, MånadYear2) * 7
+                        Energi_MånadV_n(Sannolikhet, MånadYear2) = Energi_DagV_n(Sannolikhet, MånadYear2) * 31
                     End If
                 Next
             Next
