@@ -95,11 +95,10 @@ Public Class AltEnergyPartFace_Class
                 If PartName = "Control_1" Then NewStartIndex = Load_Var_D(NewStartIndex, Control_1)
                 For j As Integer = 0 To 12
                     StringToTest = "Month(" & CStr(j) & ")"
-                    If PartName = StringToTest Then NewStartIndex = Month(j).LoadFormFileString(Block, StartIndex)
-                    Month(j).Zero()
+                    If PartName = StringToTest Then NewStartIndex = Month(j).LoadFormFileString(PartName, NewStartIndex) - 1
                 Next
                 ' Block header parts carry a colon because Savedata names them Name & ":" &
-                ' BlockId. Only the header equal to Block reacts to START or ends the load on END;
+                ' BlockId. Only the header equal to Block ends the load on END;
                 ' other nested headers are passed over.
                 If InStr(PartName, ":") > 0 Then
                     BlockName = GS.Part(NewStartIndex).Name
@@ -108,7 +107,6 @@ Public Class AltEnergyPartFace_Class
                     Instance = Val(Pos(1))
                     If PartName = Block Then
                         StringToTest = GS.Part(NewStartIndex).Data
-                        If StringToTest = "START" Then NewStartIndex += 1
                         If StringToTest = "END" Then
                             NewStartIndex += 1
                             Return NewStartIndex
@@ -515,14 +513,14 @@ Public Class Diagramunderlag_Class
                 Dim Instance As Integer
                 If PartName = "Version" Then NewStartIndex = Load_Var_S(NewStartIndex, Version)
                 If PartName = "AntalMånader" Then NewStartIndex = Load_Var_D(NewStartIndex, AntalMånader)
-                If PartName = "Energibehov" Then NewStartIndex = Load_Array_4_D(NewStartIndex, Energibehov)
+                If PartName = "Energibehov" OrElse PartName = "Energibehovt" Then NewStartIndex = Load_Array_4_D(NewStartIndex, Energibehov)
                 If InStr(PartName, ":") > 0 Then
-                    Dim Tidplan As New Tidplan_Class
-                    Dim Energi As New Energi_Class
                     BlockName = GS.Part(NewStartIndex).Name
                     Dim Pos As String() = BlockName.Split(":"c)
                     BlockName = Pos(0)
                     Instance = Val(Pos(1))
+                    If BlockName = "Tidplan" Then NewStartIndex = Tidplan.LoadFormFileString(PartName, NewStartIndex) - 1
+                    If BlockName = "Energi" Then NewStartIndex = Energi.LoadFormFileString(PartName, NewStartIndex) - 1
                     If PartName = Block Then
                         StringToTest = GS.Part(NewStartIndex).Data
                         If StringToTest = "START" Then NewStartIndex += 1
