@@ -125,7 +125,7 @@ Public Class MonthValueClass
                 Case "Display_Name_Short" : Display_Name_Short = Data 'Om vi ska behöva ladda något speciellt
                 Case "Consistent_Name" : Consistent_Name = Data 'Om vi ska behöva ladda något speciellt
                 Case "Number" : Number = Val(Data) 'Om vi ska behöva ladda något speciellt
-                Case "IndoorTemp" : IndoorTemp = Val(Data) 'Om vi ska behöva ladda något speciellt
+                Case "IndoorTemp" : IndoorTemp = DVal(Data) 'Om vi ska behöva ladda något speciellt
                 Case "FasIndex" : FasIndex = Val(Data) 'Om vi ska behöva ladda något speciellt
 
                 Case Else
