@@ -388,7 +388,7 @@ Partial Public Class UVal_2_Form2
         End If
 
         CalcMode_Button(Index).Visible = True
-        Text_TextBox(Index).Text = Not Fault(Index)
+        Fault(Index) = False
 
     End Sub
 
@@ -765,46 +765,55 @@ Partial Public Class UVal_2_Form2
                     Tak_1_TextBox.Left = 266
                     Tak_1_TextBox.Width = 86
                     Tak_1_TextBox.Enabled = False
+                    Tak_1_TextBox.Text = Valuetext
                 Case 12
                     Calc_Vagg_12_Button.Visible = True
                     Tak_2_TextBox.Left = 266
                     Tak_2_TextBox.Width = 86
                     Tak_2_TextBox.Enabled = False
+                    Tak_2_TextBox.Text = Valuetext
                 Case 13
                     Calc_Vagg_13_Button.Visible = True
                     Tak_3_TextBox.Left = 266
                     Tak_3_TextBox.Width = 86
                     Tak_3_TextBox.Enabled = False
+                    Tak_3_TextBox.Text = Valuetext
                 Case 21
                     Calc_Vagg_21_Button.Visible = True
                     Vägg_1_TextBox.Left = 257
                     Vägg_1_TextBox.Width = 86
                     Vägg_1_TextBox.Enabled = False
+                    Vägg_1_TextBox.Text = Valuetext
                 Case 22
                     Calc_Vagg_22_Button.Visible = True
                     Vägg_2_TextBox.Left = 257
                     Vägg_2_TextBox.Width = 86
                     Vägg_2_TextBox.Enabled = False
+                    Vägg_2_TextBox.Text = Valuetext
                 Case 23
                     Calc_Vagg_23_Button.Visible = True
                     Vägg_3_TextBox.Left = 257
                     Vägg_3_TextBox.Width = 86
                     Vägg_3_TextBox.Enabled = False
+                    Vägg_3_TextBox.Text = Valuetext
                 Case 31
                     Calc_Vagg_31_Button.Visible = True
                     Golv_1_TextBox.Left = 259
                     Golv_1_TextBox.Width = 86
                     Golv_1_TextBox.Enabled = False
+                    Golv_1_TextBox.Text = Valuetext
                 Case 32
                     Calc_Vagg_32_Button.Visible = True
                     Golv_2_TextBox.Left = 259
                     Golv_2_TextBox.Width = 86
                     Golv_2_TextBox.Enabled = False
+                    Golv_2_TextBox.Text = Valuetext
                 Case 33
                     Calc_Vagg_33_Button.Visible = True
                     Golv_3_TextBox.Left = 259
                     Golv_3_TextBox.Width = 86
                     Golv_3_TextBox.Enabled = False
+                    Golv_3_TextBox.Text = Valuetext
             End Select
         Else
             Select Case I
