@@ -128,7 +128,7 @@ Public Class UValPartsClass
                 ' save, is left unchanged.
                 LoadVersion = Data
             Case "Name"
-                WorkString = Data
+                Name = Data
             Case "Index"
                 ' Val reads the leading number with a period as decimal separator and gives 0 for
                 ' text that is not a number, so bad input loads as 0 rather than failing.
