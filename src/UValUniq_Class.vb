@@ -124,10 +124,10 @@ Public Class UValUniq_Class
                     VarData = Replace(Text, "Layer(11)|", "")
                     Layer(11).SetData(VarData)
                 Case Else
-                    ' After the message, End stops the whole program at once, so an unknown field
-                    ' name ends both loading and the application.
+                    ' After the message, the unknown field is skipped and loading goes on with
+                    ' the next field.
                     MsgBox("Hittar inte " & VarName & " i class UValUniq_Class!")
-                    End
+                    Exit Sub
             End Select
         Catch ex As Exception
             MsgBox("Error in loading data in UVAL.UValUniq_Class !" & vbCrLf & Text & vbCrLf & ex.ToString)
@@ -152,7 +152,7 @@ Public Class UValUniq_Class
 
             GS.All &= Save_Var_D("AreaPart", AreaPart, -1, -1)
             GS.All &= Save_Var_D("SummaR", SummaR, -1, -1)
-            GS.All &= Save_Var_I("Uvärde", CInt(Uvärde), -1, -1)
+            GS.All &= Save_Var_D("Uvärde", Uvärde, -1, -1)
             ' Each layer writes its own block after this one, named Layer(0) to Layer(10).
             For i = 0 To 10
                 ArrayPart = "Layer(" & CStr(i) & ")"
