@@ -116,7 +116,7 @@ Partial Public Class UVal_2_Form2
                 ActFas = 0
                 ActCalcIndex = 0
             Case 3
-                ActObject = "Windows"
+                ActObject = "Window"
                 ActName = "Fönster"
                 ActIndex = 4
                 ActFas = 0
