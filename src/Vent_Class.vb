@@ -13,6 +13,7 @@ Public Class Vent_Class
         If Not (GS.Part Is Nothing) Then
             Zero()
             While Index < GS.Nr And Index <= GS.Maxindex
+                Dim StartIndex As Integer = Index
                 If GS.Part(Index).Name = "Version" Then Index = Load_Var_S(Index, Version)
                 ' The nested loader reads the whole child block and returns the index after its
                 ' END, so this loop continues with the rest of this block.
@@ -25,6 +26,7 @@ Public Class Vent_Class
                         Return Index
                     End If
                 End If
+                If Index = StartIndex Then Index += 1
             End While
 
         End If
