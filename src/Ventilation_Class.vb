@@ -150,26 +150,26 @@ Public Class Ventilation_Class
                     Case "Al_Wall" : Index = Load_Var_S(Index, Al_Wall)
                     Case "Al_Roof" : Index = Load_Var_S(Index, Al_Roof)
 
-                    Case "DynamiskViskositet" : Index = Load_Var_S(Index, Building_Width)
+                    Case "DynamiskViskositet" : Index = Load_Var_S(Index, DynamiskViskositet)
 
                     Case "Building_Width" : Index = Load_Var_S(Index, Building_Width)
 
                     Case "Building_Length" : Index = Load_Var_S(Index, Building_Length)
                     Case "WindowArea" : Index = Load_Var_S(Index, WindowArea)
 
-                    Case "Month_FlowRoof(100)" : Index = Load_Var_S(Index, Building_Width)
-                    Case "Month_FlowWall(100)" : Index = Load_Var_S(Index, Building_Width)
+                    Case "Month_FlowRoof" : Index = Load_Array_1_D(Index, Month_FlowRoof)
+                    Case "Month_FlowWall" : Index = Load_Array_1_D(Index, Month_FlowWall)
 
-                    Case "Month_DynamiskViskositet(100)" : Index = Load_Var_S(Index, Building_Width)
-                    Case "Month_Outdoor_Density(100)" : Index = Load_Var_S(Index, Building_Width)
+                    Case "Month_DynamiskViskositet" : Index = Load_Array_1_D(Index, Month_DynamiskViskositet)
+                    Case "Month_Outdoor_Density" : Index = Load_Array_1_D(Index, Month_Outdoor_Density)
 
-                    Case "Month_Skorstenstryck(100)" : Index = Load_Var_S(Index, Building_Width)
+                    Case "Month_Skorstenstryck" : Index = Load_Array_1_D(Index, Month_Skorstenstryck)
 
                     Case "FloorHeight" : Index = Load_Array_1_D(Index, FloorHeight)
 
                     Case "AreaPerArea" : Index = Load_Var_D(Index, AreaPerArea)
 
-                    Case "Summa_Win_Resultat"" : Index = Load_S(Index, Summa_Win_Resultat)"
+                    Case "Summa_Win_Resultat" : Index = Load_Var_S(Index, Summa_Win_Resultat)
                     Case "Summa_Wall_Resultat" : Index = Load_Var_S(Index, Summa_Wall_Resultat)
                     Case "Summa_Roof_Resultat" : Index = Load_Var_S(Index, Summa_Roof_Resultat)
 
@@ -181,7 +181,7 @@ Public Class Ventilation_Class
                     Case "UE_Roof_General" : Index = Load_Var_S(Index, UE_Roof_General)
                     Case "UE_Lovart_General" : Index = Load_Var_S(Index, UE_Lovart_General)
                     Case "UE_Lä_General" : Index = Load_Var_S(Index, UE_Lä_General)
-                    Case "UE_Side_1_General case (UE_Side_1_General)"
+                    Case "UE_Side_1_General" : Index = Load_Var_S(Index, UE_Side_1_General)
                     Case "UE_Side_2_General" : Index = Load_Var_S(Index, UE_Side_2_General)
                     Case "Flow_BasePressure" : Index = Load_Var_S(Index, Flow_BasePressure)
                     Case "OutdoorDensity_General_Use" : Index = Load_Var_S(Index, OutdoorDensity_General_Use)
@@ -221,13 +221,13 @@ Public Class Ventilation_Class
                     Case "R" : Index = Load_Var_S(Index, R)
                     Case "X" : Index = Load_Var_S(Index, X)
                     Case "y" : Index = Load_Var_S(Index, y)
-                    Case "z" : Index = Load_Var_S(Index, y)
+                    Case "z" : Index = Load_Var_S(Index, z)
 
                     Case "StandartData_OutdoorTemperature" : Index = Load_Array_1_D(Index, StandartData_OutdoorTemperature)
                     Case "StandartData_IndoorTemperature" : Index = Load_Array_1_D(Index, StandartData_IndoorTemperature)
                     ' The end marker returns the index at which the caller continues reading.
                     Case "End Block Climate" : Return Index
-                    Case Else : MsgBox("Cant find Name = " & GS.Part(Index).Name)
+                    Case Else : MsgBox("Cant find Name = " & GS.Part(Index).Name) : Index += 1
                 End Select
             End While
         End If
@@ -266,7 +266,7 @@ Public Class Ventilation_Class
             GS.All += Save_Var_S("Al_Wall", Al_Wall, -1, -1)
             GS.All += Save_Var_S("Al_Roof", Al_Roof, -1, -1)
 
-            GS.All += Save_Var_S("DynamiskViskositet", Building_Width, -1, -1)
+            GS.All += Save_Var_S("DynamiskViskositet", DynamiskViskositet, -1, -1)
 
             GS.All += Save_Var_S("Building_Width", Building_Width, -1, -1)
             GS.All += Save_Var_S("Building_Length", Building_Length, -1, -1)
@@ -336,7 +336,7 @@ Public Class Ventilation_Class
             GS.All += Save_Var_S("R", R, -1, -1)
             GS.All += Save_Var_S("X", X, -1, -1)
             GS.All += Save_Var_S("y", y, -1, -1)
-            GS.All += Save_Var_S("z", y, -1, -1)
+            GS.All += Save_Var_S("z", z, -1, -1)
 
             GS.All += Save_Array_1_D("StandartData_OutdoorTemperature", StandartData_OutdoorTemperature)
             GS.All += Save_Array_1_D("StandartData_IndoorTemperature", StandartData_IndoorTemperature)
@@ -501,8 +501,8 @@ Public Class Ventilation_Class
         Building_Width = 25
         Building_Length = 21
         WindowArea = 25
-        Month_FlowRoof(100) = 0
-        Month_FlowWall(100) = 0
+        GS.Zero_Array_1D(Month_FlowRoof)
+        GS.Zero_Array_1D(Month_FlowWall)
 
         GS.Zero_Array_1D(Month_DynamiskViskositet)
         GS.Zero_Array_1D(Month_Outdoor_Density)
@@ -650,7 +650,7 @@ Public Class Ventilation_Class
             ' Längd/AB + 1 lines each as high as the building. Example: Längd 21, Hoh 11.2, AB
             ' 1.2, AH 3 gives 21 × 4.73 + 11.2 × 18.5 ≈ 306.6 m.
             Dim Längdyta As Double = (ALT(1).GEOMETRI.Längd * (hoh2 + 1) + (Hoh * (hlb + 1)))
-            Dim Breddyta As Double = (ALT(1).GEOMETRI.Bredd * (hoh2 + 1) + (Hoh * (hlb + 1)))
+            Dim Breddyta As Double = (ALT(1).GEOMETRI.Bredd * (hoh2 + 1) + (Hoh * (hwb + 1)))
 
             Dim hx, hy As Double
             Dim x2, hy2 As Double
@@ -940,7 +940,7 @@ Public Class Ventilation_Class
                     Case "X" : Index = Load_Var_S(Index, X)
                     Case "y" : Index = Load_Var_S(Index, y)
                     Case "z" : Index = Load_Var_S(Index, z)
-                    Case Else
+                    Case Else : Index += 1
                 End Select
             End While
         End If
@@ -1138,6 +1138,7 @@ Public Class Ventilation_Class
         ' orifice term zero.
         FlowWall = Get_FlowWall(DynamiskViskositet, SDjup, SBredd, IndoorDensity, HeightOfBuilding, HeightOfFloor, HeightOfFirstFloor, ResulterandeTryck_Float, FormFaktor, AverageWind, 11.2, 2.8, 20, OutdoorTemp)
 
+        MsgBox(svar)
         svar = "Wall lovart are " & Format(FlowWall, "0") & " Ska vara 9678"
 
         svar = svar & " ResulterandeTryck är " & Format(ResulterandeTryck_Float, "0.000") & "Ska vara 39.781"
@@ -1316,7 +1317,7 @@ Public Class Ventilation_Class
         Dim FlodHast As Double = 2 * Sign * ResulterandeTryck / 1.8 / UteluftDdensitet
         Dim Rot_Door As Double = Math.Sqrt(ReynoldsTal_Door ^ 2 - FlodHast)
         Dim Term_Door As Double = -ReynoldsTal_Door + Rot_Door
-        Dim VolFlod_Door As Double = FlodHast * 3600 * Term_Door
+        Dim VolFlod_Door As Double = SpaltArea_Door * 3600 * Term_Door
 
         Dim SpaltArea_Window_2 As Double = Spaltbredd_Window * Stlängd * Wsh
         Dim Rot_Window As Double = Math.Sqrt(ReynoldsTal_Window ^ 2 - FlodHast)
