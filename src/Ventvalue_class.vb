@@ -13,6 +13,7 @@ Public Class Ventvalue_class
         If Not (GS.Part Is Nothing) Then
             Zero()
             While Index < GS.Nr And Index <= GS.Maxindex
+                Dim StartIndex As Integer = Index
                 ' These are separate Ifs, not ElseIf, so after one read moves Index the following
                 ' checks already test the next part. Saving fields in this order lets one pass
                 ' pick up several.
@@ -28,6 +29,8 @@ Public Class Ventvalue_class
                         Return Index
                     End If
                 End If
+                ' A part that nothing above read is stepped over.
+                If Index = StartIndex Then Index += 1
             End While
 
         End If
