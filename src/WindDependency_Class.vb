@@ -20,9 +20,9 @@ Public Class WindDependency_Class
         Save = Save & "<" & MotherName & "..BreakMode>" & BreakMode & "</>" & EndOfLineSign
         Save = Save & "<" & MotherName & "..NrOfData>" & NrOfData & "</>" & EndOfLineSign
 
-        Save = Save & SaveArray_D1("D", MotherName, "WindSpeed", 0, NrOfData, Nothing, WindSpeed_, Nothing, Nothing, Nothing)
-        Save = Save & SaveArray_D1("D", MotherName, "WindSpeed_Split", 0, NrOfData, Nothing, WindSpeed_Split, Nothing, Nothing, Nothing)
-        Save = Save & SaveArray_D1("D", MotherName, "RS", 0, NrOfData, Nothing, RS_, Nothing, Nothing, Nothing)
+        Save = Save & SaveArray_D1("D", MotherName, "WindSpeed", 0, Math.Min(NrOfData, WindSpeed_.Length - 1), Nothing, WindSpeed_, Nothing, Nothing, Nothing)
+        Save = Save & SaveArray_D1("D", MotherName, "WindSpeed_Split", 0, Math.Min(NrOfData, WindSpeed_Split.Length - 1), Nothing, WindSpeed_Split, Nothing, Nothing, Nothing)
+        Save = Save & SaveArray_D1("D", MotherName, "RS", 0, Math.Min(NrOfData, RS_.Length - 1), Nothing, RS_, Nothing, Nothing, Nothing)
 
         Return Save
     End Function
@@ -79,9 +79,9 @@ Public Class WindDependency_Class
     Public Sub Zero()
 
         Dim I As Integer
-        ' Runs to NrOfData inclusive, so one slot past the data is cleared too. NrOfData above 99
-        ' would go past the 100-slot arrays.
-        For I = 0 To NrOfData
+        ' Runs to NrOfData inclusive, so one slot past the data is cleared too. The last index is
+        ' capped at the end of the 100-slot arrays.
+        For I = 0 To Math.Min(NrOfData, WindSpeed_.Length - 1)
             WindSpeed_(I) = 0
             WindSpeed_Split(I) = 0
             RS_(I) = 0
@@ -129,6 +129,7 @@ Public Class WindDependency_Class
         Next
         NrOfData = Source.NrOfData
         OkDate = Source.OkDate
+        BreakMode = Source.BreakMode
     End Sub
 
     Public Sub SetStd()
