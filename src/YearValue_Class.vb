@@ -103,8 +103,11 @@ END_LIVE_YEARVALUE_CLASS:
                     If GS.Part(Index).Data = "END" Then
                         Return Index + 1
                     End If
+                ElseIf GS.Part(Index).Name = "Version" Then
+                    Index = Index + 1
                 Else
                     Call MsgBox("In EffektVärde_Class Load from file. Cant find Name = " & GS.Part(Index).Name)
+                    Index = Index + 1
                 End If
             Loop
         End If
