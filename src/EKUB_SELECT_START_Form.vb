@@ -76,8 +76,10 @@ Public Class EKUB_SELECT_START_Form
             DealFileMemmory(ALT(1).FileName, "Select file")
         Else
             ' On cancel this form stays open and nothing is loaded.
+            OpenFileDialog1.Dispose()
             Exit Sub
         End If
+        OpenFileDialog1.Dispose()
         My.Application.DoEvents()
         Me.Close()
     End Sub

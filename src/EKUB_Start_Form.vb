@@ -502,6 +502,7 @@ Public Class EKUB_Start_Form
             Call DealFileMemmory(ALT(1).FileName, "Select file")
             Call ShowFileMemory("File")
         End If
+        OpenFileDialog1.Dispose()
         ' CalcAll runs even when the dialog is cancelled.
         Call ALT(1).CalcAll()
         PictureBox_Auction.Visible = False
@@ -564,6 +565,7 @@ Public Class EKUB_Start_Form
             Call SaveProject(True, False, "")
             Call DealFileMemmory(ALT(1).FileName, "Select file")
         End If
+        SaveFileDialog1.Dispose()
         PictureBox_Auction.Visible = False
         My.Application.DoEvents()
     End Sub
