@@ -64,7 +64,7 @@ Public Class FuktYteData_Class
                         Index = Load_Var_D(Index, Innervägg)
                     Case Else
                         If InStr(GS.Part(Index).Name, "FuktYteData") > 0 Then
-                            BlockName = Load_Var_S(Index, Version)
+                            Load_Var_S(Index, BlockName)
                             If BlockName = "START" Then Index += 1
                             If BlockName = "END" Then
                                 Index += 1
