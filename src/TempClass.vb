@@ -22,6 +22,7 @@ Public Class Temp_Class
         If Not (GS.Part Is Nothing) Then
             Zero()
             While Index < GS.Nr And Index <= GS.Maxindex
+                Dim StartIndex As Integer = Index
                 If GS.Part(Index).Name = "Version" Then Index = Load_Var_S(Index, Version)
                 For i As Integer = 0 To 12
                     Variable = "Data(" & i & ")"
@@ -35,6 +36,7 @@ Public Class Temp_Class
                         Return Index
                     End If
                 End If
+                If Index = StartIndex Then Index += 1
             End While
 
         End If
@@ -86,6 +88,7 @@ Public Class Temp_Value_Class
         If Not (GS.Part Is Nothing) Then
             Zero()
             While Index < GS.Nr And Index <= GS.Maxindex
+                Dim StartIndex As Integer = Index
                 If GS.Part(Index).Name = "Version" Then Index = Load_Var_S(Index, Version)
                 If GS.Part(Index).Name = "Delta_T_Mark" Then Index = Load_Var_D(Index, Delta_T_Mark)
                 If GS.Part(Index).Name = "Delta_T_Luft" Then Index = Load_Var_D(Index, Delta_T_Luft)
@@ -97,6 +100,7 @@ Public Class Temp_Value_Class
                         Return Index
                     End If
                 End If
+                If Index = StartIndex Then Index += 1
             End While
 
         End If
