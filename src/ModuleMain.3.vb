@@ -93,14 +93,13 @@ Partial Module ModuleMain
                             Try
                                 If InStr(LastRow, "..") = 0 Then
                                     LastRow = LastRow
-                                    LastRow = Replace(LastRow, "<", "")
+                                    LastRow = Replace(LastRow, "<", "", 1, 1)
                                     Dim LastRowX() As String
                                     Dim ArrayName As String
                                     Try
-                                        ' All "<" are removed first and the value is only the text
-                                        ' after the first ">". A value containing "<" or ">" is
-                                        ' therefore altered.
-                                        LastRowX = LastRow.Split({">"c})
+                                        ' The first "<" is removed and the value is all the text
+                                        ' after the first ">".
+                                        LastRowX = LastRow.Split({">"c}, 2)
                                         ArrayName = LastRowX(0)
                                     Catch ex As Exception
                                         MsgBox(F1)
@@ -132,8 +131,8 @@ Partial Module ModuleMain
                                     ' A nested record "<UVAL..X>D@{1}2.5" becomes
                                     ' "UVAL|X¤D@{1}2.5". After the "UVAL|" prefix is removed,
                                     ' SetData gets "X¤D@{1}2.5".
-                                    LastRow = Replace(LastRow, "<", "")
-                                    LastRow = Replace(LastRow, ">", "¤")
+                                    LastRow = Replace(LastRow, "<", "", 1, 1)
+                                    LastRow = Replace(LastRow, ">", "¤", 1, 1)
                                     LastRow = Replace(LastRow, "..", "|")
                                     Dim LastRowX() As String = LastRow.Split({"¤"c})
                                     Dim ArrayName As String = LastRowX(0)
