@@ -331,7 +331,7 @@ Partial Module ModuleMain
         RH_Data(1, A) = ALT(1).FUKT.RH_medfukt_1(2, A)
         RH_Data(2, A) = ALT(1).FUKT.RH_medfukt_2(2, A)
         RH_Data(3, A) = ALT(1).FUKT.RH_UtanFukttillskott(2, A)
-        RH_Data(4, A) = CLIMATE.MonthData(A).RelativeHumidity(2)
+        RH_Data(4, A) = CLIMATE.MonthData(mon).RelativeHumidity(2)
       Next
     Next
 
