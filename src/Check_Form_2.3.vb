@@ -421,6 +421,9 @@ Partial Public Class Check_Form_2
         Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
 
         xlApp = New Microsoft.Office.Interop.Excel.Application
+        xlWorkBook = Nothing
+        Dim xlSheetFilepath As String = ""
+        Try
         xlWorkBook = xlApp.Workbooks.Add
 
         ' Fetches the sheet by the name "sheet1", so this relies on a new workbook giving its
@@ -433,7 +436,7 @@ Partial Public Class Check_Form_2
 
         ' Save new MyDocumentArea + "\EKUB_Resultat_Tabell.xlsx"
         Dim Filepath As String = MyDocumentArea & "\EKUB_Resultat_Tabell"
-        Dim xlSheetFilepath As String = Filepath & ".xlsx"
+        xlSheetFilepath = Filepath & ".xlsx"
 
         Dim NameIndex As Integer = 0
         ' Adds _1, _2 and so on until the name is free, so an existing file is never overwritten.
@@ -445,10 +448,12 @@ Partial Public Class Check_Form_2
 
         xlWorkSheet.SaveAs(xlSheetFilepath)
 
-        ' The workbook is closed and Excel quit after saving. The variables set to Nothing
-        ' afterwards only drop this method's references.
-        xlWorkBook.Close()
-        xlApp.Quit()
+        Finally
+            ' The workbook is closed and Excel quit after saving, or after an error. The variables
+            ' set to Nothing afterwards only drop this method's references.
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+        End Try
 
         xlApp = Nothing
         xlWorkBook = Nothing
