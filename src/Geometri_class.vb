@@ -418,10 +418,10 @@ Public Class Geometri_Class
                         Våning(Li).SetData(Text1)
                         Exit Sub
                     End If
-                    ' End stops the whole application after the message, so any unknown key aborts
-                    ' the load.
+                    ' After the message the unknown key is skipped, and loading goes on with the
+                    ' next key.
                     MsgBox("Hittar inte " & vbNewLine & B0 & vbNewLine & Text & vbNewLine & " i class Geometri_Class!")
-                    End
+                    Exit Sub
             End Select
         Catch ex As Exception
             If InStr(Text, "EOF -- ") > 0 Then

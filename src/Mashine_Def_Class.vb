@@ -114,10 +114,9 @@ Public Class BränsleClass
                 Case "Rentalcost"
                     Rentalcost = Data
                 Case Else
-                    ' An unknown field name shows this message and then ends the whole
-                    ' application.
+                    ' An unknown field name shows this message and is then skipped.
                     MsgBox("Hittar inte " & LineVariable & " i class HVAC_Class!")
-                    End
+                    Exit Sub
             End Select
 
         Catch ex As Exception

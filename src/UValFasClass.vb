@@ -117,10 +117,10 @@ Public Class UValFasClass
                 Dim t As String = Replace(Text, "Window|", "")
                 Window.SetData(t)
 
-            ' End stops the whole application, so an unknown key in a file ends the program.
+            ' An unknown key in a file is skipped after the message, and loading goes on.
             Case Else
                 MsgBox("Hittar inte " & FromText1 & " i class UValFasClass!")
-                End
+                Exit Sub
         End Select
 
     End Sub
