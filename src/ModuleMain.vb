@@ -228,7 +228,7 @@ Partial Module ModuleMain
                             If Part.Length = 2 Then
                                 If Not Part(1) = "" Then
                                     ' Every key that SaveIni writes needs a Case here, because an
-                                    ' unknown key shows a message and End stops the whole program.
+                                    ' unknown key shows a message and is skipped.
                                     Select Case part(0)
                                         Case "StandardDataFilNamn"
                                             StandardDataFilNamn = part(1)
@@ -277,7 +277,6 @@ Partial Module ModuleMain
                                             If IsDate(part(1)) Then FileMemmoryDate(5) = part(1)
                                         Case Else
                                             MsgBox("Hittar inte " + Chr(13) + Chr(10) + part(0) + Chr(13) + Chr(10) + " i class LoadIni!")
-                                            End
                                     End Select
                                 End If
 
