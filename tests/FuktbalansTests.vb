@@ -31,4 +31,25 @@ Public Class FuktbalansTests
             FuktMemmory = New FuktMemmory_Class
         End Try
     End Sub
+
+    ''' <summary>"Bestäm Inneklimat": 20 l/s of outdoor air at 1.2 kg/m³ and X 8 g/kg brings 20 × 1.2 × 8 / 1000 =
+    ''' 0.192 g/s of water; 0.05 g/s of indoor generation then gives X inne 8 + 0.05 / (20 × 1.2 / 1000) ≈ 10.1 g/kg.</summary>
+    <Fact>
+    Sub InneKlimat_AddsTheGenerationToTheWaterTheOutdoorAirBrings()
+        TestSupport.Start()
+        Dim Form As New Fuktbalans_Form
+        Form.Show()
+        Try
+            Form.TextBox_X_Ute.Text = "8"
+            Form.TextBox_Densitet_Ute.Text = "1.2"
+            Form.TextBox_Temp_Inne.Text = "20"
+            Form.TextBox_Luftflöde.Text = "20"
+            Form.TextBox_Fuktgenerering_Inne.Text = "0.05"
+            Form.Button6.PerformClick()
+            Assert.Equal(Format$(0.192, "0.0"), Form.TextBox_Vattentillförsel_utifrån.Text)
+            Assert.Equal(Format$(8 + 0.05 / (20 * 1.2 / 1000), "0.0"), Form.TextBox_X_Inne.Text)
+        Finally
+            Form.Close()
+        End Try
+    End Sub
 End Class

@@ -34,4 +34,38 @@ Public Class LeakageTests
             ALT(1).CalcAll()
         End Try
     End Sub
+
+    ''' <summary>Indata › Luftläckage och ventilation, "Uppdatera": the facade leakage of a floor is that of the
+    ''' wall outside the windows, (100 - FönsterArea) % of the floor's perimeter times its height.</summary>
+    <Fact>
+    Sub UpdateButton_FacadeLeakageLeavesOutTheWindows()
+        TestSupport.Start()
+        Dim Form As New Läckage_Form
+        Form.Show()
+        Form.TabCtr.SelectedTab = Form.TabPage1
+        Form.UpDate_Button.PerformClick()
+        Dim G As Geometri_Class = ALT(1).GEOMETRI
+        Dim Vägg = Form.MyGEOMETRI.Leakage_Wall(1)
+        Dim Alfa As Double = (Vägg.AB + Vägg.AL) * 2 * Form.Sbredd_Fasad(1) / (Vägg.AB * Vägg.AL) * 10000
+        Dim Väggarea As Double = (G.Längd + G.Bredd) * 2 * G.Våning(G.AntalVåningar).Höjd * (100 - G.FönsterArea) / 100
+        Assert.Equal(Format(Alfa * Väggarea / 10000, "0.00"), Form.GetLabel(1, 1).Text)
+        Form.Close()
+    End Sub
+
+    ''' <summary>Indata › Luftläckage och ventilation, Fasad: the joint length shown for the short facades
+    ''' counts Bredd / section width + 1 vertical joints, not Längd / section width + 1.</summary>
+    <Fact>
+    Sub FacadeJoints_OnShortFacades_FollowTheBuildingWidth()
+        TestSupport.Start()
+        Dim Form As New Läckage_Form
+        Form.Show()
+        Form.Fasad_Sek_Höjd_TextBox.Text = CStr(3)
+        Form.Fasad_Sek_Bredd_TextBox.Text = CStr(1.2)
+        With ALT(1).GEOMETRI
+            Assert.NotEqual(.Bredd, .Längd)
+            Dim Hoh As Double = Enumerable.Range(1, .AntalVåningar).Sum(Function(i) .Våning(i).Höjd)
+            Dim Breddyta As Double = .Bredd * (Hoh / 3 + 1) + Hoh * (.Bredd / 1.2 + 1)
+            Assert.Contains(" och på kortfasaderna på " & Format(Breddyta, "0") & " m ", Form.ResultatFasad_Label.Text)
+        End With
+    End Sub
 End Class

@@ -24,7 +24,7 @@ Public Class ReportTests
             Assert.Contains("Längd" & vbTab & .GEOMETRI.Längd & vbTab & "m", Rader)
             Assert.Contains("Innervägg" & vbTab & .GEOMETRI.Innervägg & vbTab & "m", Rader)
             Assert.Contains("Antal våningar" & vbTab & .GEOMETRI.AntalVåningar & vbTab & "st", Rader)
-            Assert.Contains(String.Join(vbTab, "Uvärden för tak", "Vid fas 1", .UVAL.Face(1).Roof.GetValueString, "Vid fas 2", .UVAL.Face(2).Roof.GetValueString, "Vid fas 3", .UVAL.Face(3).Roof.GetValueString, "kWh/m²"), Rader)
+            Assert.Contains(String.Join(vbTab, "Uvärden för tak", "Vid fas 1", .UVAL.Face(1).Roof.GetValueString, "Vid fas 2", .UVAL.Face(2).Roof.GetValueString, "Vid fas 3", .UVAL.Face(3).Roof.GetValueString, "W/m²K"), Rader)
             Assert.Contains(String.Join(vbTab, "Fasader", .FUKT.FuktGenerering_Yttervägg(1), .FUKT.FuktGenerering_Yttervägg(2), .FUKT.FuktGenerering_Yttervägg(3), "g/m²,h"), Rader)
         End With
         Assert.Contains(My_E_KUB_TempArea & "\F3.PNG", Rader)

@@ -58,4 +58,32 @@ Public Class ResultChartTests
             Form.Close()
         End Try
     End Sub
+
+    ''' <summary>Resultat › Luftflöden per byggnadsdel: the facade series holds each month's leakage
+    ''' flow through facades 1 to 4 (Airflow_m3ph of the normal year, in m³/h) converted to the axis
+    ''' unit, l/s or m³/s.</summary>
+    <Fact>
+    Sub LuftflödenPerDel_HoldsTheFacadeFlowInTheAxisUnit()
+        TestSupport.Start()
+        Dim Form As New Diagram_AirFlow_Form
+        Form.Show()
+        Try
+            Dim Title As String = Form.Chart2.ChartAreas(0).AxisY.Title
+            Assert.True(Title.Contains("l/s") Or Title.Contains("m³/s"))
+            Dim Division As Double = If(Title.Contains("m³/s"), 1000.0, 1.0)
+            Dim Points = Form.Chart2.Series("Flöde genom otätheter på fasader").Points
+            Dim Start As Integer = ALT(1).SCHEDULE.Diagram.Start
+            Assert.True(Points.Any(Function(P) P.YValues(0) > 0))
+            For i As Integer = 0 To Points.Count - 1
+                Dim Nr As Integer = Start + i
+                Dim Fas As Integer = ALT(1).SCHEDULE.MV(Nr).FasIndex
+                Dim m3ph As Double = 0
+                If Fas > 0 And Fas < 4 Then m3ph = Enumerable.Range(1, 4).Sum(Function(F) Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(F).Parts.Facade.Airflow_m3ph(2, Nr)))
+                Dim Expected As Double = m3ph / 3.6 / Division
+                Assert.Equal(Expected, Points(i).YValues(0), Math.Max(0.05, Expected * 0.001))
+            Next
+        Finally
+            Form.Close()
+        End Try
+    End Sub
 End Class

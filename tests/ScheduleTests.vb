@@ -31,4 +31,28 @@ Public Class ScheduleTests
             ALT(1).CalcAll()
         End Try
     End Sub
+
+    ''' <summary>Spara and Hämta projekt on a Swedish system: a month's indoor temperature of 20,5 °C
+    ''' comes back from the project file as 20,5 °C, not 20 °C.</summary>
+    <Fact>
+    Sub HalfDegreeIndoorTemp_ComesBackFromTheProjectFile()
+        TestSupport.Start()
+        Dim Sparad As New Schedule_Class
+        Sparad.CopyOf(ALT(1).SCHEDULE)
+        Dim Kultur As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim Månad As Integer = Enumerable.Range(1, ALT(1).SCHEDULE.NrOfYear * 12).First(Function(Nr) ALT(1).SCHEDULE.MV(Nr).FasIndex = 1)
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("sv-SE")
+            ALT(1).SCHEDULE.MV(Månad).IndoorTemp = 20.5
+            ALT(1).FileName = Path.Combine(Path.GetTempPath(), "ScheduleTests.kub")
+            SaveProject(False)
+            ALT(1).SCHEDULE.MV(Månad).IndoorTemp = 0
+            readdata()
+            Assert.Equal(20.5F, ALT(1).SCHEDULE.MV(Månad).IndoorTemp)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = Kultur
+            ALT(1).SCHEDULE.CopyOf(Sparad)
+            ALT(1).CalcAll()
+        End Try
+    End Sub
 End Class
