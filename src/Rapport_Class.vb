@@ -524,8 +524,8 @@ Public Class Rapport_Class
 
                                 If (Suffix_1 >= 5) And (SUMMAX > 1000000000000000.0#) Then
                                     SummaValue(1) /= 1000000000000000.0#
-                                    SummaValue(1) /= 1000000000000000.0#
-                                    SummaValue(1) /= 1000000000000000.0#
+                                    SummaValue(2) /= 1000000000000000.0#
+                                    SummaValue(3) /= 1000000000000000.0#
                                     UpperPart = 5
                                 ElseIf (Suffix_1 >= 4) And (SUMMAX > 1000000000000.0#) Then
                                     SummaValue(1) /= 1000000000000.0#
@@ -654,8 +654,8 @@ Public Class Rapport_Class
             ' Comparing True with the condition is the same as testing the condition itself.
             If UseSuffix = ((Suffix_1 >= 5) And (SUMMAX > 1000000000000000.0#)) Then
                 ValueDBL(0, 1) /= 1000000000000000.0#
-                ValueDBL(0, 1) /= 1000000000000000.0#
-                ValueDBL(0, 1) /= 1000000000000000.0#
+                ValueDBL(0, 2) /= 1000000000000000.0#
+                ValueDBL(0, 3) /= 1000000000000000.0#
                 '--------------------------------------------------
 
                 UpperPart = 5
@@ -697,8 +697,8 @@ Public Class Rapport_Class
                 UseSuffix = True
                 If UseSuffix = ((Suffix_1 >= 5) And (Value_Dbl(YYY) > 1000000000000000.0#)) Then
                     ValueDBL_Year(YYY, 1) /= 1000000000000000.0#
-                    ValueDBL_Year(YYY, 1) /= 1000000000000000.0#
-                    ValueDBL_Year(YYY, 1) /= 1000000000000000.0#
+                    ValueDBL_Year(YYY, 2) /= 1000000000000000.0#
+                    ValueDBL_Year(YYY, 3) /= 1000000000000000.0#
                     SortSize_year(YYY) = 5
                 ElseIf UseSuffix = ((Suffix_1 >= 4) And (Value_Dbl(YYY) > 1000000000000.0#)) Then
                     ValueDBL_Year(YYY, 1) /= 1000000000000.0#
