@@ -280,7 +280,7 @@ Public Class ShellClass
 
                     End If
 
-                Case "Windows"
+                Case "Window"
 
                     If Building.Wall IsNot Nothing Then
                         ' Window area is a percentage of the wall's gross area, not of this
