@@ -102,9 +102,9 @@ Public Class HVAC_Class
         ' The date goes out through the current culture's Date-to-string conversion and comes back
         ' through CDate in SetData.
         t += "<" & MotherName & "..OkDate>" & OkDate & "</>"
-        SaveArray_D1("B", MotherName, "SameIndoorTemp", 1, 3, Nothing, Nothing, Nothing, Nothing, SameIndoorTemp)
-        SaveArray_D1("D", MotherName, "Omsättning", 1, 3, Nothing, Omsättning, Nothing, Nothing, Nothing)
-        SaveArray_D1("D", MotherName, "Fan", 1, 3, Nothing, Fan, Nothing, Nothing, Nothing)
+        t += SaveArray_D1("B", MotherName, "SameIndoorTemp", 1, 3, Nothing, Nothing, Nothing, Nothing, SameIndoorTemp)
+        t += SaveArray_D1("D", MotherName, "Omsättning", 1, 3, Nothing, Omsättning, Nothing, Nothing, Nothing)
+        t += SaveArray_D1("D", MotherName, "Fan", 1, 3, Nothing, Fan, Nothing, Nothing, Nothing)
         For an As Integer = 1 To 3
             For Ier As Integer = 1 To 3
                 For mån As Integer = 1 To 12
