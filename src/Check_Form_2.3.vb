@@ -545,10 +545,11 @@ Partial Public Class Check_Form_2
             ' Create new Excel sheet
             ' Create Excel workbook
             Dim xlApp As Microsoft.Office.Interop.Excel.Application
-            Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
+            Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
             Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
 
             xlApp = New Microsoft.Office.Interop.Excel.Application
+            Try
             VarIndex = -94
             xlWorkBook = xlApp.Workbooks.Add
             VarIndex = -93
@@ -601,9 +602,11 @@ Partial Public Class Check_Form_2
             ProgressBar1.Value = ProgressBar1.Maximum
 
             VarIndex = -66
-            xlWorkBook.Close()
-            VarIndex = -55
-            xlApp.Quit()
+            Finally
+                ' VarIndex is not set here, so the error message still shows the step that failed.
+                If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+                xlApp.Quit()
+            End Try
             VarIndex = -44
             xlApp = Nothing
             VarIndex = -33

@@ -918,11 +918,13 @@ Partial Public Class FuktCheck
 
         Dim folderPath As String
         Dim xlWorkSheet1 As Microsoft.Office.Interop.Excel.Worksheet
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Dim xlApp As Microsoft.Office.Interop.Excel.Application
 
 
         xlApp = New Microsoft.Office.Interop.Excel.Application
+        Dim docName As String = ""
+        Try
         xlWorkBook = xlApp.Workbooks.Add
         xlWorkSheet1 = xlWorkBook.Sheets("sheet1")
 
@@ -931,7 +933,7 @@ Partial Public Class FuktCheck
 
         folderPath = MyDocumentArea & "\EKUB_Resultat_Tabell"
         Dim i As Integer
-        Dim docName As String = folderPath & ".xlsx"
+        docName = folderPath & ".xlsx"
 
         ' The first candidate is EKUB_Resultat_Tabell.xlsx. While a name exists,
         ' EKUB_Resultat_Tabell_1.xlsx, _2.xlsx and so on are tried in turn.
@@ -944,10 +946,12 @@ Partial Public Class FuktCheck
         xlWorkSheet1.SaveAs(docName)
 
 
-        ' Close and Quit end the Excel instance started above. Without Quit it keeps running
-        ' hidden after this handler returns.
-        xlWorkBook.Close()
-        xlApp.Quit()
+        Finally
+            ' Close and Quit end the Excel instance started above, also when the export fails.
+            ' Without Quit it keeps running hidden after this handler returns.
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+        End Try
 
 
         ' This only drops the references. The COM objects are released when the runtime collects
@@ -971,9 +975,11 @@ Partial Public Class FuktCheck
         Dim folderPath As String
         Dim ContentStr As String
         Dim xlWorkSheet1 As Microsoft.Office.Interop.Excel.Worksheet
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Dim xlApp As Microsoft.Office.Interop.Excel.Application
         xlApp = New Microsoft.Office.Interop.Excel.Application
+        Dim docName As String = ""
+        Try
         xlWorkBook = xlApp.Workbooks.Add
         xlWorkSheet1 = xlWorkBook.Sheets("sheet1")
         Dim Pos1 As Integer = 1
@@ -987,7 +993,7 @@ Partial Public Class FuktCheck
 
         folderPath = MyDocumentArea & "\EKUB_Resultat_Tabell"
         Dim i As Integer
-        Dim docName As String = folderPath & ".xlsx"
+        docName = folderPath & ".xlsx"
 
         i = 0
         While IO.File.Exists(docName)
@@ -998,8 +1004,10 @@ Partial Public Class FuktCheck
         xlWorkSheet1.SaveAs(docName)
 
 
-        xlWorkBook.Close()
-        xlApp.Quit()
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+        End Try
 
 
         xlApp = Nothing

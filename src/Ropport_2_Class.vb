@@ -1238,9 +1238,10 @@ Fst_Month:
         ' Create the Excel Applicaiton object
         Dim objExcel As Microsoft.Office.Interop.Excel.Application
         ' Add a new workbook
-        Dim ExcelWorkbook As Microsoft.Office.Interop.Excel.Workbook
+        Dim ExcelWorkbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
         Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
         objExcel = New Microsoft.Office.Interop.Excel.Application ' Create the Excel Application Interop.
+        Try
         ExcelWorkbook = objExcel.Workbooks.Add
         ' Select the first worksheet in the workbook
         xlWorksheet = CType(ExcelWorkbook.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
@@ -1255,9 +1256,11 @@ Fst_Month:
             MyNewFileName = Filnamn & "_" & Teller & ".xlsx"
         End While
         xlWorksheet.SaveAs(MyNewFileName)
-        ' ---- QUIT EXCEL AND DETERMINE IF EXCEL.EXE iS DONE ----
-        ExcelWorkbook.Close()
-        objExcel.Quit()
+        Finally
+            ' ---- QUIT EXCEL AND DETERMINE IF EXCEL.EXE iS DONE, ALSO WHEN THE EXPORT FAILS ----
+            If ExcelWorkbook IsNot Nothing Then ExcelWorkbook.Close(False)
+            objExcel.Quit()
+        End Try
         ' release all object references.
         objExcel = Nothing
         ExcelWorkbook = Nothing
@@ -1348,9 +1351,11 @@ Fst_Month:
             Iindex = -95
             Dim objExcel As Microsoft.Office.Interop.Excel.Application
             ' Add a new workbook
-            Dim ExcelWorkbook As Microsoft.Office.Interop.Excel.Workbook
+            Dim ExcelWorkbook As Microsoft.Office.Interop.Excel.Workbook = Nothing
             Dim xlWorksheet As Microsoft.Office.Interop.Excel.Worksheet
             objExcel = New Microsoft.Office.Interop.Excel.Application ' Create the Excel Application Interop.
+            Dim MyNewFileName As String = ""
+            Try
             Iindex = -94
             ExcelWorkbook = objExcel.Workbooks.Add
             Dim Antal As Integer
@@ -1389,7 +1394,7 @@ Lyckad_Ordning_Hittad:
             Iindex = -88
 
             Dim Filnamn = MyDocumentArea & "\" & ALT(1).Projektbeskrivning & "_EKUB_AreaTabell"
-            Dim MyNewFileName, Bump As String
+            Dim Bump As String
             MyNewFileName = Filnamn & ".xlsx"
             Dim Teller As Integer = 0
             Iindex = -77
@@ -1405,11 +1410,12 @@ Lyckad_Ordning_Hittad:
             xlWorksheet.SaveAs(MyNewFileName)
             Iindex = -55
 
-            ' ---- QUIT EXCEL AND DETERMINE IF EXCEL.EXE iS DONE ----
-            ExcelWorkbook.Close()
-            Iindex = -44
-
-            objExcel.Quit()
+            Finally
+                ' ---- QUIT EXCEL AND DETERMINE IF EXCEL.EXE iS DONE, ALSO WHEN THE EXPORT FAILS ----
+                ' Iindex is not set here, so the error message still shows the step that failed.
+                If ExcelWorkbook IsNot Nothing Then ExcelWorkbook.Close(False)
+                objExcel.Quit()
+            End Try
             Iindex = -33
 
             ' release all object references.
