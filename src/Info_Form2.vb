@@ -179,6 +179,7 @@ Public Class Info_Form2
             MsgBox("Den bilden gick inte att läsa in!")
             Bild1_Länkadress_TextBox.Text = myTempText
         End Try
+        myFileDialog.Dispose()
 
     End Sub
 
@@ -227,11 +228,10 @@ Public Class Info_Form2
             MsgBox("Den bilden gick inte att läsa in!")
             Bild2_Länkadress_TextBox.Text = myTempText
         End Try
+        myFileDialog.Dispose()
     End Sub
 
     Private Sub Button_Get_ProjektArea_Click(sender As Object, e As EventArgs) Handles Button_Get_ProjektArea.Click
-        Dim myOpenFileDialog As New OpenFileDialog()
-
         If (TextBox_ProjektArea.Text = "") Then
             FolderBrowserDialog1.SelectedPath = MySystemdisk
         Else

@@ -11,7 +11,7 @@ Partial Module ModuleMain
 
     Sub LoadMyBlock(ByRef Block As Object)
         Try
-            Dim OpenFileDialog1 As New OpenFileDialog
+            Using OpenFileDialog1 As New OpenFileDialog
             ' Matching is on the namespace-qualified type name as text, so renaming a class or its
             ' namespace sends it to Case Else.
             Select Case "E-KUB." & Block.GetType.Name
@@ -96,6 +96,7 @@ Partial Module ModuleMain
                     MsgBox("Filen " & FileNameFull & " existerar ej!")
                 End If
             End If
+            End Using
 
             My.Application.DoEvents()
 
@@ -108,7 +109,7 @@ Partial Module ModuleMain
 
         Dim FilInnehall As String = ""
 
-        Dim SFDKUB As New SaveFileDialog
+        Using SFDKUB As New SaveFileDialog
         Select Case "E-KUB." & Block.GetType.Name
             Case "E-KUB.FuktNiva_Class"
                 FilInnehall = "<FileContent>E-KUB.FuktNiva_Class</>" & Block.GetSavestring("")
@@ -151,6 +152,7 @@ Partial Module ModuleMain
             SaveFile(SFDKUB.FileName, FilInnehall)
 
         End If
+        End Using
 
     End Sub
     ''' <summary>

@@ -53,9 +53,6 @@ Partial Public Class Rapport_Form
         PDF_RadioButton.Visible = False
         DOC_RadioButton.Visible = False
 
-        Dim openFileDialog1 As New OpenFileDialog
-        Dim printDialog1 As New PrintDialog
-
         Dim scratchText As String = "dfökjgbdfök"
         Dim F1 As String = My_E_KUB_TempArea + "\F1.PNG"
         Dim F0 As String = My_E_KUB_TempArea + "\F0.PNG"

@@ -191,6 +191,7 @@ Partial Public Class UVal_2_Form2
             End Try
 
         End If
+        mySaveDlg.Dispose()
         PictureBox_Auction.Visible = False
         My.Application.DoEvents()
     End Sub
@@ -317,6 +318,7 @@ Done:
                 End If
             End If
         End If
+        myLadDlg.Dispose()
 
         ' This runs even when the dialog was cancelled, so the form then shows Obj's current
         ' values. Ready is False while the boxes are filled so TextChanged handlers that check it
