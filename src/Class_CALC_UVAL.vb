@@ -135,7 +135,7 @@ Public Class CALC_UVAL_Class
             Case "Sum_R" : Sum_R = DVal(TextValue) : AnyOK = True
 
             ' Each pass also fills every empty slot up to NrOfRow with a placeholder. A "Row(i)"
-            ' key that arrives before NrOfRow matches nothing and ends the program.
+            ' key that arrives before NrOfRow matches nothing and is skipped.
             Case Else
                 For i = 1 To NrOfRow
                     FromText2 = "Row(" & i & ")"
@@ -152,7 +152,7 @@ Public Class CALC_UVAL_Class
 
         If AnyOK = False Then
             MsgBox("Hittar inte " & FromText & " i class UValPartsClass!")
-            End
+            Exit Sub
         End If
     End Sub
 
@@ -284,7 +284,7 @@ Public Class CALC_UVALROW_Class
             Case "Std_nr" : Std_nr = Val(f)
             Case Else
                 MsgBox("Hittar inte " & FromText1 & " i class CALC_UVALROW_Class!")
-                End
+                Exit Sub
         End Select
 
     End Sub

@@ -127,10 +127,10 @@ Public Class MashineAnvändande_Class
                 Case "Face(3)"
                     TextFace = Replace(Text, "Face(3)|", "")
                     Face(3).SetData(TextFace)
-                ' An unknown tag ends the whole application after the message.
+                ' An unknown tag is skipped after the message.
                 Case Else
                     MsgBox("Hittar inte " & TextData(0) & " i class MashineAnvändande_Class!")
-                    End
+                    Exit Sub
             End Select
 
         Catch ex As Exception
@@ -244,7 +244,7 @@ Public Class MashineAnvändande_Fas_Class
 
                 Case Else
                     MsgBox("Hittar inte " & TextData(0) & " i class MashineAnvändande_Fas_Class!")
-                    End
+                    Exit Sub
             End Select
         Catch ex As Exception
             MsgBox("Error in loading data in BränsleClass !" & vbCrLf & Text & vbCrLf & ex.ToString)

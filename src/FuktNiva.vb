@@ -158,10 +158,10 @@ Public Class FuktProduktion_Class
                     Avfuktare = Val(Value)
 
                 Case Else
-                    ' An unknown key ends the whole application after the message. A malformed
+                    ' An unknown key is skipped after the message. A malformed
                     ' line that throws is only reported, and loading continues.
                     MsgBox("Hittar inte " & Index & " i class FuktProduktion_Class!")
-                    End
+                    Exit Sub
             End Select
 
         Catch ex As Exception

@@ -99,9 +99,8 @@ Public Class Information_Class
                         Case "Klimatfil" : Klimatfil = Value
                         Case "Ort" : Ort = Value
                         Case Else
-                            ' End stops the whole application at once, so an unknown key never
-                            ' reaches the Catch block.
-                            MsgBox("Hittar inte " & Task & " i class Information_Class!") : End
+                            ' An unknown key is skipped after the message, and loading goes on.
+                            MsgBox("Hittar inte " & Task & " i class Information_Class!") : Exit Sub
                     End Select
 
             End Select

@@ -87,9 +87,9 @@ Public Class LeakageData_Class
                 Case "Prop"
                     Prop = SubData
                 Case Else
-                    ' An unknown key ends the whole program, not just this load.
+                    ' An unknown key is skipped after the message, and loading goes on.
                     MsgBox("Hittar inte " + id + " i class LeakageData_Class!")
-                    End
+                    Exit Sub
             End Select
 
         Catch ex As Exception
@@ -276,7 +276,7 @@ Public Class LayerClass
                     Rvärde = SubData
                 Case Else
                     MsgBox("Hittar inte " + Text + " i class LayerClass!")
-                    End
+                    Exit Sub
             End Select
 
         Catch ex As Exception

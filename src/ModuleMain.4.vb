@@ -52,10 +52,10 @@ Partial Module ModuleMain
                     Case "B" 'Boolean
                         Ba(Index) = CBool(Val(RestText))
                     Case Else
-                        ' An unknown type code shows this message and then End stops the whole
-                        ' application, not just this call.
+                        ' An unknown type code shows this message and the array is skipped: the
+                        ' code is the same for every entry, so no entry could be read.
                         MsgBox("Hittar inte " & vbCrLf & InputStyp & vbCrLf & InputString & vbCrLf & " i LoadArray_D1!")
-                        End
+                        Exit Sub
                 End Select
                 n = n + 1
             Loop Until (n >= N_I)
@@ -112,7 +112,7 @@ Partial Module ModuleMain
                         Ba(Index_1, Index_2) = CBool(Val(RestText))
                     Case Else
                         MsgBox("Hittar inte " & vbCrLf & InputStyp & vbCrLf & InputString & vbCrLf & " i LoadArray_D2!")
-                        End
+                        Exit Sub
                 End Select
                 n = n + 1
             Loop Until (n >= N_I)
@@ -182,7 +182,7 @@ Partial Module ModuleMain
                         Ba(Index_1, Index_2, Index_3) = CBool(Val(RestText))
                     Case Else
                         MsgBox("Hittar inte " & vbCrLf & InputStyp & vbCrLf & InputString & vbCrLf & " i LoadArray_D3!")
-                        End
+                        Exit Sub
                 End Select
                 n = n + 1
             Loop Until (n >= N_I)

@@ -230,7 +230,7 @@ Public Class Schedule_Point_Class
         Return Save
     End Function
     ''' <summary>
-    ''' Unknown keys show a message and then End stops the whole application.
+    ''' Unknown keys show a message and are skipped.
     ''' </summary>
     Sub SetData(ByVal Text As String)
         Dim TextSplit() As String
@@ -251,7 +251,7 @@ Public Class Schedule_Point_Class
                 Case "Pos" : Pos = Val(Data)
                 Case Else
                     MsgBox("Hittar inte " + Delad(0) + " i class Schedule_Point_Class!")
-                    End
+                    Exit Sub
             End Select
             '----------------------------------------------------------------------------------        
         Catch ex As Exception

@@ -92,8 +92,8 @@ Public Class ShellClass
         Next
     End Function
     ''' <summary>
-    ''' Expects "name|...", then Chr(164), then the value. An unknown name or any conversion error
-    ''' shows a message and ends the whole application.
+    ''' Expects "name|...", then Chr(164), then the value. An unknown name shows a message and is
+    ''' skipped; any conversion error shows a message and ends the whole application.
     ''' </summary>
     Public Sub SetData(ByVal Text As String)
         Try
@@ -200,7 +200,7 @@ Public Class ShellClass
                     Else
                         MsgBox("Hittar inte " & vbNewLine & NewData_Class & vbNewLine & Text & vbNewLine & " i class ShellClass!")
 
-                        End
+                        Exit Sub
                     End If
             End Select
         Catch ex As Exception

@@ -129,9 +129,9 @@ Public Class MonthValueClass
                 Case "FasIndex" : FasIndex = Val(Data) 'Om vi ska behöva ladda något speciellt
 
                 Case Else
-                    ' An unknown key ends the whole application after the message, so any new key
-                    ' must be added here before files containing it are loaded.
-                    MsgBox("Hittar inte " + Delad(0) + " i class MonthValueClass!") : End
+                    ' An unknown key is skipped after the message, so any new key must be added
+                    ' here before files containing it are loaded.
+                    MsgBox("Hittar inte " + Delad(0) + " i class MonthValueClass!") : Exit Sub
             End Select
             '----------------------------------------------------------------------------------        
         Catch ex As Exception
@@ -145,7 +145,7 @@ Public Class MonthValueClass
     End Sub
     ''' <summary>
     ''' Key names written here must match the cases in SetData. A key that SetData does not know
-    ''' stops the application on load.
+    ''' is skipped on load.
     ''' </summary>
     Function GetSavestring(ByVal MotherName As String)
         Dim Save As String

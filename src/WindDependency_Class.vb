@@ -58,10 +58,10 @@ Public Class WindDependency_Class
                     Text = Replace(Text, "RS¤", "")
                     LoadArray_D1(Text, Nothing, RS_, Nothing, Nothing, Nothing)
 
-                ' An unknown key shows a message and then ends the whole application.
+                ' An unknown key shows a message and is skipped.
                 Case Else
                     MsgBox("Hittar inte " & CommandVariable(0) & " i class WindDependency_Class!")
-                    End
+                    Exit Sub
             End Select
             Exit Sub
 
