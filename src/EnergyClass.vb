@@ -40,6 +40,7 @@ Public Class EnergyClass
         Dim PartCount As Integer
         Dim MyText As String
         Dim MyNumber As Integer
+        Dim StepStart As Integer
 
         If GS.Part IsNot Nothing Then
             Zero()
@@ -54,6 +55,7 @@ Public Class EnergyClass
                 Count = Count + 1
             Loop
             Do While Count <= GS.Nr And Count <= PartCount
+                StepStart = Count
                 MyName = GS.Part(Count).Name
                 If MyName = "Version" Then Count = Load_Var_S(Count, Version)
                 If MyName = "Control" Then Count = Load_Var_D(Count, Control)
@@ -66,9 +68,9 @@ Public Class EnergyClass
                     MyText = st(0)
                     MyNumber = CInt(Val(st(1)))
 
-                    If MyText = "FasNr(1)" Then Count = FasNr(1).LoadFormFileString(MyName, Count) - 1
-                    If MyText = "FasNr(2)" Then Count = FasNr(2).LoadFormFileString(MyName, Count) - 1
-                    If MyText = "FasNr(3)" Then Count = FasNr(3).LoadFormFileString(MyName, Count) - 1
+                    If MyText = "FasNr(1)" Then Count = FasNr(1).LoadFormFileString(MyName, Count)
+                    If MyText = "FasNr(2)" Then Count = FasNr(2).LoadFormFileString(MyName, Count)
+                    If MyText = "FasNr(3)" Then Count = FasNr(3).LoadFormFileString(MyName, Count)
 
                     ' Only this block's own name counts as header or trailer, because the phase
                     ' loaders consume their own START and END records.
@@ -78,8 +80,8 @@ Public Class EnergyClass
                         If MyData = "END" Then Return Count + 1
                     End If
                 End If
-                ' Every pass also steps one record past whatever was handled above.
-                Count = Count + 1
+                ' A pass that read nothing steps one record on.
+                If Count = StepStart Then Count = Count + 1
             Loop
         End If
         Return 0

@@ -46,6 +46,7 @@ Public Class EnergyFaceClass
         Dim Count As Integer
         Dim MyText As String
         Dim MyNumber As Integer
+        Dim StepStart As Integer
 
         If GS.Part IsNot Nothing Then
             Zero()
@@ -55,6 +56,7 @@ Public Class EnergyFaceClass
             Index = StartIndex
             Count = GS.Part.Count
             Do While Index <= GS.Nr And Index <= Count
+                StepStart = Index
                 MyName = GS.Part(Index).Name
                 If MyName = "Version" Then Index = Load_Var_S(Index, Version)
                 If MyName = "StartDate" Then Index = Load_Var_T(Index, StartDate)
@@ -89,7 +91,7 @@ Public Class EnergyFaceClass
                     If MyData = "END" Then Return Index + 1
                 End If
 
-                Index = Index + 1
+                If Index = StepStart Then Index = Index + 1
             Loop
         End If
         Return 0

@@ -69,6 +69,7 @@ Public Class AltEnergyPartFace_Class
             NewStartIndex = StartIndex
             Dim Count As Integer = 0
             Dim UBnd As Integer = GS.Part.Count
+            Dim StepStart As Integer
             ' This scan stops only on a part named exactly Block and has no upper bound, so Block
             ' must occur at or after StartIndex.
             While GS.Part(NewStartIndex).Name <> Block
@@ -76,6 +77,7 @@ Public Class AltEnergyPartFace_Class
             End While
             'Loop in block
             While NewStartIndex <= GS.Nr And NewStartIndex <= UBnd
+                StepStart = NewStartIndex
                 ' Is this what we should load
                 Dim PartName As String = GS.Part(NewStartIndex).Name
                 Dim StringToTest As String
@@ -95,7 +97,7 @@ Public Class AltEnergyPartFace_Class
                 If PartName = "Control_1" Then NewStartIndex = Load_Var_D(NewStartIndex, Control_1)
                 For j As Integer = 0 To 12
                     StringToTest = "Month(" & CStr(j) & ")"
-                    If PartName = StringToTest Then NewStartIndex = Month(j).LoadFormFileString(PartName, NewStartIndex) - 1
+                    If PartName = StringToTest Then NewStartIndex = Month(j).LoadFormFileString(PartName, NewStartIndex)
                 Next
                 ' Block header parts carry a colon because Savedata names them Name & ":" &
                 ' BlockId. Only the header equal to Block ends the load on END;
@@ -113,7 +115,7 @@ Public Class AltEnergyPartFace_Class
                         End If
                     End If
                 End If
-                NewStartIndex += 1
+                If NewStartIndex = StepStart Then NewStartIndex += 1
             End While
         End If
         Return 0
@@ -501,11 +503,13 @@ Public Class Diagramunderlag_Class
             NewStartIndex = StartIndex
             Dim Count As Integer = 0
             Dim UBnd As Integer = GS.Part.Count
+            Dim StepStart As Integer
             While GS.Part(NewStartIndex).Name <> Block
                 NewStartIndex += 1
             End While
             'Loop in block
             While NewStartIndex <= GS.Nr And NewStartIndex <= UBnd
+                StepStart = NewStartIndex
                 ' Is this what we should load
                 Dim PartName As String = GS.Part(NewStartIndex).Name
                 Dim StringToTest As String
@@ -519,8 +523,8 @@ Public Class Diagramunderlag_Class
                     Dim Pos As String() = BlockName.Split(":"c)
                     BlockName = Pos(0)
                     Instance = Val(Pos(1))
-                    If BlockName = "Tidplan" Then NewStartIndex = Tidplan.LoadFormFileString(PartName, NewStartIndex) - 1
-                    If BlockName = "Energi" Then NewStartIndex = Energi.LoadFormFileString(PartName, NewStartIndex) - 1
+                    If BlockName = "Tidplan" Then NewStartIndex = Tidplan.LoadFormFileString(PartName, NewStartIndex)
+                    If BlockName = "Energi" Then NewStartIndex = Energi.LoadFormFileString(PartName, NewStartIndex)
                     If PartName = Block Then
                         StringToTest = GS.Part(NewStartIndex).Data
                         If StringToTest = "START" Then NewStartIndex += 1
@@ -530,7 +534,7 @@ Public Class Diagramunderlag_Class
                         End If
                     End If
                 End If
-                NewStartIndex += 1
+                If NewStartIndex = StepStart Then NewStartIndex += 1
             End While
         End If
         Return 0
