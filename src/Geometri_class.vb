@@ -545,7 +545,6 @@ Public Class Geometri_Class
 
     End Sub
     Public Sub oldCalcOneYear(Fas As Integer, MV As Ventilation_Class)
-        Dim Hhhh As Integer = 0
         Dim PropIndex As Integer = 1
         For V = AntalVåningar To 1 Step -1
             For PropertyMod = 1 To 5
@@ -559,9 +558,9 @@ Public Class Geometri_Class
                     BeräknadÖvrigLäckarea(PropertyMod) = Bm(PropertyMod) * H(PropertyMod) * St(PropertyMod) 'param A sta a= 40 B st 1 H 0.2 BM 0.2
                     'Kategori 2 (A 2000 st 1.2 h 0.2 bm0.2)
                     'Kategori 3 (A 2000 st 4 h 0.2 bm0.2)
-                    For Du = 1 To ALT(1).SCHEDULE.NrOfYear
+                    For YearNr = 1 To ALT(1).SCHEDULE.NrOfYear
                         For M = 1 To ALT(1).SCHEDULE.MV_NrOf
-                            Dim Index As Integer = (Du - 1) * 12 + M
+                            Dim Index As Integer = (YearNr - 1) * 12 + M
                             Dim RumsTemp As Double = ALT(1).SCHEDULE.MV(Index).IndoorTemp
                             Dim UtomhusTemp As Double = CLIMATE.MonthData(Index).DrybulbTemp(PropIndex)
 
@@ -593,9 +592,9 @@ Public Class Geometri_Class
                     Next
                 Else
                     'Für jeden Tag gleichen HochStapel
-                    For Du = 1 To ALT(1).SCHEDULE.NrOfYear
+                    For YearNr = 1 To ALT(1).SCHEDULE.NrOfYear
                         For M = 1 To ALT(1).SCHEDULE.MV_NrOf
-                            Dim Index As Integer = (Du - 1) * 12 + M
+                            Dim Index As Integer = (YearNr - 1) * 12 + M
                             Våning(V).Fasade(PropertyMod).LuftFlöde_m3ph(PropIndex, Index) = 0
                         Next
                     Next
@@ -872,7 +871,7 @@ Public Class Geometri_Class
         Dim IndoorToOutdoorTemp As Double
         Dim Windspeed As Double
         Dim Rho As Double
-        Dim Flow_from_Undercollector_di_di_di_da As Double
+        Dim Flow_from_Aux As Double
         Dim Flow_from_A As Double
         Dim Flow_from_D As Double
         Dim LuftFlödesAssist As Double
@@ -889,42 +888,39 @@ Public Class Geometri_Class
         Dim AllFlow_m3ph As Double
         Dim AllFlow_lpsph As Double
         Dim DeltaAir As Double = 0
-        Dim lelsa As Double = CLIMATE.MonthData(6).DrybulbTemp(2)
-        Dim lelsa2 As Double = CLIMATE.MonthData(7).DrybulbTemp(2)
-        Dim lelsa3 As Double = CLIMATE.MonthData(8).DrybulbTemp(2)
         Dim MV_Index As Integer
-        Dim DruštN As Integer
-        For Du = 1 To Solution.SCHEDULE.NrOfYear
+        Dim FasIndex As Integer
+        For YearNr = 1 To Solution.SCHEDULE.NrOfYear
             For M = 1 To 12
                 ' The month index runs over the whole schedule; for example, year 3 month 7 is 31.
                 ' Arrays sized to 600 hold up to 50 years.
-                MV_Index = (Du - 1) * 12 + M
-                DruštN = Solution.SCHEDULE.MV(MV_Index).FasIndex
+                MV_Index = (YearNr - 1) * 12 + M
+                FasIndex = Solution.SCHEDULE.MV(MV_Index).FasIndex
 
                 ' FasIndex 0 and 4 carry no airflow, so rates and leak flows for all three outdoor
                 ' series are zeroed.
-                If DruštN = 0 Or DruštN = 4 Then
-                    For ZZZZ = 1 To 3
-                        LuftOmsättning(ZZZZ, MV_Index) = 0
-                        LeakFlow_In_m3ph(ZZZZ, MV_Index) = 0
-                        LeakFlow_Out_m3ph(ZZZZ, MV_Index) = 0
-                        LuftOmsättning(ZZZZ, MV_Index) = 0
+                If FasIndex = 0 Or FasIndex = 4 Then
+                    For Prop = 1 To 3
+                        LuftOmsättning(Prop, MV_Index) = 0
+                        LeakFlow_In_m3ph(Prop, MV_Index) = 0
+                        LeakFlow_Out_m3ph(Prop, MV_Index) = 0
+                        LuftOmsättning(Prop, MV_Index) = 0
                     Next
                 Else
                     ' With zero leakage area on roof, walls and windows there is nothing to
                     ' balance, so the rate comes from fan flow alone. The floors' Fan_Flow_Data
                     ' for this phase are summed as l/s and multiplied by 3.6. Example: 500 l/s
                     ' over the default 5880 m³ gives 1800 / 5880 ≈ 0.31 per hour.
-                    If ALT(1).GEOMETRI.Leakage_Roof(DruštN).AA = 0.0 And ALT(1).GEOMETRI.Leakage_Wall(DruštN).AA = 0.0 And ALT(1).GEOMETRI.Leakage_Window(DruštN).AA = 0.0 Then
+                    If ALT(1).GEOMETRI.Leakage_Roof(FasIndex).AA = 0.0 And ALT(1).GEOMETRI.Leakage_Wall(FasIndex).AA = 0.0 And ALT(1).GEOMETRI.Leakage_Window(FasIndex).AA = 0.0 Then
                         DeltaAir = 0
-                        For Vningss_Index = 1 To ALT(1).GEOMETRI.AntalVåningar
-                            DeltaAir = DeltaAir + ALT(1).GEOMETRI.Våning(Vningss_Index).Fan_Flow_Data(DruštN)
+                        For VåningsIndex = 1 To ALT(1).GEOMETRI.AntalVåningar
+                            DeltaAir = DeltaAir + ALT(1).GEOMETRI.Våning(VåningsIndex).Fan_Flow_Data(FasIndex)
                         Next
                         Dim Luftflöde As Double = DeltaAir * 3.6 / LuftVolym
-                        For ZZZZ = 1 To 3
-                            LeakFlow_In_m3ph(ZZZZ, MV_Index) = 0
-                            LeakFlow_Out_m3ph(ZZZZ, MV_Index) = 0
-                            LuftOmsättning(ZZZZ, MV_Index) = Luftflöde
+                        For Prop = 1 To 3
+                            LeakFlow_In_m3ph(Prop, MV_Index) = 0
+                            LeakFlow_Out_m3ph(Prop, MV_Index) = 0
+                            LuftOmsättning(Prop, MV_Index) = Luftflöde
                         Next
 
                     Else
@@ -936,7 +932,6 @@ Public Class Geometri_Class
                             IndoorToOutdoorTemp = IndoorTemp - OutdoorTemp
                             Windspeed = CLIMATE.MonthData(M).Windspeed
                             Rho = CLIMATE.MonthData(M).OutdoorAirDensity(Prop_index)
-                            Dim BastanVar As Double
                             Dim YtterlimitForCalc As Double = 500
                             ' Coarse scan. The trial base pressure starts at 500 and drops by 100
                             ' until inflow exceeds outflow. YtterlimitForCalc then holds the value
@@ -955,13 +950,12 @@ Public Class Geometri_Class
                                 LeakFlow_In_m3ph(Prop_index, MV_Index) = 0
                                 LeakFlow_Out_m3ph(Prop_index, MV_Index) = 0
                                 For i = 1 To AntalVåningar
-                                    Call Våning(i).CalcFlow_Vån(Prop_index, DruštN, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
+                                    Call Våning(i).CalcFlow_Vån(Prop_index, FasIndex, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
                                     LeakFlow_In = Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
                                     LeakFlow_Out = Våning(i).LeakFlow_Out_m3ph(Prop_index, MV_Index)
                                     LeakFlow_In_m3ph(Prop_index, MV_Index) = LeakFlow_In_m3ph(Prop_index, MV_Index) + Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
                                     LeakFlow_Out_m3ph(Prop_index, MV_Index) = LeakFlow_Out_m3ph(Prop_index, MV_Index) + Våning(i).LeakFlow_Out_m3ph(Prop_index, MV_Index)
                                 Next
-                                BastanVar = ALT(1).GEOMETRI.Bastryck(Prop_index, MV_Index)
                                 YtterlimitForCalc = Bastryck + 100
                                 LeakFlow_In_UN = LeakFlow_In_m3ph(Prop_index, MV_Index)
                                 LeakFlow_Out_UN = LeakFlow_Out_m3ph(Prop_index, MV_Index)
@@ -978,13 +972,12 @@ Public Class Geometri_Class
                                 LeakFlow_In_m3ph(Prop_index, MV_Index) = 0
                                 LeakFlow_Out_m3ph(Prop_index, MV_Index) = 0
                                 For i = 1 To AntalVåningar
-                                    Call Våning(i).CalcFlow_Vån(Prop_index, DruštN, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
+                                    Call Våning(i).CalcFlow_Vån(Prop_index, FasIndex, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
                                     LeakFlow_In = Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
                                     LeakFlow_Out = Våning(i).LeakFlow_Out_m3ph(Prop_index, MV_Index)
                                     LeakFlow_In_m3ph(Prop_index, MV_Index) = LeakFlow_In_m3ph(Prop_index, MV_Index) + Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
                                     LeakFlow_Out_m3ph(Prop_index, MV_Index) = LeakFlow_Out_m3ph(Prop_index, MV_Index) + Våning(i).LeakFlow_Out_m3ph(Prop_index, MV_Index)
                                 Next
-                                BastanVar = ALT(1).GEOMETRI.Bastryck(Prop_index, MV_Index)
                                 YtterlimitForCalc = Index_ + 10
                                 LeakFlow_In_UN = LeakFlow_In_m3ph(Prop_index, MV_Index)
                                 LeakFlow_Out_UN = LeakFlow_Out_m3ph(Prop_index, MV_Index)
@@ -999,13 +992,12 @@ Public Class Geometri_Class
                                 LeakFlow_In_m3ph(Prop_index, MV_Index) = 0
                                 LeakFlow_Out_m3ph(Prop_index, MV_Index) = 0
                                 For i = 1 To AntalVåningar
-                                    Call Våning(i).CalcFlow_Vån(Prop_index, DruštN, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
+                                    Call Våning(i).CalcFlow_Vån(Prop_index, FasIndex, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
                                     LeakFlow_In = Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
                                     LeakFlow_Out = Våning(i).LeakFlow_Out_m3ph(Prop_index, MV_Index)
                                     LeakFlow_In_m3ph(Prop_index, MV_Index) = LeakFlow_In_m3ph(Prop_index, MV_Index) + Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
                                     LeakFlow_Out_m3ph(Prop_index, MV_Index) = LeakFlow_Out_m3ph(Prop_index, MV_Index) + Våning(i).LeakFlow_Out_m3ph(Prop_index, MV_Index)
                                 Next
-                                BastanVar = ALT(1).GEOMETRI.Bastryck(Prop_index, MV_Index)
                                 YtterlimitForCalc = Index_ + 1
                                 LeakFlow_In_UN = LeakFlow_In_m3ph(Prop_index, MV_Index)
                                 LeakFlow_Out_UN = LeakFlow_Out_m3ph(Prop_index, MV_Index)
@@ -1026,7 +1018,7 @@ Public Class Geometri_Class
                                 LeakFlow_In_m3ph(Prop_index, MV_Index) = 0
                                 LeakFlow_Out_m3ph(Prop_index, MV_Index) = 0
                                 For i = 1 To AntalVåningar
-                                    Call Våning(i).CalcFlow_Vån(Prop_index, DruštN, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
+                                    Call Våning(i).CalcFlow_Vån(Prop_index, FasIndex, M, IndoorTemp, OutdoorTemp, IndoorToOutdoorTemp, Rho, Windspeed, MV_Index, i)
                                     LeakFlow_In = Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
                                     LeakFlow_Out = Våning(i).LeakFlow_Out_m3ph(Prop_index, MV_Index)
                                     LeakFlow_In_m3ph(Prop_index, MV_Index) = LeakFlow_In_m3ph(Prop_index, MV_Index) + Våning(i).LeakFlow_In_m3ph(Prop_index, MV_Index)
@@ -1057,28 +1049,28 @@ Public Class Geometri_Class
                                     ' pass. Each counter stops its column at row 99. The counters
                                     ' are not reset between years, so later years append until the
                                     ' column is full.
-                                    If M = 1 And Prop_index = 2 And DruštN = 1 And Huvudkolumn_arbete < 100 Then
+                                    If M = 1 And Prop_index = 2 And FasIndex = 1 And Huvudkolumn_arbete < 100 Then
                                         BasePressure(Huvudkolumn_arbete, 1) = LeakFlow_In_m3ph(Prop_index, MV_Index) / 100
                                         Huvudkolumn_arbete = Huvudkolumn_arbete + 1
 
                                     End If
-                                    If M = 1 And Prop_index = 2 And DruštN = 2 And Bottenkolumn_arbete < 100 Then
+                                    If M = 1 And Prop_index = 2 And FasIndex = 2 And Bottenkolumn_arbete < 100 Then
                                         BasePressure(Bottenkolumn_arbete, 2) = LeakFlow_In_m3ph(Prop_index, MV_Index) / 100
                                         Bottenkolumn_arbete = Bottenkolumn_arbete + 1
                                     End If
-                                    If M = 1 And Prop_index = 2 And DruštN = 3 And SoderkolumnArbete < 100 Then
+                                    If M = 1 And Prop_index = 2 And FasIndex = 3 And SoderkolumnArbete < 100 Then
                                         BasePressure(SoderkolumnArbete, 3) = LeakFlow_In_m3ph(Prop_index, MV_Index) / 100
                                         SoderkolumnArbete = SoderkolumnArbete + 1
                                     End If
-                                    If M = 7 And Prop_index = 2 And DruštN = 1 And Norrekolumn_arbete < 100 Then
+                                    If M = 7 And Prop_index = 2 And FasIndex = 1 And Norrekolumn_arbete < 100 Then
                                         BasePressure(Norrekolumn_arbete, 4) = LeakFlow_In_m3ph(Prop_index, MV_Index) / 100
                                         Norrekolumn_arbete = Norrekolumn_arbete + 1
                                     End If
-                                    If M = 7 And Prop_index = 2 And DruštN = 2 And OstvaggArbete < 100 Then
+                                    If M = 7 And Prop_index = 2 And FasIndex = 2 And OstvaggArbete < 100 Then
                                         BasePressure(OstvaggArbete, 5) = LeakFlow_In_m3ph(Prop_index, MV_Index) / 100
                                         OstvaggArbete = OstvaggArbete + 1
                                     End If
-                                    If M = 7 And Prop_index = 2 And DruštN = 3 And VastvaggArbete < 100 Then
+                                    If M = 7 And Prop_index = 2 And FasIndex = 3 And VastvaggArbete < 100 Then
                                         BasePressure(VastvaggArbete, 6) = LeakFlow_In_m3ph(Prop_index, MV_Index) / 100
                                         VastvaggArbete = VastvaggArbete + 1
                                     End If
@@ -1089,22 +1081,22 @@ Public Class Geometri_Class
                             ' For each face 1 to 5, the Aux, Facade, Fönster and Total part flows
                             ' of all floors are summed into Våning(0), which serves as the
                             ' whole-building row.
-                            For ThisLeakfaktor_Index = 1 To 5
-                                Flow_from_Undercollector_di_di_di_da = 0
+                            For Fasad_Index = 1 To 5
+                                Flow_from_Aux = 0
                                 Flow_from_A = 0
                                 Flow_from_D = 0
                                 LuftFlödesUN = 0
 
                                 For i = 1 To AntalVåningar
-                                    Flow_from_Undercollector_di_di_di_da = Flow_from_Undercollector_di_di_di_da + Våning(i).Fasade(ThisLeakfaktor_Index).Parts.Aux.Airflow_m3ph(Prop_index, MV_Index)
-                                    Flow_from_A = Flow_from_A + Våning(i).Fasade(ThisLeakfaktor_Index).Parts.Facade.Airflow_m3ph(Prop_index, MV_Index)
-                                    Flow_from_D = Flow_from_D + Våning(i).Fasade(ThisLeakfaktor_Index).Parts.Fönster.Airflow_m3ph(Prop_index, MV_Index)
-                                    LuftFlödesUN = LuftFlödesUN + Våning(i).Fasade(ThisLeakfaktor_Index).Parts.Total.Airflow_m3ph(Prop_index, MV_Index)
+                                    Flow_from_Aux = Flow_from_Aux + Våning(i).Fasade(Fasad_Index).Parts.Aux.Airflow_m3ph(Prop_index, MV_Index)
+                                    Flow_from_A = Flow_from_A + Våning(i).Fasade(Fasad_Index).Parts.Facade.Airflow_m3ph(Prop_index, MV_Index)
+                                    Flow_from_D = Flow_from_D + Våning(i).Fasade(Fasad_Index).Parts.Fönster.Airflow_m3ph(Prop_index, MV_Index)
+                                    LuftFlödesUN = LuftFlödesUN + Våning(i).Fasade(Fasad_Index).Parts.Total.Airflow_m3ph(Prop_index, MV_Index)
                                 Next
-                                Våning(0).Fasade(ThisLeakfaktor_Index).Parts.Aux.Airflow_m3ph(Prop_index, MV_Index) = Flow_from_Undercollector_di_di_di_da
-                                Våning(0).Fasade(ThisLeakfaktor_Index).Parts.Facade.Airflow_m3ph(Prop_index, MV_Index) = Flow_from_A
-                                Våning(0).Fasade(ThisLeakfaktor_Index).Parts.Fönster.Airflow_m3ph(Prop_index, MV_Index) = Flow_from_D
-                                Våning(0).Fasade(ThisLeakfaktor_Index).Parts.Total.Airflow_m3ph(Prop_index, MV_Index) = LuftFlödesUN
+                                Våning(0).Fasade(Fasad_Index).Parts.Aux.Airflow_m3ph(Prop_index, MV_Index) = Flow_from_Aux
+                                Våning(0).Fasade(Fasad_Index).Parts.Facade.Airflow_m3ph(Prop_index, MV_Index) = Flow_from_A
+                                Våning(0).Fasade(Fasad_Index).Parts.Fönster.Airflow_m3ph(Prop_index, MV_Index) = Flow_from_D
+                                Våning(0).Fasade(Fasad_Index).Parts.Total.Airflow_m3ph(Prop_index, MV_Index) = LuftFlödesUN
 
                             Next
                             'Och nu till 0 Lista 
@@ -1112,14 +1104,12 @@ Public Class Geometri_Class
                             LeakFlow_In = LeakFlow_In_m3ph(Prop_index, MV_Index) + DataOut
                             LeakFlow_Out = LeakFlow_Out_m3ph(Prop_index, MV_Index) + DataOut
 
-                            BastanVar = BastanVar
-
                             LeakFlow_m3ph(Prop_index, MV_Index) = LeakFlow_In
                             LeakFlow_lps(Prop_index, MV_Index) = LeakFlow_m3ph(Prop_index, MV_Index) / 3.6
 
                             DeltaAir = 0
-                            For Vningss_Index = 1 To ALT(1).GEOMETRI.AntalVåningar
-                                DeltaAir = DeltaAir + ALT(1).GEOMETRI.Våning(Vningss_Index).Fan_Flow_Data(DruštN)
+                            For VåningsIndex = 1 To ALT(1).GEOMETRI.AntalVåningar
+                                DeltaAir = DeltaAir + ALT(1).GEOMETRI.Våning(VåningsIndex).Fan_Flow_Data(FasIndex)
                             Next
                             Fan_Flow_lps(Prop_index, MV_Index) = DeltaAir
                             Fan_Flow_m3ph(Prop_index, MV_Index) = DeltaAir * 3.6
@@ -1137,15 +1127,7 @@ Public Class Geometri_Class
                         Next
                     End If
                 End If
-                If MV_Index = 31 Then
-                    lelsa = LuftOmsättning(2, 30)
-                    lelsa2 = LuftOmsättning(2, 31)
-                    MV_Index = MV_Index
-                End If
             Next
         Next
-        lelsa = CLIMATE.MonthData(6).DrybulbTemp(2)
-        lelsa2 = CLIMATE.MonthData(7).DrybulbTemp(2)
-        lelsa3 = CLIMATE.MonthData(8).DrybulbTemp(2)
     End Sub
 End Class
