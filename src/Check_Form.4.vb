@@ -211,7 +211,7 @@ Partial Public Class Check_Form
                 ' second over months up to 500. NrOfYear may therefore be at most 41, since 41 *
                 ' 12 = 492 while 42 * 12 = 504 would run past the array.
                 Dim Result(3, 500) As Double
-                Dim À1 As Double
+                Dim ThisValue As Double
                 ' Starting far below any result means the first result always replaces it.
                 MaxVal = -1.0E+16
                 For Pr = 1 To 3
@@ -226,11 +226,11 @@ Partial Public Class Check_Form
                     Next M
                 Next Pr
 
-                À1 = Result(Pres, MonthTotal)
+                ThisValue = Result(Pres, MonthTotal)
 
                 ' GetTextSize is given the maximum over all weather cases and months together with
                 ' this case's value, and SortSize is passed along with them.
-                Val = GetTextSize(MaxVal, À1, SortSize)
+                Val = GetTextSize(MaxVal, ThisValue, SortSize)
 
                 ' Whole-building values sort by 3 for types 1 to 4, otherwise by 0. Per-area
                 ' values sort by 8 for types 1 to 4, otherwise by 1.
@@ -564,7 +564,7 @@ Partial Public Class Check_Form
                 ' The same 500-month limit applies as for Result, so NrOfYear may be at most 41.
                 Dim Res(500) As Double
                 Dim M As Integer
-                Dim À1 As Double
+                Dim ThisValue As Double
                 MaxVal = -1.0E+16
                 For M = 1 To ALT(1).SCHEDULE.NrOfYear * 12
                     ' Every month is computed so that MaxVal covers the whole series; only the
@@ -573,7 +573,7 @@ Partial Public Class Check_Form
                     If MaxVal < Res(M) Then MaxVal = Res(M)
                     If MinVal > Res(M) Then MinVal = Res(M)
                 Next M
-                À1 = Res(MonthTotal)
+                ThisValue = Res(MonthTotal)
 
                 Dim D As Double
                 D = MaxVal
@@ -583,28 +583,28 @@ Partial Public Class Check_Form
                 ' common Return Val.
                 If D > 1000000000000000000000.0# Then
                     SortSize = 7
-                    Return À1 / 1000000000000000000000.0#
+                    Return ThisValue / 1000000000000000000000.0#
                 ElseIf D > 1000000000000000000 Then
                     SortSize = 6
-                    Return À1 / 1000000000000000000
+                    Return ThisValue / 1000000000000000000
                 ElseIf D > 1000000000000000 Then
                     SortSize = 5
-                    Return À1 / 1000000000000000
+                    Return ThisValue / 1000000000000000
                 ElseIf D > 1000000000000.0# Then
                     SortSize = 4
-                    Return À1 / 1000000000000.0#
+                    Return ThisValue / 1000000000000.0#
                 ElseIf D > 1000000000 Then
                     SortSize = 3
-                    Return À1 / 1000000000
+                    Return ThisValue / 1000000000
                 ElseIf D > 1000000 Then
                     SortSize = 2
-                    Return À1 / 1000000
+                    Return ThisValue / 1000000
                 ElseIf D > 1000 Then
                     SortSize = 1
-                    Return À1 / 1000
+                    Return ThisValue / 1000
                 Else
                     SortSize = 0
-                    Return À1
+                    Return ThisValue
                 End If
 
             Case 28 '''' Fläkt-El
@@ -613,7 +613,7 @@ Partial Public Class Check_Form
 
                 Dim Res(500) As Double
                 Dim M As Integer
-                Dim À1 As Double
+                Dim ThisValue As Double
                 MaxVal = -1.0E+16
                 For M = 1 To ALT(1).SCHEDULE.NrOfYear * 12
                     ' Every month is computed so the unit below follows the largest month, as for
@@ -622,35 +622,35 @@ Partial Public Class Check_Form
                     If MaxVal < Res(M) Then MaxVal = Res(M)
                     If MinVal > Res(M) Then MinVal = Res(M)
                 Next M
-                À1 = Res(MonthTotal)
+                ThisValue = Res(MonthTotal)
 
                 Dim D As Double
                 D = MaxVal
                 ' The unit is picked from MaxVal over all months, and the branch returns directly.
                 If D > 1000000000000000000000.0# Then
                     SortSize = 7
-                    Return À1 / 1000000000000000000000.0#
+                    Return ThisValue / 1000000000000000000000.0#
                 ElseIf D > 1000000000000000000 Then
                     SortSize = 6
-                    Return À1 / 1000000000000000000
+                    Return ThisValue / 1000000000000000000
                 ElseIf D > 1000000000000000 Then
                     SortSize = 5
-                    Return À1 / 1000000000000000
+                    Return ThisValue / 1000000000000000
                 ElseIf D > 1000000000000.0# Then
                     SortSize = 4
-                    Return À1 / 1000000000000.0#
+                    Return ThisValue / 1000000000000.0#
                 ElseIf D > 1000000000 Then
                     SortSize = 3
-                    Return À1 / 1000000000
+                    Return ThisValue / 1000000000
                 ElseIf D > 1000000 Then
                     SortSize = 2
-                    Return À1 / 1000000
+                    Return ThisValue / 1000000
                 ElseIf D > 1000 Then
                     SortSize = 1
-                    Return À1 / 1000
+                    Return ThisValue / 1000
                 Else
                     SortSize = 0
-                    Return À1
+                    Return ThisValue
                 End If
             Case Else
                 ' An unknown row shows a message and then returns 0.

@@ -25,7 +25,7 @@ Partial Public Class Check_Form
         Dim SumParameterInMonth(,) As Double
         Dim CounterInMonth() As Integer
         Dim AR As Integer, AR2 As Integer
-        Dim nród As Integer
+        Dim Pres As Integer
         Dim Num1 As Double
         Dim Num2 As Integer, Num4 As Integer
 
@@ -793,37 +793,37 @@ Partial Public Class Check_Form
                         CounterInMonth(nFloor) += 1
                         ' Columns 1 to 3 sit under the cold, typical and warm year labels. The
                         ' same index goes to GetVariableValue and to the sums.
-                        For nród = 1 To 3
-                            SelectedValue = GetVariableValue(nród, MonthSum, Parameter, nFloor0, nFas, Fel, ig)
+                        For Pres = 1 To 3
+                            SelectedValue = GetVariableValue(Pres, MonthSum, Parameter, nFloor0, nFas, Fel, ig)
                             ' Values are summed per calendar month, not per row, so the same month
                             ' in several years can be averaged later.
-                            SumParameterInMonth(nród, nFloor) += SelectedValue
+                            SumParameterInMonth(Pres, nFloor) += SelectedValue
 
                             If NumberOfDigits = -1 Then
 
                                 Num1 = Math.Abs(SelectedValue)
 
                                 If Num1 > 1000 Then
-                                    GetTextBox(nÅrstid, nród).Text = Format(SelectedValue, "0")
+                                    GetTextBox(nÅrstid, Pres).Text = Format(SelectedValue, "0")
                                 ElseIf Num1 > 100 Then
-                                    GetTextBox(nÅrstid, nród).Text = Format(SelectedValue, "0.0")
+                                    GetTextBox(nÅrstid, Pres).Text = Format(SelectedValue, "0.0")
                                 ElseIf Num1 > 10 Then
-                                    GetTextBox(nÅrstid, nród).Text = Format(SelectedValue, "0.00")
+                                    GetTextBox(nÅrstid, Pres).Text = Format(SelectedValue, "0.00")
 
                                 Else
-                                    GetTextBox(nÅrstid, nród).Text = Format(SelectedValue, "0.000")
+                                    GetTextBox(nÅrstid, Pres).Text = Format(SelectedValue, "0.000")
                                 End If
 
 
                             Else
                                 Select Case NumberOfDigits
                                     Case 1
-                                        GetTextBox(nÅrstid, nród).Text = Format(SelectedValue, "0.0")
+                                        GetTextBox(nÅrstid, Pres).Text = Format(SelectedValue, "0.0")
                                     Case Else
-                                        GetTextBox(nÅrstid, nród).Text = Format(SelectedValue, "0.000000")
+                                        GetTextBox(nÅrstid, Pres).Text = Format(SelectedValue, "0.000000")
                                 End Select
                             End If
-                            GetTextBox(nÅrstid, nród).ForeColor = ColorOfText
+                            GetTextBox(nÅrstid, Pres).ForeColor = ColorOfText
                         Next
 
                         GetSortLabel(nÅrstid).Text = GetSort(Fel, ig)
