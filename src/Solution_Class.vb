@@ -132,10 +132,10 @@ Public Class Solution_Class
             Call CalcAll()
 
             For iMonth = i1 To SCHEDULE.MV_NrOf
-                For AprType = 1 To 3
-                    Star_Total_T(AprType, iMonth, i) = Star_Effekt(AprType, iMonth)
-                    Star_Total_T_L(AprType, iMonth, i) = Star_Ledning(AprType, iMonth) / Star_Effekt(AprType, iMonth)
-                    Star_Total_T_V(AprType, iMonth, i) = Star_Vent(AprType, iMonth) / Star_Effekt(AprType, iMonth)
+                For Prop = 1 To 3
+                    Star_Total_T(Prop, iMonth, i) = Star_Effekt(Prop, iMonth)
+                    Star_Total_T_L(Prop, iMonth, i) = Star_Ledning(Prop, iMonth) / Star_Effekt(Prop, iMonth)
+                    Star_Total_T_V(Prop, iMonth, i) = Star_Vent(Prop, iMonth) / Star_Effekt(Prop, iMonth)
                 Next
             Next
         Next
@@ -148,12 +148,12 @@ Public Class Solution_Class
         Call CalcAll()
 
         For iMonth = i1 To SCHEDULE.MV_NrOf
-            For AprType = 1 To 3
+            For Prop = 1 To 3
 
                 ' Spreads the month's heat over a 31-day month: 744 gives 744 / 24 / 31 * 1000 =
                 ' 1000. CalcEnergy_1 uses the same divisor.
                 dPower = ALT(1).MASHINEPARK.Result(0).Månadvärden(iMonth).VärmePower / 24 / 31 * 1000
-                dTemp = GetTempFromPower(AprType, iMonth, dPower)
+                dTemp = GetTempFromPower(Prop, iMonth, dPower)
 
                 ' The controlled power is only set when the supplied heat could hold more than the
                 ' scheduled temperature and thermostatic control is on. It takes the
@@ -162,13 +162,13 @@ Public Class Solution_Class
                 If dTemp > ALT(1).SCHEDULE.MV(iMonth).IndoorTemp Then
                     If ALT(1).MASHINEPARK.TermostaticControl = True Then
                         dPowerNT = ALT(1).MASHINEPARK.Result(0).Månadvärden(iMonth).VärmePower_NonTermostat / 24 / 31 * 1000
-                        dTempNT = GetTempFromPower(AprType, iMonth, dPowerNT)
+                        dTempNT = GetTempFromPower(Prop, iMonth, dPowerNT)
                         If dTempNT > ALT(1).SCHEDULE.MV(iMonth).IndoorTemp Then
                             ALT(1).MASHINEPARK.Result(0).Månadvärden(iMonth).VärmePower_Controlled = ALT(1).MASHINEPARK.Result(0).Månadvärden(iMonth).VärmePower_NonTermostat
                         Else
                             ' Star_Effekt holds the restored setpoint here, because the CalcAll
                             ' after the sweep ran before this loop.
-                            ALT(1).MASHINEPARK.Result(0).Månadvärden(iMonth).VärmePower_Controlled = Star_Effekt(AprType, iMonth)
+                            ALT(1).MASHINEPARK.Result(0).Månadvärden(iMonth).VärmePower_Controlled = Star_Effekt(Prop, iMonth)
 
                         End If
 
@@ -176,8 +176,8 @@ Public Class Solution_Class
                 End If
 
                 ' The reported temperature never falls below the floor from GetVeryLowTemp.
-                dTemp = GetVeryLowTemp(AprType, iMonth, dTemp)
-                IndoorTempRes(AprType, iMonth) = dTemp
+                dTemp = GetVeryLowTemp(Prop, iMonth, dTemp)
+                IndoorTempRes(Prop, iMonth) = dTemp
 
             Next
         Next
@@ -457,7 +457,7 @@ Public Class Solution_Class
         Dim FasIndex As Integer
 
         Dim U_Value_Window, U_Value_Roof, U_Value_Floor, U_Value_Wall As Double
-        Dim Leakage, Leakage_Out, Leakage_In, Leakage_Total, Leakage_Out_Jag_Önskar As Double
+        Dim Leakage, Leakage_Out, Leakage_In, Leakage_Total As Double
         Dim Leakage_Fan, Leakage_Fan_Area, TotLeakage_Fan, Leakage_Fan_Power, SfpData, FanPower_Total As Double
         Dim Power_Window, Power_Roof, Power_Floor, Power_Wall As Double
 
@@ -473,15 +473,15 @@ Public Class Solution_Class
         Dim NewPowerPerM2, NewPowerPerM3 As Double
 
         ' Räkna ut area, volym och mer
-        Dim ÅNyMax As Integer
+        Dim TopFloor As Integer
         Dim tUtotemp As Double
 
         Dim EnergySum As Double
 
         If GEOMETRI Is Nothing Then GEOMETRI = New Geometri_Class(Me)
 
-        ÅNyMax = GEOMETRI.AntalVåningar
-        Höjd = GEOMETRI.Våning(ÅNyMax).TotalHöjdTillTak
+        TopFloor = GEOMETRI.AntalVåningar
+        Höjd = GEOMETRI.Våning(TopFloor).TotalHöjdTillTak
         FixLutning = GEOMETRI.Taklutning
         RadLutning = RADIANS(GEOMETRI.Taklutning)
         Bredd = GEOMETRI.Bredd
@@ -496,7 +496,7 @@ Public Class Solution_Class
         ' Sloped roof width times length: 10 / cos 45° * 20 ≈ 282.8 for the example above.
         Omkrets = Bredd / Math.Cos(RadLutning) * Längd
         Area = Bredd * Längd
-        AreaTot = Area * ÅNyMax
+        AreaTot = Area * TopFloor
 
         LutningtotLängd = (Bredd * 2 + Längd * 2) * Höjd + Math.Tan(RadLutning) * Bredd / 2 * Bredd
 
@@ -506,7 +506,6 @@ Public Class Solution_Class
         AreaTakStuk = (Bredd * Höjd + Math.Tan(RadLutning) * Bredd / 2 * Bredd / 2) * Längd
 
         Leakage_In = 0
-        Leakage_Out_Jag_Önskar = 0
         Leakage_Fan_Area = 0
         Leakage = 0
         Leakage_Total = 0
@@ -575,7 +574,6 @@ Public Class Solution_Class
 
                         Leakage_Total = Leakage + TotLeakage_Fan
                         Leakage_In = Leakage / AreaTakStuk
-                        Leakage_Out_Jag_Önskar = Leakage_Total / AreaTakStuk
                         Leakage_Fan_Area = TotLeakage_Fan * 1000 / AreaTakStuk
 
                         TempDiff = ALT(1).SCHEDULE.MV(MånadYear2).IndoorTemp - CLIMATE.MonthData(MånadYear1).DrybulbTemp(Sannolikhet)
@@ -660,7 +658,7 @@ Public Class Solution_Class
                 MånadYear2 = (YearNr - 1) * 12 + MånadYear1
                 ' All three probabilities are copied, independent of the Sannolikhet value set
                 ' above.
-                For Shöter = 1 To 3
+                For Prop = 1 To 3
 
                     FasIndex = ALT(1).SCHEDULE.MV(MånadYear2).FasIndex
 
@@ -668,35 +666,35 @@ Public Class Solution_Class
                     ' in place. Phases -1, 0 and 4 do not clear the _n arrays either.
                     Select Case FasIndex
                         Case -1, 0, 4
-                            Star_Ledning(Shöter, MånadYear2) = 0
-                            Star_Vent(Shöter, MånadYear2) = 0
-                            Star_Effekt(Shöter, MånadYear2) = 0
-                            Star_EffektPerM2(Shöter, MånadYear2) = 0
-                            Star_EffektPerM3(Shöter, MånadYear2) = 0
-                            Star_Energi_DagV(Shöter, MånadYear2) = 0
-                            Star_Energi_VeckaV(Shöter, MånadYear2) = 0
-                            Star_Energi_MånadV(Shöter, MånadYear2) = 0
+                            Star_Ledning(Prop, MånadYear2) = 0
+                            Star_Vent(Prop, MånadYear2) = 0
+                            Star_Effekt(Prop, MånadYear2) = 0
+                            Star_EffektPerM2(Prop, MånadYear2) = 0
+                            Star_EffektPerM3(Prop, MånadYear2) = 0
+                            Star_Energi_DagV(Prop, MånadYear2) = 0
+                            Star_Energi_VeckaV(Prop, MånadYear2) = 0
+                            Star_Energi_MånadV(Prop, MånadYear2) = 0
 
                         Case 1 To 3
 
-                            Star_Ledning(Shöter, MånadYear2) = Power_Transmission(Shöter, MånadYear2)
-                            Star_Vent(Shöter, MånadYear2) = Power_Vent_Total(Shöter, MånadYear2)
-                            Star_Effekt(Shöter, MånadYear2) = Effekt(Shöter, MånadYear2)
-                            Star_EffektPerM2(Shöter, MånadYear2) = EffektPerM2(Shöter, MånadYear2)
-                            Star_EffektPerM3(Shöter, MånadYear2) = EffektPerM3(Shöter, MånadYear2)
-                            Star_Energi_DagV(Shöter, MånadYear2) = Energi_DagV(Shöter, MånadYear2)
-                            Star_Energi_VeckaV(Shöter, MånadYear2) = Energi_VeckaV(Shöter, MånadYear2)
-                            Star_Energi_MånadV(Shöter, MånadYear2) = Energi_MånadV(Shöter, MånadYear2)
+                            Star_Ledning(Prop, MånadYear2) = Power_Transmission(Prop, MånadYear2)
+                            Star_Vent(Prop, MånadYear2) = Power_Vent_Total(Prop, MånadYear2)
+                            Star_Effekt(Prop, MånadYear2) = Effekt(Prop, MånadYear2)
+                            Star_EffektPerM2(Prop, MånadYear2) = EffektPerM2(Prop, MånadYear2)
+                            Star_EffektPerM3(Prop, MånadYear2) = EffektPerM3(Prop, MånadYear2)
+                            Star_Energi_DagV(Prop, MånadYear2) = Energi_DagV(Prop, MånadYear2)
+                            Star_Energi_VeckaV(Prop, MånadYear2) = Energi_VeckaV(Prop, MånadYear2)
+                            Star_Energi_MånadV(Prop, MånadYear2) = Energi_MånadV(Prop, MånadYear2)
 
-                            Star_Ledning_n(Shöter, MånadYear2) = Ledning_n(Shöter, MånadYear2)
-                            Star_Vent_n(Shöter, MånadYear2) = Vent_n(Shöter, MånadYear2)
-                            Star_Effekt_n(Shöter, MånadYear2) = Effekt_n(Shöter, MånadYear2)
-                            Star_EffektPerM2_n(Shöter, MånadYear2) = EffektPerM2_n(Shöter, MånadYear2)
-                            Star_EffektPerM3_n(Shöter, MånadYear2) = EffektPerM3_n(Shöter, MånadYear2)
+                            Star_Ledning_n(Prop, MånadYear2) = Ledning_n(Prop, MånadYear2)
+                            Star_Vent_n(Prop, MånadYear2) = Vent_n(Prop, MånadYear2)
+                            Star_Effekt_n(Prop, MånadYear2) = Effekt_n(Prop, MånadYear2)
+                            Star_EffektPerM2_n(Prop, MånadYear2) = EffektPerM2_n(Prop, MånadYear2)
+                            Star_EffektPerM3_n(Prop, MånadYear2) = EffektPerM3_n(Prop, MånadYear2)
 
-                            Star_Energi_DagV_n(Shöter, MånadYear2) = Energi_DagV_n(Shöter, MånadYear2)
-                            Star_Energi_VeckaV_n(Shöter, MånadYear2) = Energi_VeckaV_n(Shöter, MånadYear2)
-                            Star_Energi_MånadV_n(Shöter, MånadYear2) = Energi_MånadV_n(Shöter, MånadYear2)
+                            Star_Energi_DagV_n(Prop, MånadYear2) = Energi_DagV_n(Prop, MånadYear2)
+                            Star_Energi_VeckaV_n(Prop, MånadYear2) = Energi_VeckaV_n(Prop, MånadYear2)
+                            Star_Energi_MånadV_n(Prop, MånadYear2) = Energi_MånadV_n(Prop, MånadYear2)
                     End Select
                 Next
             Next
