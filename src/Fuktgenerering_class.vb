@@ -82,19 +82,19 @@ Public Class Fuktgenerering_class
         '------------------------------
         'Konstanter: Rv * (T0 + 273) = T0Kelvin. Rv är vattenångans gaskonstant och pv = lufttryck
         'Vattenångans gaskonstant (Rv)       461,5 Joule per kilo vatten per Kelvin
-        Dim prova = pv0 / (Rv * (T0 + 273))
-        Dim provb = pv1 / (Rv * (T0 + 273))
-        Dim deltapv = provb - prova 'Differensen mellan yttöre och inre mängden vatten i lufttrycklägend
+        Dim rhov0 = pv0 / (Rv * (T0 + 273))
+        Dim rhov1 = pv1 / (Rv * (T0 + 273))
+        Dim deltapv = rhov1 - rhov0 'Differensen mellan yttöre och inre mängden vatten i lufttrycklägend
         Dim Dv As Double = Dva
         '────────────────────────────────────────────
         'I = -Dv * delta(pv)/delta(x)
         'delta(pv)/delta(x) = Differensen mellan inre och yttre trycket i pascal, delat med avståndet mellan (i meter)
         'I = pascal/meter
-        Dim muns As Double
+        Dim Flöde As Double
         ' Tjocklek_Skikt stays 0 until SättStartvärden has run, so call that first.
         Dim Tjocklek_Skikt_Meter As Double = Tjocklek_Skikt / 1000 'Tjocklek_Skikt/1000 = skikt i meter
-        muns = -Dv * deltapv / Tjocklek_Skikt_Meter
-        Luft_Mat = muns
+        Flöde = -Dv * deltapv / Tjocklek_Skikt_Meter
+        Luft_Mat = Flöde
     End Function
 
     Public Sub Test()

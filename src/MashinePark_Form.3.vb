@@ -253,8 +253,8 @@ Partial Public Class MashinePark_Form
         LastEdit(2) = 1
         LastEdit(3) = 1
         Maskin = col
-        Dim Ripo As String = GetHeader(col).Text
-        MonthInputHeader_Label.Text = "Antal av " + Ripo + " som är igång under resp månad"
+        Dim MashineName As String = GetHeader(col).Text
+        MonthInputHeader_Label.Text = "Antal av " + MashineName + " som är igång under resp månad"
         Me.Width = 850
         ' The base grid stays disabled while the month panel is open. The Cancel handler, also
         ' used by OK, enables it again.
@@ -353,8 +353,8 @@ Partial Public Class MashinePark_Form
             Next
         Next
 
-        For Mtelomax = 1 To NrOfMashine
-            DrawAParkYear(GetDataPicture(Mtelomax), Mtelomax, Nothing, True, 0)
+        For MaskinNr = 1 To NrOfMashine
+            DrawAParkYear(GetDataPicture(MaskinNr), MaskinNr, Nothing, True, 0)
         Next
         ' Closing goes through the Cancel handler, so whatever it does, including dreft and
         ' re-enabling Base_Panel, also runs after OK.

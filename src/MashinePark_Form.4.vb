@@ -230,20 +230,20 @@ Partial Public Class MashinePark_Form
                 ' With the same-value box checked, the text overwrites every month of the row in
                 ' all years, not only the year shown.
                 If Sammatemp_CheckBox_1.Checked Then
-                    For Ä As Integer = 1 To Max_Månad
-                        EditData(1, Ä) = Text
+                    For Manad As Integer = 1 To Max_Månad
+                        EditData(1, Manad) = Text
                     Next
                 End If
             Case 2
                 If Sammatemp_CheckBox_2.Checked Then
-                    For Ä As Integer = 1 To Max_Månad
-                        EditData(2, Ä) = Text
+                    For Manad As Integer = 1 To Max_Månad
+                        EditData(2, Manad) = Text
                     Next
                 End If
             Case 3
                 If Sammatemp_CheckBox_3.Checked Then
-                    For Ä As Integer = 1 To Max_Månad
-                        EditData(3, Ä) = Text
+                    For Manad As Integer = 1 To Max_Månad
+                        EditData(3, Manad) = Text
                     Next
                 End If
         End Select

@@ -476,9 +476,9 @@ Partial Module ModuleMain
                     Vind_Flow = 0
                     ' Fan flow is summed over floors 1 to AntalVåningar, each floor indexed by the
                     ' phase number.
-                    For FanSTop = 1 To ALT(1).GEOMETRI.AntalVåningar
-                        Vind_Flow += ALT(1).GEOMETRI.Våning(FanSTop).Fan_Flow_Data(FasVindex)
-                    Next FanSTop
+                    For VånNr = 1 To ALT(1).GEOMETRI.AntalVåningar
+                        Vind_Flow += ALT(1).GEOMETRI.Våning(VånNr).Fan_Flow_Data(FasVindex)
+                    Next VånNr
                     FM_Flow = Vind_Flow
 
                 Else
@@ -510,9 +510,9 @@ Partial Module ModuleMain
                     If FasVindex > 0 And FasVindex < 4 Then
                         MaxFlow = ALT(1).GEOMETRI.LeakFlow_lps(2, VindexOffset)
                         Vind_Flow = 0
-                        For FanSTop = 1 To ALT(1).GEOMETRI.AntalVåningar
-                            Vind_Flow += ALT(1).GEOMETRI.Våning(FanSTop).Fan_Flow_Data(FasVindex)
-                        Next FanSTop
+                        For VånNr = 1 To ALT(1).GEOMETRI.AntalVåningar
+                            Vind_Flow += ALT(1).GEOMETRI.Våning(VånNr).Fan_Flow_Data(FasVindex)
+                        Next VånNr
                         FM_Flow = Vind_Flow
                     Else
                         MaxFlow = 0

@@ -33,8 +33,8 @@ Partial Module ModuleMain
         Dim FlodeUnit As String
         Dim myTable As DataTable
 
-        Dim Ansource As Double
-        Dim fromFableInter As Double
+        Dim FacadeAir As Double
+        Dim WindowAir As Double
         Dim ExhastAir As Double
         Dim EkstraAir As Double
         Dim fläktar As Double
@@ -79,8 +79,8 @@ Partial Module ModuleMain
                 Dim MeasurePoint As Integer
                 MeasurePoint = ALT(1).SCHEDULE.MV(i).FasIndex
 
-                Ansource = 0
-                fromFableInter = 0
+                FacadeAir = 0
+                WindowAir = 0
                 ExhastAir = 0
                 EkstraAir = 0
                 fläktar = 0
@@ -92,8 +92,8 @@ Partial Module ModuleMain
                         ' Absolute values are used so that inflow and outflow through the same
                         ' facade add up instead of cancelling. Facades 1 to 4 of level 0 are
                         ' summed here.
-                        Ansource += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Facade.Airflow_m3ph(2, i) / 3.6)
-                        fromFableInter += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Fönster.Airflow_m3ph(2, i) / 3.6)
+                        FacadeAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Facade.Airflow_m3ph(2, i) / 3.6)
+                        WindowAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Fönster.Airflow_m3ph(2, i) / 3.6)
                         EkstraAir += Math.Abs(ALT(1).GEOMETRI.Våning(0).Fasade(Fasad).Parts.Aux.Airflow_m3ph(2, i) / 3.6)
                     Next
 
@@ -111,12 +111,12 @@ Partial Module ModuleMain
                     Next
                 End If
 
-                SFP = Ansource + fromFableInter + ExhastAir + EkstraAir + fläktar
+                SFP = FacadeAir + WindowAir + ExhastAir + EkstraAir + fläktar
 
 
                 FlowData(i, 0) = SFP
-                FlowData(i, 1) = Ansource
-                FlowData(i, 2) = fromFableInter
+                FlowData(i, 1) = FacadeAir
+                FlowData(i, 2) = WindowAir
                 FlowData(i, 3) = ExhastAir
                 FlowData(i, 4) = EkstraAir
                 FlowData(i, 5) = fläktar
@@ -163,20 +163,20 @@ Partial Module ModuleMain
 
                 If Start_Month <= i And i <= End_Month Then
 
-                    Ansource = FlowData(i, 1) / Change_Minute
-                    fromFableInter = FlowData(i, 2) / Change_Minute
+                    FacadeAir = FlowData(i, 1) / Change_Minute
+                    WindowAir = FlowData(i, 2) / Change_Minute
                     ExhastAir = FlowData(i, 3) / Change_Minute
                     EkstraAir = FlowData(i, 4) / Change_Minute
                     fläktar = FlowData(i, 5) / Change_Minute
 
 
-                    ut1 = SendValueStringToGraph(Ansource)
-                    ut2 = SendValueStringToGraph(fromFableInter)
+                    ut1 = SendValueStringToGraph(FacadeAir)
+                    ut2 = SendValueStringToGraph(WindowAir)
                     ut3 = SendValueStringToGraph(ExhastAir)
                     ut4 = SendValueStringToGraph(EkstraAir)
                     ut5 = SendValueStringToGraph(fläktar)
 
-                    lineCheack = lineCheack & " " & Format(Ansource, "0")
+                    lineCheack = lineCheack & " " & Format(FacadeAir, "0")
 
                     Dim Sname As String
                     Sname = ALT(1).SCHEDULE.MV(i).Display_Name_Short

@@ -234,13 +234,13 @@ Partial Module ModuleMain
         Dim AT_DynVisk As Double = DynamiskViskositet(IndoorAirTemp)
         Dim a As Double = 48 * AT_DynVisk * Sdjup / (Sbredd ^ 2) / 1.8 / UteluftDensitet
         Dim dP As Double
-        Dim sngen As Integer = 1
-        If dP < 0 Then sngen = -1
-        Dim AtMerTan As Double = Area * 3600 * (-a + Math.Sqrt((a ^ 2) - 2 * dP * (0 - sngen) / 1.8 / UteluftDensitet))
+        Dim Sign As Integer = 1
+        If dP < 0 Then Sign = -1
+        Dim AtMerTan As Double = Area * 3600 * (-a + Math.Sqrt((a ^ 2) - 2 * dP * (0 - Sign) / 1.8 / UteluftDensitet))
         ' Math.Sqrt(Math.Sqrt(dP ^ 2)) is the square root of |dP|, so this term stays real for
         ' negative dP.
-        Dim deltTan As Double = sngen * (dP * 0.65 * Math.Sqrt(2 / UteluftDensitet) * Math.Sqrt(Math.Sqrt(dP ^ 2)) * 3600)
-        HoleFlow = (AtMerTan + deltTan) * sngen
+        Dim deltTan As Double = Sign * (dP * 0.65 * Math.Sqrt(2 / UteluftDensitet) * Math.Sqrt(Math.Sqrt(dP ^ 2)) * 3600)
+        HoleFlow = (AtMerTan + deltTan) * Sign
     End Function
     Function DynamiskViskositet(ByVal AirTemp As Double) As Double
         ' This is a linear fit in temperature; AirTemp 20 gives 1.808E-05.

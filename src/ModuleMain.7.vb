@@ -347,7 +347,7 @@ Partial Module ModuleMain
         Dim V1 As Double
         Dim N2 As Integer
         Dim Text_Top As String = ""
-        Dim Dera As String
+        Dim ShortName As String
         Dim Dt As New Data.DataTable
         Dt.Columns.Add("Name", GetType(String))
         ' The columns are typed String, so the numbers are stored in the table as text.
@@ -368,8 +368,8 @@ Partial Module ModuleMain
                     N1 = VB.Int(ALT(1).Effekt(2, N2) / 1000)
                     V1 = VB.Int(ALT(1).Effekt(3, N2) / 1000)
                     Text_Top = Text_Top & " " & Format(K1, "0")
-                    Dera = ALT(1).SCHEDULE.MV(N2).Display_Name_Short
-                    Dt.Rows.Add(Dera, K1, N1, V1)
+                    ShortName = ALT(1).SCHEDULE.MV(N2).Display_Name_Short
+                    Dt.Rows.Add(ShortName, K1, N1, V1)
                 End If
             Next
         Next

@@ -301,7 +301,7 @@ Public Class Schedule_Point_Class
     Function StoppDate() As Date
         Dim ÅrS As String
         Dim MånadS As String
-        Dim Syr As Integer
+        Dim Aret As Integer
         Dim Dagar As Integer
         Dim SistaDagen As String
         Dim Year_Integer As Integer
@@ -316,10 +316,10 @@ Public Class Schedule_Point_Class
         If Month_ > 12 Then Month_ = 12
         MånadS = Month_ 'Convert day to real month
 
-        Syr = Val(ÅrS)
+        Aret = Val(ÅrS)
         Dagar = MonthDays(Month_, 1)
 
-        SistaDagen = Syr & "-" & MånadS & "-" & Dagar
+        SistaDagen = Aret & "-" & MånadS & "-" & Dagar
         Return CDate(SistaDagen)
     End Function
     Public Sub CopyOf(ByVal Source As Schedule_Point_Class)

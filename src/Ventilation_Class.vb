@@ -1300,9 +1300,9 @@ Public Class Ventilation_Class
 
         Dim SDjup_Door As Double = 0.001
         Dim StBredd_Door As Double = 0.1
-        Dim Dräl As Double = 1.2
+        Dim Dörrl As Double = 1.2
         Dim Dräantal As Integer = 3
-        Dim Spaltbredd_Door As Double = (Dräl + Dräantal) * 2 * SDjup_Door / (Dräl * Dräantal)
+        Dim Spaltbredd_Door As Double = (Dörrl + Dräantal) * 2 * SDjup_Door / (Dörrl * Dräantal)
         Dim SpaltLängd_Door As Double = Spaltbredd_Door * Stlängd
         Dim Form_Door As Double = StBredd_Door / SDjup_Door ^ 2
         Dim ReynoldsTal_Door As Double = Form_Door * ViskFaktor
