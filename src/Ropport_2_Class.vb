@@ -539,16 +539,13 @@ Public Class Ropport_2_Class
         ' Eight whole years (96 months) fit. A ninth year reaches index 101 or more in the month
         ' scan below and raises IndexOutOfRangeException.
         Dim FasIndexDig(100) As Integer
-        Dim LaborationsDigit(100) As Integer
+        Dim FasIndexOfMonth(100) As Integer
         Dim Fasad_Mode, TotalResult, AkualResult, Fastext As String
 
-        Dim RennHintex As Integer
 
         Dim BästaFas As String
         Dim Local_Dekimaler As Integer
 
-        Dim VäntaraVärde As Boolean = True
-        Dim Summningsintex_Laboration As Integer = 0
         Dim SumCol, AvarageCol, CounterCol, MaxCol As String
         AntalIndex = StopIndex - StartIndex + 1
         Rows_NrOf = StopIndex - StartIndex + 1
@@ -601,16 +598,16 @@ Public Class Ropport_2_Class
         Dim FirstElement As Integer = -1
         ' These class-level accumulators feed GetSummaRowName and GetSummaValue, so they are
         ' cleared before each table. Only columns 1..3 are used.
-        For index005 As Integer = 1 To 3
-            Average(index005) = 0.0#
-            AverageCounter(index005) = 0
-            Sum(index005) = 0.0#
-            SumSource(index005) = 0
-            Max(index005) = -1.0#
-            MaxSource(index005) = 0
+        For Col As Integer = 1 To 3
+            Average(Col) = 0.0#
+            AverageCounter(Col) = 0
+            Sum(Col) = 0.0#
+            SumSource(Col) = 0
+            Max(Col) = -1.0#
+            MaxSource(Col) = 0
         Next
-        For OffsettRowColcounter As Integer = 1 To 24
-            Tabell_FasIndex(OffsettRowColcounter).Visible = False
+        For Row As Integer = 1 To 24
+            Tabell_FasIndex(Row).Visible = False
         Next
         ' Finds the first month in construction phase 1..3, and the GoTo leaves both loops at the
         ' first hit. If no month qualifies, Local_FirstMonth keeps the value from the previous
@@ -620,8 +617,8 @@ Public Class Ropport_2_Class
                 ' Running month number over all schedule years. Year 2, month 3 gives (2 - 1) × 12
                 ' + 3 = 15.
                 MonthTotal = (ÅrMånad - 1) * 12 + Månedsnr
-                LaborationsDigit(MonthTotal) = ALT(1).SCHEDULE.MV(MonthTotal).FasIndex
-                If LaborationsDigit(MonthTotal) > 0 And LaborationsDigit(MonthTotal) < 4 Then
+                FasIndexOfMonth(MonthTotal) = ALT(1).SCHEDULE.MV(MonthTotal).FasIndex
+                If FasIndexOfMonth(MonthTotal) > 0 And FasIndexOfMonth(MonthTotal) < 4 Then
                     Local_FirstMonth = MonthTotal
                     GoTo Fst_Month
                 End If
@@ -644,11 +641,11 @@ Fst_Month:
             For ÅrMånad As Integer = 1 To ALT(1).SCHEDULE.NrOfYear
                 For Månedsnr As Integer = 1 To 12
                     MonthTotal = (ÅrMånad - 1) * 12 + Månedsnr
-                    LaborationsDigit(MonthTotal) = ALT(1).SCHEDULE.MV(MonthTotal).FasIndex
-                    If LaborationsDigit(MonthTotal) > 0 And LaborationsDigit(MonthTotal) < 4 Then
+                    FasIndexOfMonth(MonthTotal) = ALT(1).SCHEDULE.MV(MonthTotal).FasIndex
+                    If FasIndexOfMonth(MonthTotal) > 0 And FasIndexOfMonth(MonthTotal) < 4 Then
                         If StartIndex = -1 Then StartIndex = MonthTotal
                     End If
-                    If LaborationsDigit(MonthTotal) > 0 And LaborationsDigit(MonthTotal) < 4 Then
+                    If FasIndexOfMonth(MonthTotal) > 0 And FasIndexOfMonth(MonthTotal) < 4 Then
                         If StartIndex > 0 Then StopIndex = MonthTotal : FasIndexDig(MonthTotal) = NrOFDayPerMonth(Månedsnr) : AntalIndex = 1 + StopIndex - StartIndex + 1
                     End If
                 Next
@@ -675,8 +672,8 @@ Fst_Month:
             ' Phase marker and short month name are set only for the data rows of month tables.
             ' The summary row gets its name from GetSummaRowName below.
             If ((USEMONTHROW_TF = True) And (p < AntalIndex)) Then
-                LaborationsDigit(p) = ALT(1).SCHEDULE.MV(MonthTotal).FasIndex
-                Create_FasIndex(p, LaborationsDigit(MonthTotal))
+                FasIndexOfMonth(p) = ALT(1).SCHEDULE.MV(MonthTotal).FasIndex
+                Create_FasIndex(p, FasIndexOfMonth(MonthTotal))
                 Tabell_Rowname(p).Text = ALT(1).SCHEDULE.MV(MonthTotal).Display_Name_Short
             Else
 
