@@ -690,13 +690,11 @@ Public Class Geometri_Våningsplans_Fasad_Class
         Dim i As Integer
         Dim W1 As Integer
 
-        Dim II99999 As Integer
         If Not (GS.Part Is Nothing) Then
 
             Zero()
 
             i = StartIndex
-            II99999 = 0
             W1 = GS.Part.Count
             ' The loop stops at GS.Nr or at the item count, whichever comes first.
             While i < GS.Nr And i <= W1

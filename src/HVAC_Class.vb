@@ -105,12 +105,6 @@ Public Class HVAC_Class
         t += SaveArray_D1("B", MotherName, "SameIndoorTemp", 1, 3, Nothing, Nothing, Nothing, Nothing, SameIndoorTemp)
         t += SaveArray_D1("D", MotherName, "Omsättning", 1, 3, Nothing, Omsättning, Nothing, Nothing, Nothing)
         t += SaveArray_D1("D", MotherName, "Fan", 1, 3, Nothing, Fan, Nothing, Nothing, Nothing)
-        For an As Integer = 1 To 3
-            For Ier As Integer = 1 To 3
-                For mån As Integer = 1 To 12
-                Next
-            Next
-        Next
 
         Return t
     End Function

@@ -68,9 +68,7 @@ Public Class HVAC_T_Class
         Dim Text1 As String
         Dim T() As String
         Dim T2() As String
-        Dim Za1 As Integer
         Dim Za2 As Integer
-        Dim Zc As Integer
         Dim Text_var As String
         Try
             ' The text is a name, optionally followed by '|' parts, then '¤' and the value;
@@ -86,9 +84,7 @@ Public Class HVAC_T_Class
             Text1 = ""
             T = Nothing
             T2 = Nothing
-            Za1 = 0
             Za2 = 0
-            Zc = 0
 
             Select Case Name
                 Case "Version"

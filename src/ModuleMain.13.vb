@@ -72,7 +72,6 @@ Partial Module ModuleMain
         Dim TransparentColor As Color
         Dim TransparentBrush As Brush
         Dim Valid As Boolean  'Behöver diagarm skrivas ut?
-        Dim Skriv_Gra_Ut_Efter_Hoppa_Over_Overlap As Integer
 
         If FontBold Then FontStyle = FontStyle Or FontStyle.Bold
         If FontItalic Then FontStyle = FontStyle Or FontStyle.Italic
@@ -450,7 +449,6 @@ Partial Module ModuleMain
         'flow
         aFlow = CInt(ALT(1).Res_Flow(FasNr, 1) * 100)
         bFlow = aFlow
-        Dim Flow_Drop_gamla As Integer
         LastPos_A2 = 0
         LastPos_A1 = 0
         LastPos_B = 0

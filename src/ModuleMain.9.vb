@@ -55,7 +55,6 @@ Partial Module ModuleMain
         Dim d5 As Integer
         Dim Brus3 As Brush
         Dim p5() As Point
-        Dim hummond As Integer
         Dim p44, p45, p46, p47, p48, p49, p50, p51, p52, p53 As Point
         Dim p9 As System.Drawing.Rectangle
         Dim X4c As System.Drawing.Color
@@ -107,7 +106,6 @@ Partial Module ModuleMain
         v8 = ""
         text6 = ""
         ReDim p5(5)
-        hummond = 7
         FontI = 1000
         FontSize = 11
         FontFS = "Arial"

@@ -22,8 +22,6 @@ Partial Public Class Schedule_Form
 
         Dim d As Date
         Dim q As String
-        Dim canter As String = ""
-        Dim lastcanter As String = ""
 
         q = ""
 
@@ -569,9 +567,6 @@ Partial Public Class Schedule_Form
 
 
         Dim OKDate As Date
-        Dim OKGDiagHistory As Boolean
-
-        OKGDiagHistory = True
 
         For j = 1 To 3
             For i = 1 To 12

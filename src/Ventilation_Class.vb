@@ -1367,7 +1367,6 @@ Public Class Ventilation_Class
         ' negative.
         If ResulterandeTryck > 0 Then Sign = -1 Else Sign = 1
 
-        Dim Stängerbredd As Integer = 21
         Dim DörrBredd As Integer = 25
 
         Dim h_Door As Double = 2.8
