@@ -72,7 +72,6 @@ Partial Public Class Check_Form
 
         Select Case Type_ComboBox.SelectedIndex
             Case 0     'Effekt
-                ZS = ZS
             Case 1     'Timme
                 ZS = ZS * 24
             Case 2     'Vecka

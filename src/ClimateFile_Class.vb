@@ -969,12 +969,6 @@ Public Class ClimateFile_Class
                                  Format(MonthData(Col).Counter, "0")
 
                     DrybulbTemp_Month = DrybulbTemp_In_Mounth / HourCount
-                    If Col = 2 Then
-                        Col = Col
-                    End If
-                    If Row = 370 Then
-                        Col = Col
-                    End If
                 Next
 
                 For Col = 1 To 12
@@ -984,12 +978,6 @@ Public Class ClimateFile_Class
                 Dim FirstMonthTemp As Double
                 FirstMonthTemp = MonthData(1).DrybulbTemp(2)
 
-                If Site = "Mölndal" And DrybulbTemp > 0.8 Then
-                    DrybulbTemp = DrybulbTemp
-                End If
-                If Site = "Ystad" Then
-                    DrybulbTemp = DrybulbTemp
-                End If
 
                 GradDagar_17(1) = 0
                 GradDagar_20(1) = 0

@@ -449,19 +449,16 @@ Public Class FuktNiva_Class
 
                     If FasIndex = 3 And MonthIndex = 7 Then
                         Dim RS As Double = FuktTillskott(FasIndex, MonthIndex)
-                        RS = RS
                     End If
 
                     If MonthIndex = 31 Then
                         Vattenhalt_medlagring = Building.GEOMETRI.LuftOmsättning(FasIndex, 30)
                         Vattenhalt_medTillskottOchAvfukt = Building.GEOMETRI.LuftOmsättning(FasIndex, 31)
-                        MonthIndex = MonthIndex
                     End If
 
                 Next
             Next
         Next
-        Ånghalt = Ånghalt
 
         ' This pass reads the arrays filled by the loop above, so it must run after that loop
         ' finishes.
@@ -470,9 +467,6 @@ Public Class FuktNiva_Class
             For Year2 = 1 To ALT(1).SCHEDULE.NrOfYear
                 For Month2 = 1 To 12
                     MonthIndex = (Year2 - 1) * 12 + Month2
-                    If MonthIndex = 31 Then
-                        MonthIndex = MonthIndex
-                    End If
                     If MonthIndex > 12 Then
                         MonthIndex12 = 12
                     Else
@@ -519,9 +513,6 @@ Public Class FuktNiva_Class
                     ResRelativFukt_M1(Fas2, MonthIndex) = TotalRH_medFukt
                     ResRelativFukt_M2(Fas2, MonthIndex) = TotalRH_medFukt_MedlagringMassor
 
-                    If MonthValueIndex = 3 Then
-                        Ånghalt = Ånghalt
-                    End If
 
                 Next
             Next

@@ -587,7 +587,6 @@ Public Class Geometri_Class
                             Else
                                 Våning(V).Fasade(PropertyMod).LuftFlöde_m3ph(PropIndex, Index) = 0
                             End If
-                            HöjdenPåVåningen = HöjdenPåVåningen
                         Next
                     Next
                 Else

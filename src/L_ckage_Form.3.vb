@@ -74,7 +74,6 @@ Partial Public Class Läckage_Form
                 If F = 1 And V = 1 Then
                     Fl = Fan_Flow(V, F)
                     sfp = Fan_SFP(V, F)
-                    Fl = Fl
                 End If
             Next F
         Next V
@@ -372,7 +371,6 @@ Partial Public Class Läckage_Form
                 If F = 1 And V = 1 Then
                     B1 = Fan_Flow(V, F)
                     Dim C1 = Fan_SFP(V, F)
-                    B1 = B1
                 End If
                 ALT(1).GEOMETRI.Våning(V).Fan_Flow_Data(F) = Fan_Flow(V, F)
                 ALT(1).GEOMETRI.Våning(V).Fan_SFP_Data(F) = Fan_SFP(V, F)

@@ -344,7 +344,6 @@ Partial Module ModuleMain
                     CatchPlace = "END saving"
 
                     ' Denna filversion:
-                    TextLine = TextLine
 
                 Catch ex As Exception
                     ' The parts built before the failure remain in TextLine and are still written

@@ -92,7 +92,6 @@ Partial Module ModuleMain
                             ' reading goes on with the next one.
                             Try
                                 If InStr(LastRow, "..") = 0 Then
-                                    LastRow = LastRow
                                     LastRow = Replace(LastRow, "<", "", 1, 1)
                                     Dim LastRowX() As String
                                     Dim ArrayName As String
@@ -140,9 +139,6 @@ Partial Module ModuleMain
                                     Dim LastRowX2() As String = ArrayName.Split({"|"c})
                                     Dim FunctionName As String = Trim(LastRowX2(0))
 
-                                    If FunctionName = "HVAC" Then
-                                        LastRow = LastRow
-                                    End If
                                     Select Case FunctionName
                                         Case "CLIMATE" : LastRow = Replace(LastRow, "CLIMATE|", "") : CLIMATE.SetData(LastRow)
                                         Case "UVAL" : LastRow = Replace(LastRow, "UVAL|", "") : ALT(1).UVAL.SetData(LastRow) : LastRow = LastRow
@@ -160,7 +156,6 @@ Partial Module ModuleMain
                             End Try
                         End If
                     Next
-                    Fr = Fr
                 End If
                 Dim MV_NrOf As Integer = ALT(1).SCHEDULE.MV_NrOf
                 Dim NrOfYear As Integer = ALT(1).SCHEDULE.NrOfYear

@@ -60,9 +60,6 @@ Partial Module ModuleMain
     Public Function Save_Array_1_D(ByVal Name As String, ByRef Variable() As Double) As String
         Dim UB As Integer = 0
         Save_Array_1_D = ""
-        If Name = "M_Year" Then
-            Name = Name
-        End If
         Try
             If Not (Variable Is Nothing) Then
                 UB = UBound(Variable)
@@ -85,9 +82,6 @@ Partial Module ModuleMain
     Public Function Save_Array_1_DS(ByVal Name As String, ByRef Variable() As Single) As String
         Dim UB As Integer = 0
         Save_Array_1_DS = ""
-        If Name = "M_Year" Then
-            Name = Name
-        End If
         Try
             If Not (Variable Is Nothing) Then
                 UB = UBound(Variable)
@@ -108,9 +102,6 @@ Partial Module ModuleMain
     Public Function Save_Array_1_B(ByVal Name As String, ByRef Variable() As Boolean) As String
         Dim UB As Integer = 0
         Save_Array_1_B = ""
-        If Name = "M_Year" Then
-            Name = Name
-        End If
         Try
             If Not (Variable Is Nothing) Then
                 UB = UBound(Variable)

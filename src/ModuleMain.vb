@@ -282,8 +282,6 @@ Partial Module ModuleMain
 
                             End If
                         End If
-                    Else
-                        Number = Number
                     End If
                 Next
                 FileMemmory_Antal = FileMemmory_Antal

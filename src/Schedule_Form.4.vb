@@ -62,7 +62,6 @@ Partial Public Class Schedule_Form
             Min_TextBox_5Noll3.Text = "5Noll3 " & DataVal_Min
         Else
             For Nr = 1 To 3
-                KolumnSP = KolumnSP
                 D0_TextBox.Text = DataVal_Min
                 ' Both the start and the stop of every phase are compared, so the range covers all
                 ' three phases even if a start lies after its stop.

@@ -246,7 +246,6 @@ Partial Public Class UVal_2_Form2
                                 ' value with two dots in a row is not loaded.
                                 If (InStr(word, "..") = 0) Then
 
-                                    word = word
                                     ' Each piece has the form "<Key>value". After "<" is removed,
                                     ' the first ">" separates key from value, so names must not
                                     ' contain "<" or ">".

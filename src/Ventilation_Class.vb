@@ -1015,7 +1015,6 @@ Public Class Ventilation_Class
                                     Month_FlowRoof(o2) = 0
                                 End If
                             Next o3
-                            Pressurehight = Pressurehight
                         Next o2
                     Next o1
                 Else
