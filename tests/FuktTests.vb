@@ -17,4 +17,16 @@ Public Class FuktTests
             ALT(1).CalcAll()
         End Try
     End Sub
+
+    ''' <summary>The roof's moisture generation counts over the roof area that CalcAll works out, in the
+    ''' phases and in the after-phase slot alike, so a new project's roof adds moisture.</summary>
+    <Fact>
+    Sub RoofMoisture_CountsOverTheCalculatedRoofArea()
+        TestSupport.Start()
+        With ALT(1)
+            Assert.True(.GEOMETRI.TakArea > 0)
+            Assert.Equal(.FUKT.FuktGenerering_Tak(1) * .GEOMETRI.TakArea, .FUKT.Tot_FuktGenerering_Tak_gph(1), 6)
+            Assert.Equal(.FUKT.FuktGenerering_Tak(3) * .GEOMETRI.TakArea, .FUKT.Tot_FuktGenerering_Tak_gph(4), 6)
+        End With
+    End Sub
 End Class
