@@ -207,12 +207,12 @@ Partial Public Class Läckage_Form
         Call ShowMyFas()
         Detaljer_Panel.Visible = True
     End Sub
-    Sub ShowMyFas(Optional Index As Integer = 0)
-        If Index = 0 Then Index = MyFas
+    ''' <summary>
+    ''' The scale factor of the leakage class of MyFas: class 1 scales by 1.25, class 2 by 1, class 3
+    ''' by 0.8, and any other value keeps 1.0.
+    ''' </summary>
+    Function FasCF() As Double
         Dim CF As Double = 1.0
-        ' The scale factor is looked up from MyFas even when another Index is passed. Class 1
-        ' scales by 1.25, class 2 by 1, class 3 by 0.8, and any other value keeps 1.0. For
-        ' example, an SBredd of 4 in class 1 is shown as 5.
         Select Case TypiskLäckage(MyFas)
             Case 1
                 CF = 1.25
@@ -221,6 +221,13 @@ Partial Public Class Läckage_Form
             Case 3
                 CF = 0.8
         End Select
+        Return CF
+    End Function
+    Sub ShowMyFas(Optional Index As Integer = 0)
+        If Index = 0 Then Index = MyFas
+        ' The scale factor is looked up from MyFas even when another Index is passed. For
+        ' example, an SBredd of 4 in class 1 is shown as 5.
+        Dim CF As Double = FasCF()
         Sbredd_Win_TextBox_1.Text = MyGEOMETRI.Leakage_Window(Index).SBredd * CF
         Sbredd_Wall_TextBox_1.Text = MyGEOMETRI.Leakage_Wall(Index).SBredd * CF
         Sbredd_Roof_TextBox_1.Text = MyGEOMETRI.Leakage_Roof(Index).SBredd * CF
@@ -246,15 +253,7 @@ Partial Public Class Läckage_Form
     ''' </summary>
     Sub SaveMyFas(Optional Index As Integer = 0)
         If Index = 0 Then Index = MyFas
-        Dim CF As Double = 1.0
-        Select Case TypiskLäckage(MyFas)
-            Case 1
-                CF = 1.25
-            Case 2
-                CF = 1
-            Case 3
-                CF = 0.8
-        End Select
+        Dim CF As Double = FasCF()
 
         MyGEOMETRI.Leakage_Window(Index).SBredd = NumVal(Sbredd_Win_TextBox_1.Text) / CF
         MyGEOMETRI.Leakage_Wall(Index).SBredd = NumVal(Sbredd_Wall_TextBox_1.Text) / CF
