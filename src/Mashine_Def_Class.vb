@@ -245,9 +245,6 @@ Public Class Mashine_Def_Class
         Res &= Bränsle.GetSavestring(MotherName & "..Bränsle")
         Res &= Användande.GetSavestring(MotherName & "..Användande")
 
-        Servicecost = 0
-        Rentalcost = 0
-        Avfuktmängd = 0
         Return Res
 
     End Function
