@@ -10,17 +10,20 @@ Partial Module ModuleMain
         Do
             Try
                 errors = False
-                ' File.CreateText creates the file, or empties it if it already exists.
-                Dim SW As StreamWriter = File.CreateText(FN)
+                ' CreateNew fails on a file that exists, so no earlier version is emptied.
+                Dim SW As New StreamWriter(New FileStream(FN, FileMode.CreateNew))
                 SW.Close()
             Catch ex As Exception
-                errors = True
-                Dim FNw() As String = FileName.Split({"\"c})
+                ' Another name is tried only when this one is taken; a file that can't be made
+                ' for another reason would fail under every name.
+                errors = File.Exists(FN)
+                Dim FNw() As String = FN.Split({"\"c})
                 Dim FNN As String
                 Dim FNw1() As String = FNw(FNw.Count - 1).Split({"."c})
                 If InStr(FNw1(0), "_") Then
                     Dim FNw1w() As String = FNw1(0).Split({"_"c})
                     FNN = FNw1w(FNw1w.Count - 1)
+                    FN = Left(FN, InStrRev(FN, "_")) & (Val(FNN) + 1) & "." & FNw1(1)
                 Else
                     FN = FNw(0)
                     For i = 1 To FNw.Count - 2
@@ -29,8 +32,7 @@ Partial Module ModuleMain
                     FN = FN & "\" & FNw1(0) & "_1." & FNw1(1)
                 End If
             End Try
-        Loop While False
-        FN = FileName
+        Loop While errors
         Return FN
     End Function
     '*********************************************************
