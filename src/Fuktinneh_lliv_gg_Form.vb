@@ -70,8 +70,8 @@ Public Class Fuktinnehållivägg_Form
             Diffhast(i) = NumVal(DiffHast_TextBox(i).Text)
             If Diffhast(i) < 0 Then Diffhast(i) = 0
             If Diffhast(i) > 1000 Then Diffhast(i) = 1000
-            ' Math.Log10 of a value clamped to 0 gives negative infinity, which then reaches the
-            ' axis scaling.
+            ' Math.Log10 of a value clamped to 0 gives negative infinity. Such a value is kept out of
+            ' the axis scaling and drawn at the bottom of the axis below.
             Diffhast_Log(i) = Math.Log10(Diffhast(i))
             If Diffhast_Max < Diffhast(i) Then
                 Diffhast_Max = Diffhast(i)
@@ -79,10 +79,13 @@ Public Class Fuktinnehållivägg_Form
                 ' the smallest (bottom). Y_Diff is their span.
                 X_Min = Diffhast_Log(i)
             End If
-            If DiffHast_Min > Diffhast(i) Then
+            If DiffHast_Min > Diffhast(i) And Diffhast(i) > 0 Then
                 DiffHast_Min = Diffhast(i)
                 Y_Min = Diffhast_Log(i)
             End If
+        Next i
+        For i = 1 To AntalX
+            If Diffhast(i) = 0 Then Diffhast_Log(i) = Y_Min
         Next i
 
         Dim DiffHast_Scale As Double

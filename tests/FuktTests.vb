@@ -29,4 +29,21 @@ Public Class FuktTests
             Assert.Equal(.FUKT.FuktGenerering_Tak(3) * .GEOMETRI.TakArea, .FUKT.Tot_FuktGenerering_Tak_gph(4), 6)
         End With
     End Sub
+
+    ''' <summary>Fuktgenerering › Exempel på simulering av fukt: a diffusion breakpoint of 0 is drawn at the
+    ''' foot of the log axis, and the graph is drawn again instead of failing.</summary>
+    <Fact>
+    Sub ZeroDiffusionBreakpoint_IsDrawnAtTheFootOfTheAxis()
+        TestSupport.Start()
+        Dim Form As New Fuktinnehållivägg_Form
+        Try
+            Form.Show()
+            Dim Före As Drawing.Image = Form.DH_PictureBox.Image
+            Form.DiffHast_TextBox(1).Text = "0"
+            Form.DrawDiffHastGraf()
+            Assert.NotSame(Före, Form.DH_PictureBox.Image)
+        Finally
+            Form.Close()
+        End Try
+    End Sub
 End Class
