@@ -201,13 +201,13 @@ Public Class EKUB_Start_Form
                 El_Värme_Fas2 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(2, nMonth).VärmePower / 1000)
                 El_Värme_Fas3 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(3, nMonth).VärmePower / 1000)
 
-                El_Fläkt_Fas1 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(1, nMonth).VärmePower / 1000)
-                El_Fläkt_Fas2 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(2, nMonth).VärmePower / 1000)
-                El_Fläkt_Fas3 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(3, nMonth).VärmePower / 1000)
+                El_Fläkt_Fas1 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(1, nMonth).DriftPower_eletric / 1000)
+                El_Fläkt_Fas2 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(2, nMonth).DriftPower_eletric / 1000)
+                El_Fläkt_Fas3 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(3, nMonth).DriftPower_eletric / 1000)
 
-                Fjärrvärme_Fas1 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(1, nMonth).VärmePower / 1000)
-                Fjärrvärme_Fas2 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(2, nMonth).VärmePower / 1000)
-                Fjärrvärme_Fas3 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(3, nMonth).VärmePower / 1000)
+                Fjärrvärme_Fas1 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(1, nMonth).VärmePower_districtheat / 1000)
+                Fjärrvärme_Fas2 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(2, nMonth).VärmePower_districtheat / 1000)
+                Fjärrvärme_Fas3 = Int(ALT(1).MASHINEPARK.Result(0).FaceMånadvärden(3, nMonth).VärmePower_districtheat / 1000)
 
                 str = str & " " & Format(El_Värme_Fas1, "0")
 
