@@ -59,20 +59,24 @@ Public Class MothezenreTixClass
                     index = Alt_3.LoadFormFileString(line_Id, index) - 1
                 End If
 
-                tmp = GS.Part(index).Name.Split(":")
-                fName = tmp(0)
-                fValue = Val(tmp(1))
-                ' START is stepped over. END ends this level and returns the position after it.
-                If line_Id = Block Then
-                    Name = GS.Part(index).Data
-                    If Name = "START" Then
-                        index += 1
-                    End If
-                    If Name = "END" Then
-                        index += 1
-                        Return index
-                    End If
+                ' Only names holding ":" are split, so plain names such as "Version" skip the
+                ' block test.
+                If InStr(line_Id, ":") > 0 Then
+                    tmp = GS.Part(index).Name.Split(":")
+                    fName = tmp(0)
+                    fValue = Val(tmp(1))
+                    ' START is stepped over. END ends this level and returns the position after it.
+                    If line_Id = Block Then
+                        Name = GS.Part(index).Data
+                        If Name = "START" Then
+                            index += 1
+                        End If
+                        If Name = "END" Then
+                            index += 1
+                            Return index
+                        End If
 
+                    End If
                 End If
                 index += 1
             End While
