@@ -101,8 +101,8 @@ Public Class Energy_Class
     End Sub
     ''' <summary>
     ''' Clears all phases first, so any block absent from the input stays at zero. Blocks may come
-    ''' in any order. The loop ends at the first part whose name matches no phase block, or at GS.Nr
-    ''' or GS.Maxindex.
+    ''' in any order. The loop ends after the block's END, at the first other part that matches no
+    ''' phase block, or at GS.Nr or GS.Maxindex.
     ''' </summary>
     Function LoadFormFileString(Block As String, Index As Integer) As Integer
         Dim Name As String
@@ -137,6 +137,11 @@ Public Class Energy_Class
                     End If
 
                 Next
+                ' The block's own START and Version are stepped over, and its END returns the index
+                ' after it.
+                If GS.Part(Index).Name = "Version" Then Index = Load_Var_S(Index, Version) : GoTo Next_Part
+                If GS.Part(Index).Data = "START" Then Index += 1 : GoTo Next_Part
+                If GS.Part(Index).Data = "END" Then Return Index + 1
 
                 Exit Do
 Next_Part:
