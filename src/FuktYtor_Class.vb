@@ -27,6 +27,7 @@ Public Class FuktYtor_Class
     ''' </summary>
     Sub Zero()
         Dim Index As Integer
+        If Plan Is Nothing Then ReDim Plan(AntalPlan)
         For Index = 0 To AntalPlan
             Plan(Index) = Nothing
         Next
@@ -74,6 +75,12 @@ Public Class FuktYtor_Class
                                 Index += 1
                                 Return Index
                             End If
+                        ElseIf InStr(GS.Part(Index).Name, "FuktYteData") > 0 Then
+                            ' Savedata nests one floor block a plan, 0 first. I counts them.
+                            ReDim Preserve Plan(I)
+                            Plan(I) = New FuktYteData_Class(Me, I)
+                            Index = Plan(I).LoadFormFileString(GS.Part(Index).Name, Index)
+                            I += 1
                         Else
                             ' An unknown name is reported and skipped by one entry, so one bad
                             ' field does not stop loading.
