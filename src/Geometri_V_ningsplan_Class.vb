@@ -228,7 +228,7 @@ Public Class Geometri_Våningsplan_Class
     End Sub
 
     ''' <summary>
-    ''' Zero runs first, so heights missing from the block read as 0. The function always returns 0.
+    ''' Zero runs first, so heights missing from the block read as 0. It returns the index where it stopped.
     ''' </summary>
     Function LoadFormFileString(ByVal Block As String, ByVal Index As Integer) As Integer
         If GS.Part IsNot Nothing Then
@@ -242,7 +242,7 @@ Public Class Geometri_Våningsplan_Class
                 End Select
             Loop
         End If
-        Return 0
+        Return Index
     End Function
 
     ''' <summary>

@@ -625,6 +625,7 @@ Public Class Geometri_Class
         If Not GS.Part Is Nothing Then
             Call Zero()
             Do While Index < GS.Nr And Index <= GS.Maxindex
+                Dim StartIndex As Integer = Index
                 Dim Namn As String = GS.Part(Index).Name
                 If Namn = "Längd" Then Index = Load_Var_D(Index, Längd)
                 If Namn = "Bredd" Then Index = Load_Var_D(Index, Bredd)
@@ -634,6 +635,8 @@ Public Class Geometri_Class
                 If Namn = "Sammahöjd" Then Index = Load_Var_B(Index, Sammahöjd)
                 If Namn = "AntalVåningar" Then Index = Load_Var_I(Index, AntalVåningar)
                 For i = 1 To AntalVåningar
+                    ' Zero has dropped the floors, so a floor is made before it reads its part.
+                    If Namn = "Våning:" & i And Våning(i) Is Nothing Then Våning(i) = New Geometri_Våningsplan_Class(Me, i, 2.8)
                     If Namn = "Våning:" & i Then Index = Våning(i).LoadFormFileString(Namn, Index)
                 Next
                 For i = 1 To 3
@@ -641,6 +644,8 @@ Public Class Geometri_Class
                     If Namn = B1 Then Index = Leakage_Window(i).LoadFormFileString(Namn, Index)
                     If Namn = B1 Then Index = Leakage_Roof(i).LoadFormFileString(Namn, Index)
                 Next
+                ' A part that no line above reads is stepped over.
+                If Index = StartIndex Then Index += 1
             Loop
         End If
         Return (0)
