@@ -143,7 +143,7 @@ Partial Module ModuleMain
 
     End Sub
     ''' <summary>
-    ''' Draws one piece from p1 to p2, with X positions picked from X1 to X3 by First and Last. A
+    ''' Draws one piece from p1 to p2, with points picked from (X1, Y1) to (X3, Y3) by First and Last. A
     ''' code outside 1 to 3 gets a light gray line and a gray label.
     ''' </summary>
     Public Sub DrawSegmentPiece(ByVal G As Graphics, ByVal InFas As Integer, ByVal UtFas As Integer, ByVal First As Boolean, ByVal Last As Boolean, ByVal X1 As Single, ByVal X2 As Single, ByVal X3 As Single, ByVal Y1 As Single, ByVal Y2 As Single, ByVal Y3 As Single)
@@ -173,20 +173,20 @@ Partial Module ModuleMain
         Dim s5graypen As Pen = New Pen(Brushes.Gray, 4)
         Dim s6lgraypen As Pen = New Pen(Brushes.LightGray, 4)
 
-        ' With First, p1 and p2 both sit at X1, so the piece has zero length.
+        ' With First, p1 and p2 both sit at (X1, Y1), so the piece has zero length.
         If First Then
-            p1.X = CInt(X1)
-            p2.X = CInt(X1)
-            p3.X = CInt(X2)
+            p1 = New Point(CInt(X1), CInt(Y1))
+            p2 = New Point(CInt(X1), CInt(Y1))
+            p3 = New Point(CInt(X2), CInt(Y2))
         Else
             If Last Then
-                p1.X = CInt(X1)
-                p2.X = CInt(X2)
-                p3.X = CInt(X3)
+                p1 = New Point(CInt(X1), CInt(Y1))
+                p2 = New Point(CInt(X2), CInt(Y2))
+                p3 = New Point(CInt(X3), CInt(Y3))
             Else
-                p1.X = CInt(X2)
-                p2.X = CInt(X3)
-                p3.X = CInt(X3)
+                p1 = New Point(CInt(X2), CInt(Y2))
+                p2 = New Point(CInt(X3), CInt(Y3))
+                p3 = New Point(CInt(X3), CInt(Y3))
             End If
         End If
 
