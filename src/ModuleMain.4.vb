@@ -230,10 +230,9 @@ Partial Module ModuleMain
             Case 1
         End Select
     End Sub
-    Function HoleFlow(ByVal IndoorAirTemp As Double, ByVal UteluftDensitet As Double, ByVal Sdjup As Double, ByVal Sbredd As Double, ByVal Area As Double)
+    Function HoleFlow(ByVal IndoorAirTemp As Double, ByVal UteluftDensitet As Double, ByVal Sdjup As Double, ByVal Sbredd As Double, ByVal Area As Double, ByVal dP As Double)
         Dim AT_DynVisk As Double = DynamiskViskositet(IndoorAirTemp)
         Dim a As Double = 48 * AT_DynVisk * Sdjup / (Sbredd ^ 2) / 1.8 / UteluftDensitet
-        Dim dP As Double
         Dim Sign As Integer = 1
         If dP < 0 Then Sign = -1
         Dim AtMerTan As Double = Area * 3600 * (-a + Math.Sqrt((a ^ 2) - 2 * dP * (0 - Sign) / 1.8 / UteluftDensitet))
