@@ -548,7 +548,6 @@ Public Class Ropport_2_Class
 
         Dim SumCol, AvarageCol, CounterCol, MaxCol As String
         AntalIndex = StopIndex - StartIndex + 1
-        Rows_NrOf = StopIndex - StartIndex + 1
         Select Case Rubrik
             Case "Faser"
                 Header_OfCol(1).Text = "Fas 1"
@@ -656,6 +655,7 @@ Fst_Month:
         ' "Lovart fasad". The month is the first phase month found above. "Delflöden fasad" and
         ' "Totaltryck" read these values in SelectChoise.
         Local_Prop = 2 : Local_MonthTotal = Local_FirstMonth : Local_Fasad = 2
+        Rows_NrOf = AntalIndex
         ViewNrMonth((AntalIndex), 510)
         Dim ActualSortSize As Integer
         Dim ActualSortUpp As Integer
@@ -1306,7 +1306,7 @@ Fst_Month:
         End Try
     End Function
     ''' <summary>
-    ''' CallingForm is late bound. It must expose Parameter_Label, Label1, Label2, GetTextBox,
+    ''' CallingForm is late bound. It must expose Parameter_Label, Label1 to Label3, GetTextBox,
     ''' GetLabel and GetSortLabel, or the call fails at run time. Rows_NrOf comes from the last
     ''' Draw_ThisWork.
     ''' </summary>
@@ -1314,7 +1314,7 @@ Fst_Month:
         CallingForm.Parameter_Label.Text = HeadName
         CallingForm.Label1.text = Header_OfCol(1).Text
         CallingForm.Label2.text = Header_OfCol(2).Text
-        CallingForm.Label1.text = Header_OfCol(3).Text
+        CallingForm.Label3.text = Header_OfCol(3).Text
 
         For gg As Integer = 1 To (Rows_NrOf)
             CallingForm.GetTextBox(gg, 0).text = Tabell_FasIndex(gg).Text
