@@ -37,6 +37,8 @@ Partial Public Class Schedule_Form
         Dim aa As Date
         Dim CountX1sameScheduleAsX2, CountX1sameScheduleAsX3 As Integer
 
+        ' P(1) is the schedule's start year, from which several years are counted.
+        P(1) = Val(MySchedule.StartÅrNamn)
         Min_TextBox_4Noll4.Text = "4 " & CDate(P(1) & "-01-01")
         Select Case Nr
             Case 1
