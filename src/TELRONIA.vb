@@ -430,7 +430,7 @@ Public Class Resultat_Class
         Descript(13) = "Alt 3 otur"
         Dim hh As New Diagramunderlag_Class(3, 3)
         For i As Integer = 5 To 13
-            Startkostnad(i) = hh.Energibehov(3, 3, 3, 56)
+            Startkostnad(i) = hh.Energibehov(3, 3, 3, 3)
         Next
     End Sub
 
