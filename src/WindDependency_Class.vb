@@ -92,11 +92,10 @@ Public Class WindDependency_Class
         ' The block's rows are skipped, not read, so the table stays zeroed.
         Zero()
         Dim BlockPart() As String = Block.Split(":")
-        Dim TestString As String
         If BlockPart(0) = "WindDependency" Then
-            TestString = "End WindDependency"
+            ' Savedata ends the block with a Block part holding END.
             Do While Index < ModuleMain.GS.Nr And Index <= ModuleMain.GS.Maxindex
-                If ModuleMain.GS.Part(Index).Name = TestString Then
+                If ModuleMain.GS.Part(Index).Data = "END" Then
                     Return Index + 1
                 End If
                 Index += 1
