@@ -135,6 +135,12 @@ END_LIVE_YEARVALUE_CLASS:
             Data &= Save_Array_3_D("Energibehov", Energibehov)
             Data &= Save_Var_D("Temp_Indoor", Temp_Indoor)
             Data &= Save_Var_D("Temp_Outdoor", Temp_Outdoor)
+            ' Sub-blocks, under the names LoadFormFileString looks for.
+            For i = 1 To 3
+                For j = 1 To 12
+                    Data &= Effektbehov(i, j).Savedata(ArrayName_2("Effektbehov", i, j))
+                Next
+            Next
 
             Data &= "<Block:" & IdName & ">END</>" & vbNewLine
             Return Data
