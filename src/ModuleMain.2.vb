@@ -117,8 +117,8 @@ Partial Module ModuleMain
             Case "E-KUB.Mashine_Park_Class"
                 FilInnehall = "<FileContent>E-KUB.Mashine_Park_Class</>" & Block.GetSavestring("")
                 SFDKUB.Filter = "SPM files (*.spm)|*.spm|All files (*.*)|*.*"
-            Case "E-KUB.Geometri_Våningsplan_Class"
-                FilInnehall = "<FileContent>E-KUB.Geometri_Våningsplan_Class</>" & Block.GetSavestring("")
+            Case "E-KUB.Geometri_Class"
+                FilInnehall = "<FileContent>E-KUB.Geometri_Class</>" & Block.GetSavestring("")
                 SFDKUB.Filter = "SPG files (*.spg)|*.spg|All files (*.*)|*.*"
             Case "E-KUB.HVAC_Class"
                 FilInnehall = "<FileContent>E-KUB.HVAC_Class</>" & Block.GetSavestring("")
