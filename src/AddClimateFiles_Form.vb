@@ -48,6 +48,8 @@ Public Class AddClimateFiles_Form
     End Sub
 
     Sub DownloadFile(ByVal Url As String, ByVal File As String)
+        ' Only over https, whose certificate WebClient checks, so nobody on the way can swap the file.
+        If New Uri(Url).Scheme <> Uri.UriSchemeHttps Then Throw New ArgumentException("Hämtar bara över https: " & Url)
         Using Client As New WebClient()
             Client.DownloadFile(New Uri(Url), File)
         End Using
