@@ -18,8 +18,8 @@ Public Class fuktberäkning_Class
         Dim Konstant1, Konstant2, dE, dQ, dt, dx, dθ As Double
         ENERGI_UTVECLING = ϒb * Cb * (dθ / dt) = C * dQ / dt + dE / dt * λ * dθ / dx
         Dim q0, Ålder, Hydratationsgrad As Double
-        q = q0 * Hydratationsgrad
         Hydratationsgrad = Math.Exp(Konstant1 * Math.Log(Ålder) ^ Konstant2)
+        q = q0 * Hydratationsgrad
     End Sub
 
     'Jämviktsfuktkurva
