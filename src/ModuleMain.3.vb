@@ -23,7 +23,7 @@ Partial Module ModuleMain
                 If InStr(FNw1(0), "_") Then
                     Dim FNw1w() As String = FNw1(0).Split({"_"c})
                     FNN = FNw1w(FNw1w.Count - 1)
-                    FN = Left(FN, InStrRev(FN, "_")) & (Val(FNN) + 1) & "." & FNw1(1)
+                    FN = getNewName(FN)
                 Else
                     FN = FNw(0)
                     For i = 1 To FNw.Count - 2
