@@ -705,12 +705,11 @@ Public Class Geometri_Class
         Yta_Innervägg = Source.Yta_Innervägg
         LuftVolym = Source.LuftVolym
         TotalHöjd = Source.TotalHöjd
-        ' These objects and the leakage entries below are assigned directly, not copied through
-        ' their own CopyOf.
-        Wall = Source.Wall
-        Window_ = Source.Window_
-        Roof = Source.Roof
-        Floor = Source.Floor
+        ' The shells and the leakage entries below are copied, so an edit of one instance stays there.
+        Wall.CopyOf(Source.Wall)
+        Window_.CopyOf(Source.Window_)
+        Roof.CopyOf(Source.Roof)
+        Floor.CopyOf(Source.Floor)
         ' Only these arrays are copied. LeakFlow_lps, Fan_Flow_*, Sum_Flow_*, ItterationString and
         ' the Glob_* arrays keep this instance's values.
         For i = 0 To 4
@@ -725,9 +724,9 @@ Public Class Geometri_Class
                 Fan_SFP_Out_Wplps(i, B) = Source.Fan_SFP_Out_Wplps(i, B)
                 Fan_kWh_Out(i, B) = Source.Fan_kWh_Out(i, B)
             Next B
-            Leakage_Wall(i) = Source.Leakage_Wall(i)
-            Leakage_Window(i) = Source.Leakage_Window(i)
-            Leakage_Roof(i) = Source.Leakage_Roof(i)
+            Leakage_Wall(i) = Source.Leakage_Wall(i)?.Copy()
+            Leakage_Window(i) = Source.Leakage_Window(i)?.Copy()
+            Leakage_Roof(i) = Source.Leakage_Roof(i)?.Copy()
         Next
         OkDate = Source.OkDate
         Leakage_OkDate = Source.Leakage_OkDate

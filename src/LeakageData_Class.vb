@@ -97,6 +97,10 @@ Public Class LeakageData_Class
         End Try
     End Sub
 
+    Function Copy() As LeakageData_Class
+        Return MemberwiseClone()
+    End Function
+
     Sub UpdateAAFak(ByVal DynamicViscosity As Double, ByVal OutdoorAirDensity As Double)
         ' AA is cleared first so that a failure part way leaves it zero.
         AA = 0

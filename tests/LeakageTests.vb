@@ -35,6 +35,22 @@ Public Class LeakageTests
         End Try
     End Sub
 
+    ''' <summary>Indata › Luftläckage och ventilation: a wider facade gap saved in the phase 1 details and then
+    ''' Avbryt leave the project's leakage as it was.</summary>
+    <Fact>
+    Sub DetailEdit_ThenCancel_LeavesTheProjectsLeakage()
+        TestSupport.Start()
+        Dim Spaltbredd As Double = ALT(1).GEOMETRI.Leakage_Wall(1).SBredd
+        Dim Form As New Läckage_Form
+        Form.Show()
+        Form.Detail_1_Button.PerformClick()
+        Form.Sbredd_Wall_TextBox_1.Text = CStr(NumVal(Form.Sbredd_Wall_TextBox_1.Text) * 2)
+        Form.Detaljer_Ok_Button.PerformClick()
+        Assert.Equal(Spaltbredd * 2, Form.MyGEOMETRI.Leakage_Wall(1).SBredd, 9)
+        Form.Cancel_Button.PerformClick()
+        Assert.Equal(Spaltbredd, ALT(1).GEOMETRI.Leakage_Wall(1).SBredd)
+    End Sub
+
     ''' <summary>Indata › Luftläckage och ventilation, "Uppdatera": the facade leakage of a floor is that of the
     ''' wall outside the windows, (100 - FönsterArea) % of the floor's perimeter times its height.</summary>
     <Fact>
