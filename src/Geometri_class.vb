@@ -507,9 +507,9 @@ Public Class Geometri_Class
                 ' volume is (235.2 + 63.7) × 25 ≈ 7472.
                 TaklutningRadianes = Taklutning / 57.2958
                 LuftVolym = (Bredd * TotalHöjd + (Tan(TaklutningRadianes) * Bredd / 2 * Bredd / 2)) * Längd
-                ' At 30° with Bredd 21: X = 10.5, Z = √(441 + 110.25) ≈ 23.48, and TakArea ≈ 587
-                ' for Längd 25.
-                Dim X As Double = Sin(TaklutningRadianes) * Bredd
+                ' Z is the length of both roof slopes, Bredd / cos(θ). At 30° with Bredd 21: X ≈ 12.12,
+                ' Z = √(441 + 147) ≈ 24.25, and TakArea ≈ 606 for Längd 25.
+                Dim X As Double = Tan(TaklutningRadianes) * Bredd
                 Dim Z As Double = System.Math.Sqrt(System.Math.Pow(Bredd, 2) + System.Math.Pow(X, 2))
                 TakArea = Z * Längd
             End If

@@ -36,4 +36,23 @@ Public Class GeometriTests
             ALT(1).CalcAll()
         End Try
     End Sub
+
+    ''' <summary>Indata › Geometri: a roof slope of 60° gives a roof of both slopes, Bredd / cos 60° wide,
+    ''' twice the footprint.</summary>
+    <Fact>
+    Sub RoofSlope_GivesTheAreaOfBothSlopes()
+        TestSupport.Start()
+        Try
+            Dim Form As New Geometri_Form
+            Form.Show()
+            Form.Taklutning_TextBox.Text = "60"
+            Form.OK_Button.PerformClick()
+            With ALT(1).GEOMETRI
+                Assert.Equal(2 * .Längd * .Bredd, .TakArea, 2)
+            End With
+        Finally
+            ALT(1).GEOMETRI.ClearData()
+            ALT(1).CalcAll()
+        End Try
+    End Sub
 End Class
