@@ -200,9 +200,11 @@ Public Class Schedule_Basic
                 SisstaLine += ListBox.ItemHeight
             Next
 
-            ' If phase 3 never ends, its bar runs to the last row minus 2 px, but never past the
-            ' list bottom.
-            If LineBelow(3) = 0 Then
+            ' A phase that lasts to the last month has its bar run to the last row minus 2 px, but
+            ' never past the list bottom.
+            If SeenFaceAbove(1) And LineBelow(1) = 0 Then LineBelow(1) = SisstaLine - 2
+            If SeenFaceAbove(2) And LineBelow(2) = 0 Then LineBelow(2) = SisstaLine - 2
+            If SeenFaceAbove(3) And LineBelow(3) = 0 Then
                 LineBelow(3) = SisstaLine - 2
                 If LineBelow(3) > ListBox.Top + ListBox.Height Then
                     LineBelow(3) = ListBox.Top + ListBox.Height

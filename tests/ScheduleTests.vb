@@ -32,6 +32,25 @@ Public Class ScheduleTests
         End Try
     End Sub
 
+    ''' <summary>Indata › Tidplanering: when the months of phase 3 are set to phase 2, the schedule ends in
+    ''' phase 2, and its bar runs down to the last month while phase 3 has none.</summary>
+    <Fact>
+    Sub ScheduleEndingInPhase2_DrawsItsBarToTheLastMonth()
+        TestSupport.Start()
+        Dim Form As New Schedule_Basic
+        Form.Show()
+        Dim Antal As Integer = Form.ListBox.Items.Count
+        Dim Första As Integer = Enumerable.Range(1, Antal).First(Function(Nr) Form.MySchedule.MV(Nr).FasIndex = 2)
+        For Nr As Integer = Första To Antal
+            Form.ListBox.SetSelected(Nr - 1, True)
+        Next
+        Form.ChangeFas_ComboBox.SelectedIndex = 2
+        Form.ChangeFas_Ok_Button.PerformClick()
+        Assert.Equal((Antal - Första + 1) * Form.ListBox.ItemHeight - 2, Form.RectangleShape2.Height)
+        Assert.Equal(0, Form.RectangleShape3.Height)
+        Form.Close()
+    End Sub
+
     ''' <summary>Spara and Hämta projekt on a Swedish system: a month's indoor temperature of 20,5 °C
     ''' comes back from the project file as 20,5 °C, not 20 °C.</summary>
     <Fact>
