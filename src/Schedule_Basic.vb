@@ -379,11 +379,13 @@ Public Class Schedule_Basic
 
     ''' <summary>
     ''' More than one selected row opens the multi-edit panels; otherwise the single-month panel
-    ''' opens. Either way, the cancel button is shown.
+    ''' opens. Either way, the cancel button is shown. A cleared selection, as when DrawList empties
+    ''' the list, opens nothing.
     ''' </summary>
     Private Sub ListBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox.SelectedIndexChanged
         Dim Visa As Integer
         Dim Fas As Integer
+        If ListBox.SelectedIndex = -1 Then Exit Sub
         If ListBox.SelectedItems.Count > 1 Then
             IndexLista = GetSelectedIndex(ListBox)
 
