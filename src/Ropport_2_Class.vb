@@ -163,10 +163,10 @@ Public Class Ropport_2_Class
         Parameteritems(11) = "Formfaktor" : NotUsed(11) = True : UseMontRows(11) = False : TypeOfColumnheader(11) = "Fasader" : SummaMode(11) = "MEDEL"
         SEl_SortIndex(11) = -1 : SEl_SortSize(11) = 0 : SEl_StartIndex(11) = 1 : SEl_StopIndex(11) = ALT(1).GEOMETRI.AntalVåningar + 1 : SEl_Sort(11) = "våningar"
         SEl_ordningstal(11) = 18
-        Parameteritems(12) = "Skorstentryck" : NotUsed(12) = True : UseMontRows(12) = False : TypeOfColumnheader(12) = "Sannolikhet" : SummaMode(12) = "MEDEL"
+        Parameteritems(12) = "Skorstentryck" : NotUsed(12) = True : UseMontRows(12) = False : TypeOfColumnheader(12) = "Fasader" : SummaMode(12) = "MEDEL"
         SEl_SortIndex(12) = 7 : SEl_SortSize(12) = 0 : SEl_StartIndex(12) = 1 : SEl_StopIndex(12) = ALT(1).GEOMETRI.AntalVåningar + 1 : SEl_Sort(12) = "våningar"
         SEl_ordningstal(12) = 19
-        Parameteritems(14) = "Totaltryck" : NotUsed(14) = True : UseMontRows(14) = False : TypeOfColumnheader(14) = "Faser" : SummaMode(14) = "MEDEL"
+        Parameteritems(14) = "Totaltryck" : NotUsed(14) = True : UseMontRows(14) = False : TypeOfColumnheader(14) = "Fasader" : SummaMode(14) = "MEDEL"
         SEl_SortIndex(14) = 7 : SEl_SortSize(14) = 0 : SEl_StartIndex(14) = 1 : SEl_StopIndex(14) = ALT(1).GEOMETRI.AntalVåningar + 1 : SEl_Sort(14) = "våningar"
         SEl_ordningstal(14) = 20
 

@@ -26,4 +26,18 @@ Public Class DelresultatTests
         Assert.StartsWith("Medelvärde", Rapport.RowName(0))
         Assert.Equal(Medel, Rapport.ValueDBL(0, 2), 6)
     End Sub
+
+    ''' <summary>Resultat › Delresultat, Skorstentryck and Totaltryck: their columns hold the windward, leeward
+    ''' and side facades, and their headings say so.</summary>
+    <Fact>
+    Sub PressureTables_NameTheirFacadeColumns()
+        TestSupport.Start()
+        Dim Form As New FuktCheck
+        Form.Show()
+        For Each Tabell As String In {"Skorstentryck", "Totaltryck"}
+            Form.Parameter_ComboBox.SelectedItem = Tabell
+            Assert.Equal({"Lovartfasad", "Läfasad", "Sidofasad"}, {Form.Label1.Text, Form.Label2.Text, Form.Label3.Text})
+        Next
+        Form.Close()
+    End Sub
 End Class
