@@ -338,7 +338,7 @@ End Class
 Public Class Resultat_Class
     Public Version As String = "1.1"
     Public Startkostnad(25) As Double
-    Public Descript(25) As Double
+    Public Descript(25) As String
 
     Public Sub New()
     End Sub
@@ -348,7 +348,7 @@ Public Class Resultat_Class
     Public Sub Zero()
         For i As Integer = 0 To 25
             Startkostnad(i) = 0
-            Descript(i) = 0
+            Descript(i) = ""
         Next
     End Sub
     Public Function LoadFormFileString(ByVal Block As String, ByVal StartIndex As Integer) As Integer
@@ -372,7 +372,7 @@ Public Class Resultat_Class
                 Dim Instance As Integer
                 If PartName = "Version" Then NewStartIndex = Load_Var_S(NewStartIndex, Version)
                 If PartName = "Startkostnad" Then NewStartIndex = Load_Array_1_D(NewStartIndex, Startkostnad)
-                If PartName = "Descript" Then NewStartIndex = Load_Array_1_D(NewStartIndex, Descript)
+                If PartName = "Descript" Then NewStartIndex = Load_Array_1_S(NewStartIndex, Descript)
 
                 If InStr(PartName, ":") > 0 Then
                     BlockName = GS.Part(NewStartIndex).Name
@@ -405,7 +405,7 @@ Public Class Resultat_Class
             GS.All &= "<Block:" & NewName & ">" & "START" & "</>" & vbNewLine
             GS.All &= Save_Var_S("Version", Version)
             GS.All &= Save_Array_1_D("Startkostnad", Startkostnad)
-            GS.All &= Save_Array_1_D("Descript", Descript)
+            GS.All &= Save_Array_1_S("Descript", Descript)
 
             GS.All &= "<Block:" & NewName & ">" & "END" & "</>" & vbNewLine
         Catch ex As Exception
