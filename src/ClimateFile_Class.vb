@@ -1739,11 +1739,10 @@ Public Class ClimateFile_Class
     End Function
 
     ''' <summary>
-    ''' The result is Integer, so every value is converted. Doubles round to the nearest whole
-    ''' number, with halves going to the even one, and non-numeric text throws. Codes 34, 35, 67, 70
-    ''' and 87 have names but no branch here, so they show the message and return 0.
+    ''' Each value is returned as it is stored, text as text and numbers unrounded. Codes 34, 35, 67,
+    ''' 70 and 87 have names but no branch here, so they show the message and return Nothing.
     ''' </summary>
-    Public Function GetVariable(ByVal Code As Integer, Optional ByVal D1 As Integer = 0, Optional ByVal D2 As Integer = 0) As Integer
+    Public Function GetVariable(ByVal Code As Integer, Optional ByVal D1 As Integer = 0, Optional ByVal D2 As Integer = 0) As Object
 
         Select Case Code
 
