@@ -612,7 +612,7 @@ Public Class Geometri_Class
                 HG = CLIMATE.MonthData(M).DrybulbTemp(Prop)
                 IG = Ute(Prop)
                 wind = CLIMATE.MonthData(M).Windspeed
-                Call Calc(HG, IG, wind, Index)
+                Call Calc(Prop, ALT(1).SCHEDULE.MV(Index).FasIndex, M, Index)
             Next
         Next
     End Sub
