@@ -377,6 +377,12 @@ Partial Public Class Läckage_Form
             Next V
         Next F
 
+        ' The details saved in MyGEOMETRI go with OK; the fields below then write their own values.
+        For I = 1 To 3
+            ALT(1).GEOMETRI.Leakage_Wall(I) = MyGEOMETRI.Leakage_Wall(I).Copy()
+            ALT(1).GEOMETRI.Leakage_Window(I) = MyGEOMETRI.Leakage_Window(I).Copy()
+            ALT(1).GEOMETRI.Leakage_Roof(I) = MyGEOMETRI.Leakage_Roof(I).Copy()
+        Next
         ' Only element 1 of AB and AL is stored. Gap widths and depths are stored per face, 1 to
         ' 3.
         ALT(1).GEOMETRI.Leakage_Wall(1).AB = DVal(Fasad_Sek_Bredd_TextBox.Text)

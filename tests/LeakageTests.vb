@@ -36,9 +36,10 @@ Public Class LeakageTests
     End Sub
 
     ''' <summary>Indata › Luftläckage och ventilation: a wider facade gap saved in the phase 1 details and then
-    ''' Avbryt leave the project's leakage as it was.</summary>
+    ''' Avbryt leave the project's leakage as it was; a wall section width saved in the phase 2 details and
+    ''' then OK reach the project.</summary>
     <Fact>
-    Sub DetailEdit_ThenCancel_LeavesTheProjectsLeakage()
+    Sub DetailEdit_IsKeptByOKAndDroppedByCancel()
         TestSupport.Start()
         Dim Spaltbredd As Double = ALT(1).GEOMETRI.Leakage_Wall(1).SBredd
         Dim Form As New Läckage_Form
@@ -49,6 +50,21 @@ Public Class LeakageTests
         Assert.Equal(Spaltbredd * 2, Form.MyGEOMETRI.Leakage_Wall(1).SBredd, 9)
         Form.Cancel_Button.PerformClick()
         Assert.Equal(Spaltbredd, ALT(1).GEOMETRI.Leakage_Wall(1).SBredd)
+        Dim Sektionsbredd As Double = ALT(1).GEOMETRI.Leakage_Wall(2).AB
+        Try
+            Form = New Läckage_Form
+            Form.Show()
+            Form.Detail_2_Button.PerformClick()
+            Form.Ab_Wall_TextBox_1.Text = "2.4"
+            Form.Detaljer_Ok_Button.PerformClick()
+            Form.OK_Button.PerformClick()
+            Assert.Equal(2.4, ALT(1).GEOMETRI.Leakage_Wall(2).AB, 6)
+        Finally
+            ' ClearData resets phase 1 alone.
+            ALT(1).GEOMETRI.Leakage_Wall(2).AB = Sektionsbredd
+            ALT(1).GEOMETRI.ClearData()
+            ALT(1).CalcAll()
+        End Try
     End Sub
 
     ''' <summary>Indata › Luftläckage och ventilation, "Uppdatera": the facade leakage of a floor is that of the
