@@ -602,16 +602,9 @@ Public Class Geometri_Class
         Next
     End Sub
     Public Sub CalcAllYear4()
-        Dim Ute() As Double = {0, 15, 20, 20}
-        Dim HG As Double
-        Dim IG As Double
-        Dim wind As Double
         For Prop = 1 To 3
             For M = 1 To 12
                 Dim Index As Integer = M
-                HG = CLIMATE.MonthData(M).DrybulbTemp(Prop)
-                IG = Ute(Prop)
-                wind = CLIMATE.MonthData(M).Windspeed
                 Call Calc(Prop, ALT(1).SCHEDULE.MV(Index).FasIndex, M, Index)
             Next
         Next
